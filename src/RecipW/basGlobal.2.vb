@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Imports System.Windows.Forms
 Imports System.Drawing
 Namespace RecipW
-Public Module basGlobal
+Partial Module basGlobal
 
     '変数定義
     Public Enum PositionType As Integer
@@ -33,22 +33,11 @@ Public Module basGlobal
 
     Public gstrServiceDir As String
 
-    Public gstrUnitSystem As String
     Public gstrLastUnitSystem As String
 
     '機差の単位変更用
-    Public gstrCapaUnit As String
-    Public gstrCapatonUnit As String
-    Public gstrCapatonUnitJ As String
-    Public gstrGD2Unit As String
-    Public gstrPowerUnit As String
-    Public gstrPresUnit As String
     Public gstrSstcPresUnit As String
-    Public gstrTempUnit As String
-    Public gstrVolumeUnit As String
-    Public gstrWeightUnit As String
     Public gstrLengthUnit As String
-    Public gstrTrqUnit As String
 
     Public gVisioMenuCall As Boolean
     Public gOnclickFlg2 As Boolean
@@ -124,6 +113,11 @@ Public Module basGlobal
         Return True
 
     End Function
+
+    '   テキスト一行を書き出す
+    Private Sub RAWfileOutput(ByVal file As System.IO.StreamWriter, ByVal strLine As String)
+        file.WriteLine(strLine)
+    End Sub
 
 
 #Region "機差の単位変更に使用するグローバル"

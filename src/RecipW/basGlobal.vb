@@ -6,7 +6,7 @@ Namespace RecipW
 ''' Every member here is shared by the whole process, so a value set by one form is what all later
 ''' forms and calculations read.
 ''' </summary>
-Module basGlobal
+Partial Module basGlobal
 
     Public gstrRecipwVersion As String
     Public gstrRecipwDate As String
