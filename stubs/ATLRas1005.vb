@@ -145,11 +145,12 @@ Namespace ATLRas1005
             s.Lad = s.G * RefProps.IsentropicWork(strRef, dblT1, dblP1, dblP2) / 860
             s.W = s.Lad / dblEta * CDbl(v(157 + k))
             s.Lis = dblP1 * 98066.5 * s.Qvs / 3600 * Math.Log(dblPi) / 1000
-            s.Td = dblT1 + (RefProps.DischargeTemp(strRef, dblT1, dblP1, dblP2) - dblT1) / dblEta
+            Dim dblTa As Double = dblT1 + (RefProps.DischargeTemp(strRef, dblT1, dblP1, dblP2) - dblT1) / dblEta
+            s.Td = dblTa
             ' 油インジェクションは吐出ガスを油温側へ冷やし、その分を油が持ち去る
             If Not (mNoOil Or CBool(v(136 + k))) Then
-                s.Td = dblToil + 0.35 * (s.Td - dblToil)
-                s.Ohr = Math.Max(0, s.W * 860 - s.G * (RefProps.VaporEnthalpy(strRef, s.Td, dblP2) - RefProps.VaporEnthalpy(strRef, dblT1, dblP1)))
+                s.Td = dblToil + 0.35 * (dblTa - dblToil)
+                s.Ohr = Math.Max(0, s.G * (RefProps.VaporEnthalpy(strRef, dblTa, dblP2) - RefProps.VaporEnthalpy(strRef, s.Td, dblP2)))
             End If
             s.Qvd = s.G * RefProps.SpecificVolume(strRef, s.Td, dblP2)
             s.Qla = s.Vth * dblLo - s.Qvs
