@@ -161,7 +161,7 @@ Namespace ATLRas1005
         Private Sub PutStage(ByVal v() As Object, ByVal k As Integer, ByVal s As Stg)
             Dim dblSH As Double = If(CDbl(v(108)) > 0, CDbl(v(108)), 0.47), dblD As Double = If(CDbl(v(109)) > 0, CDbl(v(109)), 0.88)
             Dim dblOil As Double = s.Ohr / (dblSH * dblD * Math.Max(5, s.Td - CDbl(v(16)))) / 60
-            v(35 + k) = s.Rpm : v(39 + k) = "1.0" : v(116 + k) = s.Port : v(120 + k) = s.Vi : v(122 + k) = False
+            v(35 + k) = s.Rpm : v(116 + k) = s.Port : v(120 + k) = s.Vi
             v(44 + k) = s.Ev : v(49 + k) = s.W : v(55 + k) = s.Ohr : v(80 + k) = s.Vth
             v(60 + 2 * k) = s.Lad : v(61 + 2 * k) = s.Lis : v(68 + 2 * k) = If(s.W > 0, s.Lad / s.W, 0) : v(69 + 2 * k) = If(s.W > 0, s.Lis / s.W, 0)
             v(15 - k) = s.Td
@@ -179,6 +179,10 @@ Namespace ATLRas1005
             Dim blnLsc As Boolean = (CStr(v(148)) = "Y"), dblSL As Double = CDbl(v(64))
             mNoOil = blnNoOil
             v(131) = -1 : v(168) = ""
+            ' 回転数・増速比・オプションポートは計算できないときも埋める
+            For k As Integer = 0 To 1
+                v(35 + k) = CDbl(v(37 + k)) : v(39 + k) = "1.0" : v(116 + k) = "" : v(120 + k) = 0.0 : v(122 + k) = False
+            Next
             If intCycle = 1 Then
                 Compound(CStr(v(125)), mDiam(1), mLeng(1), mPort(1), mDiam(0), mLeng(0), mPort(0))
             Else
@@ -235,7 +239,8 @@ Namespace ATLRas1005
                 dblVm = RefProps.SpecificVolume(strRef, CDbl(v(12)), dblPm)
                 v(11) = dblT1 : v(86) = dblGh - dblGl : v(75) = (dblGh - dblGl) * dblVm
             End If
-            PutStage(v, 0, sH) : PutStage(v, 1, sL)
+            PutStage(v, 0, sH)
+            If intCycle <> 3 Then PutStage(v, 1, sL)
             v(2) = dblTm : v(19) = dblPm : v(10) = dblT1 : v(13) = sH.Td
             v(43) = sH.Ev : v(48) = sH.W + sL.W : v(51) = v(48) : v(52) = dblRt : v(53) = dblRt
             v(54) = sH.Ohr + sL.Ohr : v(57) = CDbl(v(48)) / 0.95 : v(65) = v(48)
