@@ -61,7 +61,7 @@ Module basDravidor
             glngfont = glngfont + 4
         End If
 
-        gobjFont = New Font(gstrFontDataName, gsngFontDataSize, glngfont)
+        gobjFont = New Font(gstrFontDataName, gsngFontDataSize, CType(glngfont, FontStyle))
         'ダイアログの設定
         With gobjCmnDig
             .Font = gobjFont

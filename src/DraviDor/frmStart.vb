@@ -151,6 +151,7 @@ Err_Renamed:
         Dim CategoryName As String
         Dim FileNumber As Short
         Dim ReturnChar As String = vbCrLf
+        Dim strWord As String = String.Empty
 
         CategoryName = GetWordFileName("Sta")
 

@@ -155,13 +155,13 @@ errHandl:
 
                                 '組ＳＣＲＷ→汎用機種(AI)→アイテム1(FY)
                                 If intPos = 6 Then
-                                    ReplaceToSpace(arrRecord(315))
+                                    ReplaceToSpace(arrRecord(321))
                                     arrList(intPos) = arrRecord(321)
                                 End If
 
                                 '組ＳＣＲＷ→汎用機種(AI)→アイテム2(FZ)
                                 If intPos = 7 Then
-                                    ReplaceToSpace(arrRecord(316))
+                                    ReplaceToSpace(arrRecord(322))
                                     arrList(intPos) = arrRecord(322)
                                 End If
 

@@ -181,11 +181,12 @@ Module UNIT
 
         End Select
     End Sub
+    ' The four CalcUnitCh_* Subs here are Private, so RecipW's 2-argument calls bind to Common.basUnit.
     ''' <summary>
     ''' Converts HeatI from the display unit UNIT into kcal/h. "TR" uses the US ton factor of 3024
     ''' kcal/h. Example: 1 kW gives about 859.85 kcal/h, and 1 JRt gives 3320.
     ''' </summary>
-    Sub CalcUnitCh_Heat(ByRef UNIT As String, ByRef HeatI As Object, ByRef IndiHeatO As Object)
+    Private Sub CalcUnitCh_Heat(ByRef UNIT As String, ByRef HeatI As Object, ByRef IndiHeatO As Object)
         Select Case UNIT
             Case "kW"
                 IndiHeatO = kW_kcal(HeatI)
@@ -206,7 +207,7 @@ Module UNIT
 
         End Select
     End Sub
-    Sub CalcUnitCh_dTemp(ByRef UNIT As String, ByRef TempI As Object, ByRef IndiTempO As Object)
+    Private Sub CalcUnitCh_dTemp(ByRef UNIT As String, ByRef TempI As Object, ByRef IndiTempO As Object)
 
         ' Converts a displayed temperature difference into a °C difference. Only "F" converts;
         ' every other label passes the value through.
@@ -218,7 +219,7 @@ Module UNIT
 
     End Sub
 
-    Sub CalcUnitCh_Temp(ByRef UNIT As String, ByRef TempI As Object, ByRef IndiTempO As Object)
+    Private Sub CalcUnitCh_Temp(ByRef UNIT As String, ByRef TempI As Object, ByRef IndiTempO As Object)
 
         ' Converts a displayed temperature into °C. Only "F" converts, so "degC" and any other
         ' label pass through. Example: 212 gives 100.
@@ -229,7 +230,7 @@ Module UNIT
         End If
 
     End Sub
-    Sub CalcUnitCh_Pres(ByRef UNIT As String, ByRef PresI As Object, ByRef IndiPresO As Object)
+    Private Sub CalcUnitCh_Pres(ByRef UNIT As String, ByRef PresI As Object, ByRef IndiPresO As Object)
 
         ' Converts PresI from UNIT into kgf/cm2A.
         Select Case UNIT

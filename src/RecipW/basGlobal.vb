@@ -148,6 +148,38 @@ Partial Module basGlobal
     Public Const strOff As String = "Off"
     Public Const strUp As String = "Up"
     Public Const strDown As String = "Down"
+    'gintInitFile(十の位:モード 一の位:1 ReCom 2 ReSepa 3 Resin)と性能区分(性能メニューの位置)
+    Public Enum ComstList As Short
+        RecipwList = 13
+        KELLOGGlist = 0
+        AmericanList = 1
+        EuropeList = 2
+        AustraliaList = 3
+        Japanlist = 4
+    End Enum
+    Public Const ManuFile As Short = 13
+    Public Const gintINITRecipWversion As Short = 33
+    '信頼性区分
+    Public Const NONElist As Short = 0
+    Public Const ONEOFfifTList As Short = 1
+    Public Const TwoOFfiveList As Short = 2
+    '単位系(gstrFlgCus の添字と gstrUnit の位置)
+    Public Const gFileIniUnit As Short = 1
+    Public Const SIList As Short = 0
+    Public Const GIList As Short = 1
+    Public Const FIList As Short = 2
+    Public gstrUnit() As String = {"SI", "GI", "FI"}
+    'gflgEditionIndi, gflgCalc, gblnFlgCus の値
+    Public Const edMAKER As Short = -1
+    Public Const edNONEMAKER As Short = 0
+    Public Const CalcMode As Short = -1
+    Public Const Num1 As Short = 1
+    Public Const Num2 As Short = 2
+    'VB6 の色定数(OLE 色)
+    Public Const vbBlack As Integer = &H0
+    Public Const vbRed As Integer = &HFF
+    Public Const vbGreen As Integer = &HFF00
+    Public Const vbBlue As Integer = &HFF0000
     ''' <summary>
     ''' Windows virtual-key codes, equal to Keys.F1 through Keys.F5; function key n is 111 + n.
     ''' </summary>

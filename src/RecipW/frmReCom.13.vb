@@ -200,7 +200,7 @@ Partial Friend Class frmReCom
 		frmResultFalse()
 		' &H0 sets the text back to black before the check.
 		txtRpm.ForeColor = System.Drawing.ColorTranslator.FromOle(&H0)
-		modChkRpm(txtRpm, mnuProtect, mstrRef, mstrSeri, mintCyl, msngRpm, CShort(Mid(CStr(gintInitFile), 2, 1)))
+		modChkRpm(txtRpm, mnuProtect, mstrRef, mstrSeri, mintCyl, msngRpm, CShort(Mid(CStr(gintInitFile), 2, 1)), 0)
 		If gflgCalc = -1 Then cmdCalc_Click(cmdCalc, New System.EventArgs())
 		Exit Sub
 		

@@ -209,7 +209,7 @@ Partial Friend Class frmReCom
         Dim strAppPath As String
         Dim intFsaveNo As Short
 
-        strAppPath = GetAppPath()
+        GetAppPath()
 
         ' FreeFile returns an unused file number, and OpenMode.Output creates the file or
         ' overwrites an existing one.

@@ -15,7 +15,7 @@ Partial Friend Class frmReSepa
         Dim strPath As String
         Dim fn As Short
 
-        strPath = GetAppPath()
+        GetAppPath()
 
         ' FreeFile hands out a file number that is not open. It stays taken until the FileClose at
         ' the end, so every way out of this method has to reach that call.

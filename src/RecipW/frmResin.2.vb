@@ -309,19 +309,19 @@ Partial Friend Class frmResin
             ' Characters 11 to 14 of the edition pick placement and reliability; any other code
             ' leaves both as they were before this Select.
             Case "Plab"
-                intPlacement = KELLOGGlist
+                intPlacement = ComstList.KELLOGGlist
                 intReliability = ONEOFfifTList
             Case "Pjpn"
-                intPlacement = Japanlist
+                intPlacement = ComstList.Japanlist
                 intReliability = NONElist
             Case "Pusa"
-                intPlacement = AmericanList
+                intPlacement = ComstList.AmericanList
                 intReliability = TwoOFfiveList
             Case "Peur"
-                intPlacement = EuropeList
+                intPlacement = ComstList.EuropeList
                 intReliability = NONElist
             Case "Paus"
-                intPlacement = AustraliaList
+                intPlacement = ComstList.AustraliaList
                 intReliability = NONElist
         End Select
         ' intUnit is also the index of the mnuUnit item clicked below; an unmatched unit system
@@ -339,23 +339,22 @@ Partial Friend Class frmResin
         dblPc = msngPc
         dblPe = msngPe
         Select Case intUnit
-            Case 0 : mnuUnit_Click(mnuUnit.Item(0), New System.EventArgs())
-            Case 1 : mnuUnit_Click(mnuUnit.Item(1), New System.EventArgs())
-            Case 2 : mnuUnit_Click(mnuUnit.Item(2), New System.EventArgs())
+            Case 0 : mnuUnit_Click(_mnuUnit_0, New System.EventArgs())
+            Case 1 : mnuUnit_Click(_mnuUnit_1, New System.EventArgs())
+            Case 2 : mnuUnit_Click(_mnuUnit_2, New System.EventArgs())
         End Select
-        ' Performance menu items 0 to 4 follow the order Kellogg, Japan, American, Europe,
-        ' Australia.
+        ' Performance menu items 0 to 4 are Kellogg, American, Europe, Australia and Japan.
         Select Case intPlacement
             Case ComstList.KELLOGGlist
-                mnuPerformance_Click(mnuPerformance.Item(0), New System.EventArgs())
+                mnuPerformance_Click(_mnuPerformance_0, New System.EventArgs())
             Case ComstList.Japanlist
-                mnuPerformance_Click(mnuPerformance.Item(1), New System.EventArgs())
+                mnuPerformance_Click(_mnuPerformance_4, New System.EventArgs())
             Case ComstList.AmericanList
-                mnuPerformance_Click(mnuPerformance.Item(2), New System.EventArgs())
+                mnuPerformance_Click(_mnuPerformance_1, New System.EventArgs())
             Case ComstList.EuropeList
-                mnuPerformance_Click(mnuPerformance.Item(3), New System.EventArgs())
+                mnuPerformance_Click(_mnuPerformance_2, New System.EventArgs())
             Case ComstList.AustraliaList
-                mnuPerformance_Click(mnuPerformance.Item(4), New System.EventArgs())
+                mnuPerformance_Click(_mnuPerformance_3, New System.EventArgs())
         End Select
         lblEdition.Visible = (gflgEditionIndi <> edNONEMAKER) 'ADD 2010/02/08
         If gflgEditionIndi = edMAKER Then mnuEdition.Checked = True 'ADD 2010/02/08
@@ -430,9 +429,6 @@ Partial Friend Class frmResin
         ''End Add 2010/11/18
 
         mnuRefpropB.Enabled = False 'ADD 2010/12/11
-
-        ' Enabled is set from MnuScrollC, though the menu is hidden further down.
-        mnuScroll.Enabled = MnuScrollC.checked
 
         Linint.Visible = False      '2013.02.20
 

@@ -328,7 +328,7 @@ Module basDelegation
         Cursor.Current = Cursors.WaitCursor
 
         '% ‰Šú‰»ƒ‹[ƒ`ƒ“Às
-        frmRecipW.Show()
+        RecipW.frmRecipW.Show()
 
         Cursor.Current = Cursors.Default
 

@@ -456,6 +456,46 @@ Module basGlobal
     Public Const gcstrKGPH As String = "kg/h"
     Public Const gcstrKGFPH As String = "kgf/h"
     Public Const gcstrLBPH As String = "LB/H"
+    'gintCycle の値(1:単機２段 2:組合せ２段 3:単段 4:ブースタ)
+    Public Const cCND As Short = 1
+    Public Const cCNH As Short = 2
+    Public Const [cSNG] As Short = 3
+    Public Const cBST As Short = 4
+    Public Enum eDsnCycle As Short
+        BARATARGET = cCNH
+        NORMAL = [cSNG]
+    End Enum
+    'gstrEdition の項目位置(Mid の開始は +1)
+    Public Enum eEditType As Short
+        CustomrNo = 5
+    End Enum
+    'GetComboBoxListIndex のリスト種類
+    Public Const enmRef As Short = 1
+    Public Const enmSh As Short = 2
+    Public Const enmTemp As Short = 3
+    Public Const enmPres As Short = 4
+    Public Const enmHeat As Short = 5
+    Public Const enmPower As Short = 6
+    Public Const enmSpecificHeat As Short = 7
+    Public Const enmDensity As Short = 8
+    'MsgHelp の番号(frmSing と同じ)
+    Public Enum CheckBox_Renamed As Short
+        ShortutRotor = 3
+        Tc = 21
+        Shm = 23
+        Scm = 24
+        Pd = 37
+        Ps = 38
+        Te = 40
+        Sc = 41
+        Sh = 42
+    End Enum
+    'MsgNote の番号
+    Public Enum MsgStock As Short
+        RefpropReady = 30
+        DefpropReady = 31
+    End Enum
+    Public Const vbKeyTab As Short = 9
     Public gintSMnuUnit As Short
     'Sktnoi0.4
     '作動条件（標準）

@@ -3709,7 +3709,7 @@ Module basOutput
         Dim strPath As String
 
         'カレントディレクトリの取得
-        strPath = Common.basCommon.GetAppPath()
+        Common.basCommon.GetAppPath()
 
         FF = FreeFile()
 

@@ -73,7 +73,7 @@ Partial Class frmComp
                     Call GetModelPropertyTreeView(e.Node, mstrCompSeri, gstrModel_name, mstrCompModel, strModInfo, strModInfoL, mstrCompSpeedReg)
 
                     If strOrgModInfoH = "1290SSC" Or strOrgModInfoH = "1410SSC" Then gintFlgPN46 = 2
-                    If Left(strOrgModInfoH, 2) = "40" Then gintFlgPN46 = 2
+                    If Strings.Left(strOrgModInfoH, 2) = "40" Then gintFlgPN46 = 2
                     ' gintFlgPN46 is only re-evaluated when it is already above zero, either
                     ' before this click or through the two lines above. Inside, it ends as 2 by
                     ' default, 1 if the oil supply menu is checked, and 0 if the new model starts
@@ -81,7 +81,7 @@ Partial Class frmComp
                     If gintFlgPN46 > 0 Then
                         gintFlgPN46 = 2
                         If _mnuSpecialB_Oilsup_0.Checked = True Then gintFlgPN46 = 1
-                        If Left(mstrCompModel, 2) = "40" Then gintFlgPN46 = 0
+                        If Strings.Left(mstrCompModel, 2) = "40" Then gintFlgPN46 = 0
                         ' Mid is 1-based, so this compares characters 11 to 14 of the edition
                         ' string. Any edition code other than these two forces the flag to 0,
                         ' overriding the menu choice above.

@@ -207,7 +207,7 @@ ErrCheck_Temp:
         ' it while hidden therefore leaves frmStart and frmRecipW open.
         If Me.Visible = True Then
             frmStart.Close()
-            frmRecipW.Close()
+            RecipW.frmRecipW.Close()
         End If
 
     End Sub
@@ -349,7 +349,7 @@ ErrCheck_Temp:
         ' give the same gintFlgPN46.
         Select Case gintCycle
             Case 1
-                If Left(gstrDiam, 2) = "40" Then gintFlgPN46 = 0
+                If Strings.Left(gstrDiam, 2) = "40" Then gintFlgPN46 = 0
             Case Else
                 If gstrSeri <> "SCV" And gstrSeri <> "UD/G" Then gintFlgPN46 = 0
                 If gstrDiam = "400" Or gstrDiamL = "400" Then gintFlgPN46 = 0
@@ -605,7 +605,7 @@ ErrCheck_Temp:
 
             Select Case gintCycle
                 Case 1
-                    If Left(gstrDiam, 2) = "40" Then gintFlgPN46 = 0
+                    If Strings.Left(gstrDiam, 2) = "40" Then gintFlgPN46 = 0
                 Case Else
                     If gstrSeri <> "SCV" And gstrSeri <> "UD/G" Then gintFlgPN46 = 0
                     If gstrDiam = "400" Or gstrDiamL = "400" Then gintFlgPN46 = 0

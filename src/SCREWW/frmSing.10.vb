@@ -344,7 +344,7 @@ Partial Friend Class frmSing
 
         '---Exist Model Capacity >= Input TL
         intRefType = 0
-        Select Case Left(gstrRef, 1)
+        Select Case Strings.Left(gstrRef, 1)
             Case "R"
                 intRefType = 1
             Case "A"    '---R717
@@ -367,9 +367,9 @@ Partial Friend Class frmSing
         ' ports, e.g. "...-L" or "...-L Booster".
         Select Case Mid(gstrPort, 2, 1)
             Case "B"
-                work = work & Left$(gstrPort, 1) & " Booster"
+                work = work & Strings.Left(gstrPort, 1) & " Booster"
             Case Else
-                work = work & Left$(gstrPort, 1)
+                work = work & Strings.Left(gstrPort, 1)
         End Select
         tvwModel.SelectedNode = GetSelectNode(tvwModel.Nodes, work) '---08.02.11
         tvwModel.Focus()                                            '---08.02.11

@@ -581,7 +581,7 @@ ErrorTrap:
         If Me.Visible Then
             '起動メニューを閉じる
             My.Forms.CalroLio_SCREWW_frmStart.Close()
-            frmRecipW.Close()
+            RecipW.frmRecipW.Close()
         End If
 
     End Sub
