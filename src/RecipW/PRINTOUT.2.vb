@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports CalroLio.Common
-
 Namespace RecipW
 Partial Module PRINTOUT
 
@@ -23,7 +21,6 @@ Partial Module PRINTOUT
         Dim i As Short
         Dim sngWidth() As Single                        '  項目,単位,データの最大幅
 
-        GetAppPath()
         intFile = FreeFile()
         FileOpen(intFile, conResultFile, OpenMode.Input)
         mstrEdition = LineInput(intFile)
