@@ -31,7 +31,7 @@ Partial Class frmGusCoolerhelp
         '
         Me.lblHelp.Location = New System.Drawing.Point(16, 16)
         Me.lblHelp.Name = "lblHelp"
-        Me.lblHelp.Size = New System.Drawing.Size(417, 145)
+        Me.lblHelp.Size = New System.Drawing.Size(417, 185)
         Me.lblHelp.TabIndex = 1
         Me.lblHelp.Text = "lblHelp"
         '
@@ -41,7 +41,7 @@ Partial Class frmGusCoolerhelp
         Me.cmdOK.Cursor = System.Windows.Forms.Cursors.Default
         Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdOK.Location = New System.Drawing.Point(176, 168)
+        Me.cmdOK.Location = New System.Drawing.Point(176, 208)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(97, 25)
         Me.cmdOK.TabIndex = 0
@@ -54,7 +54,7 @@ Partial Class frmGusCoolerhelp
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.CancelButton = Me.cmdOK
-        Me.ClientSize = New System.Drawing.Size(449, 209)
+        Me.ClientSize = New System.Drawing.Size(449, 249)
         Me.Controls.Add(Me.cmdOK)
         Me.Controls.Add(Me.lblHelp)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
