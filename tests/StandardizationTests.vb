@@ -22,7 +22,7 @@ Public Class StandardizationTests
         ' 動力 kW を 3000 rpm の軸トルクで表示
         S.basGlobal.gintCycle = 3 : S.basGlobal.gdblRpm = 3000
         Assert.Equal(318.31, S.basUnit.IndiUnitCh_Power("Nm", 100), 2)
-        Assert.Equal(32.458, S.basUnit.IndiUnitCh_Power("kgfm", 100), 3)
+        Assert.Equal(32.4586, S.basUnit.IndiUnitCh_Power("kgfm", 100), 4)
         Assert.Equal(134.102, S.basUnit.IndiUnitCh_Power("HP", 100), 3)
         Assert.Equal(7.23301, S.basUnit.IndiUnitCh_Torque("lbft", 1), 5)
     End Sub
@@ -38,20 +38,18 @@ Public Class StandardizationTests
     ' 圧力から飽和温度 (CalcTcTe): 公表値に合い、Zpres の逆になり、圧力が高いほど温度が高い
     <Fact>
     Public Sub TypedPressuresGiveMatchingSaturationTemperatures()
-        With S.basGlobal
-            .gstrRef = "AMMONIA" : .gdblDrPd = 0 : .gdblDrPs = 0
-            .gdblPd = 15.856 : .gdblPs = 2.965   ' NH3: 40 °C 1.5549 MPa, -10 °C 0.2908 MPa
-            S.basScreww.CalcTcTe()
-            Assert.InRange(.gdblTc, 39.5, 40.5)
-            Assert.InRange(.gdblTe, -10.5, -9.5)
+        S.basGlobal.gstrRef = "AMMONIA" : S.basGlobal.gdblDrPd = 0 : S.basGlobal.gdblDrPs = 0
+        S.basGlobal.gdblPd = 15.856 : S.basGlobal.gdblPs = 2.965   ' NH3: 40 °C 1.5549 MPa, -10 °C 0.2908 MPa
+        S.basScreww.CalcTcTe()
+        Assert.InRange(S.basGlobal.gdblTc, 39.5, 40.5)
+        Assert.InRange(S.basGlobal.gdblTe, -10.5, -9.5)
 
-            .gstrRef = "R404A" : .gdblDrPd = 0.3 : .gdblDrPs = 0.2
-            .gdblPd = .gobjRefrigerant.Zpres("R404A", 35) + .gdblDrPd
-            .gdblPs = .gobjRefrigerant.Zpres("R404A", -30) - .gdblDrPs
-            S.basScreww.CalcTcTe()
-            Assert.Equal(35.0, .gdblTc, 6)
-            Assert.Equal(-30.0, .gdblTe, 6)
-        End With
+        S.basGlobal.gstrRef = "R404A" : S.basGlobal.gdblDrPd = 0.3 : S.basGlobal.gdblDrPs = 0.2
+        S.basGlobal.gdblPd = S.basGlobal.gobjRefrigerant.Zpres("R404A", 35) + 0.3
+        S.basGlobal.gdblPs = S.basGlobal.gobjRefrigerant.Zpres("R404A", -30) - 0.2
+        S.basScreww.CalcTcTe()
+        Assert.Equal(35.0, S.basGlobal.gdblTc, 6)
+        Assert.Equal(-30.0, S.basGlobal.gdblTe, 6)
     End Sub
 
     ' Refprop の版の確認 (RefpropInfo): 版が見つかり、冷媒オブジェクトの設定は元に戻る
