@@ -187,7 +187,7 @@ Namespace ATLRar1071
         Public Sub SepaNidan(ByRef Inouts() As Object)
             Dim v() As Object = Inouts
             Dim spH As SeriesSpec = FindSeries(v(3)), spL As SeriesSpec = FindSeries(v(4))
-            v(11) = ModelName(v(5), v(3), v(51)) : v(12) = ModelName(v(6), v(4), v(51))
+            v(11) = ModelName(v(5), v(3), 0) : v(12) = ModelName(v(6), v(4), v(51))
             If spH Is Nothing Then spL = Nothing
             If Fail(v, Check(v(1), spL, Math.Min(CDbl(v(5)), CDbl(v(6))), Math.Min(CDbl(v(9)), CDbl(v(10))), v(26) - v(27), v(25) + v(28))) Then Exit Sub
             Dim dblW As Double = TwoStage(v, Displacement(spH, v(5), v(9), v(7)), Displacement(spL, v(6), v(10), v(8)), 2)
