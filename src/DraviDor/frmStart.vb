@@ -86,6 +86,7 @@ Err_Renamed:
         Else
             My.Forms.frmOpening.Show()
             My.Forms.frmOpening.Refresh()
+            Application.DoEvents()  ' Mono maps and paints the window only when its events run
             ' Nothing repaints while the thread sleeps, so Refresh has drawn the splash before
             ' these 1.5 seconds start.
             System.Threading.Thread.Sleep(1500)
