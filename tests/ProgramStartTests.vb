@@ -19,7 +19,9 @@ Public Class ProgramStartTests
 
         SCREWW.basDelegation.GaugePercent(0)
         Assert.False(Global.CalroLio.My.MyProject.Forms.frmIndicator.cmdStop.Visible)
-        SCREWW.basDelegation.GaugePercent(2)
+        For Each intState As Short In {1S, 1S, 1S, 2S}   ' the rest of SCREWW.frmStart's steps
+            SCREWW.basDelegation.GaugePercent(intState)
+        Next
     End Sub
 
     ''' <summary>A fresh ALLFILE.DAT with a two-machine screw project and a recip one, then the list.</summary>
