@@ -88,6 +88,7 @@ Public Class ScrewEngineTests
     <Fact>
     Public Sub ModelListsMatchModelPropertiesAndDisplayNames()
         Dim strSeri As String = "", strName As String = "", strDiam As String = "", strLeng As String = "", strPort As String = "", strSpeed As String = "", strIndi As String
+        Dim strEdition As String = CalroLio.Common.basGlobal.gstrEdition
         CalroLio.Common.basGlobal.gstrEdition = "Ejpn_Wjpn_Plab_Upcg_Lfac"
         For Each strCase As String In {"3 Seris", "3 Seris JK", "2 Seris", "2 Seris B", "2 Seris JK", "1 Seric"}
             G.gintCycle = CShort(Left(strCase, 1))
@@ -107,7 +108,7 @@ Public Class ScrewEngineTests
                 Next
             Next
         Next
-        G.gblnFlgBooster = False : G.gblnFlgJKport = False
+        G.gblnFlgBooster = False : G.gblnFlgJKport = False : CalroLio.Common.basGlobal.gstrEdition = strEdition
     End Sub
 
     Private Function Lines(ByVal strFile As String) As String()
