@@ -6,22 +6,22 @@ Imports CalroLio
 
 ''' <summary>
 ''' RecipW word files (src/data/MaiWord*.txt, SubWord*.txt) read the way the program reads them:
-''' from the exe folder, modFileNameSetting from the edition, then modWordReading by number.
+''' the file names modFileNameSetting chooses from the edition, read by number with modWordReading.
 ''' </summary>
 Public Class RecipWordFilesTests
 
-    ' GetAppPath would take the test runner's shadow copy, so go to the build folder (CodeBase),
-    ' where the build puts the data files.
-    Private Sub GoToDataFolder()
-        ChDir(IO.Path.GetDirectoryName(New Uri(GetType(RecipW.basRECIPW).Assembly.CodeBase).LocalPath))
-    End Sub
+    ' The build folder (CodeBase), where the build puts the data files. GetAppPath would take the
+    ' runner's shadow copy, and the current folder is shared with tests running in parallel.
+    Private Function InDataFolder(ByVal FileName As String) As String
+        Return IO.Path.Combine(IO.Path.GetDirectoryName(
+            New Uri(GetType(RecipW.basRECIPW).Assembly.CodeBase).LocalPath), FileName)
+    End Function
 
     Private Function ReadWords(ByVal Edition As String, ByVal Menu As ToolStripMenuItem) As String
         Common.basGlobal.gstrEdition = Edition
-        GoToDataFolder()
         RecipW.basRECIPW.modFileNameSetting(Menu)
-        Return RecipW.basRECIPW.modWordReading(RecipW.basGlobal.gstrMainWordFile, 302) & "|" &
-            RecipW.basRECIPW.modWordReading(RecipW.basGlobal.gstrSubWordFile, 10)
+        Return RecipW.basRECIPW.modWordReading(InDataFolder(RecipW.basGlobal.gstrMainWordFile), 302) & "|" &
+            RecipW.basRECIPW.modWordReading(InDataFolder(RecipW.basGlobal.gstrSubWordFile), 10)
     End Function
 
     ' Each word code of the edition (characters 6-9) chooses its own pair of files.
@@ -51,9 +51,8 @@ Public Class RecipWordFilesTests
     <InlineData("MaiWord")>
     <InlineData("SubWord")>
     Public Sub LanguagesHoldTheSameKeys(ByVal Name As String)
-        GoToDataFolder()
         Dim keys = Function(Suffix As String) String.Join(",",
-            IO.File.ReadAllLines(Name & Suffix & ".txt").Select(Function(L) L.Substring(0, 5)))
+            IO.File.ReadAllLines(InDataFolder(Name & Suffix & ".txt")).Select(Function(L) L.Substring(0, 5)))
         Assert.Matches("^(\d{3}: ,)*\d{3}: $", keys("J"))
         Assert.Equal(keys("J"), keys("E"))
         Assert.Equal(keys("J"), keys("Rus"))
