@@ -53,9 +53,8 @@ Public Class ControlsTests
             strLines.Add("項目" & i & vbTab & "kW" & vbTab & (i * 1.5).ToString())
         Next
         IO.File.WriteAllLines("datasres.tmp", strLines)
-        Dim frm As New SCREWW.frmDResult
-        frm.Show()
-        Return frm
+        SCREWW.basDelegation.LoadDetailResult()
+        Return SCREWW.frmDResultInstance(SCREWW.MFrmDResultCount - 1)
     End Function
 
     <Fact>
