@@ -43,8 +43,8 @@ Public Class ControlsTests
         SCREWW.basStart.Main()
     End Sub
 
-    ''' <summary>A SCREWW single-stage result file as WriteFileResult leaves it, and its detailed-result window.</summary>
-    Private Function ShowDetail(intRows As Integer) As SCREWW.frmDResult
+    ''' <summary>A SCREWW single-stage result as WriteFileResult leaves it in datasres.tmp.</summary>
+    Private Sub WriteScrewResult(intRows As Integer)
         StartProgram()
         SCREWW.gintCycle = 3
         SCREWW.frmSing_1 = New SCREWW.frmSing
@@ -53,18 +53,18 @@ Public Class ControlsTests
             strLines.Add("項目" & i & vbTab & "kW" & vbTab & (i * 1.5).ToString())
         Next
         IO.File.WriteAllLines("datasres.tmp", strLines)
-        SCREWW.basDelegation.LoadDetailResult()
-        Return SCREWW.frmDResultInstance(SCREWW.MFrmDResultCount - 1)
-    End Function
+    End Sub
 
     <Fact>
     Public Sub DetailResultShowsTheResultFileAndCopiesTheSelection()
-        Dim frm As SCREWW.frmDResult = ShowDetail(3)
+        WriteScrewResult(3)
+        SCREWW.basDelegation.LoadDetailResult()
+        Dim frm As SCREWW.frmDResult = SCREWW.frmDResultInstance(SCREWW.MFrmDResultCount - 1)
         With frm.grdDResult
             Assert.Equal({4, 4}, {.Rows, .Cols})
             .Row = 2 : .Col = 3
             Assert.Equal("3", .Text)
-            ' 左上の固定セル (全選択) をクリックしてからコピー
+            ' 全データを選んでからコピー
             .Row = 1 : .Col = 1 : .RowSel = 3 : .ColSel = 3
         End With
         frm.mnuCopyItem_Click(Nothing, Nothing)
@@ -99,7 +99,7 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub ScrewPrintLeavesPngPagesOfTheResult()
-        ShowDetail(100).Close()
+        WriteScrewResult(100)
         Dim strPages() As String = Pages("SCREWW", Sub() SCREWW.frmSing_1.mnuPrint_Click(Nothing, Nothing))
         Assert.Equal(2, strPages.Length)
         Assert.True(Inked("print_SCREWW_2.png", 0.05, 0.2))
