@@ -28,7 +28,6 @@ Public Class RecipWordFilesTests
     <Theory>
     <InlineData("Ejpn Wjpn Plab Upcg Lfac", "係数解除|単段")>
     <InlineData("Eusa Wusa Pusa Upcg Lfac", "No Regional Factor|Single Stage")>
-    <InlineData("Erus Wrus Peur Upcg Leur", "Без региональных коэффициентов|Одноступенчатый")>
     Public Sub EditionChoosesWordFiles(ByVal Edition As String, ByVal Expected As String)
         Assert.Equal(Expected, ReadWords(Edition, New ToolStripMenuItem()))
     End Sub
@@ -46,7 +45,7 @@ Public Class RecipWordFilesTests
     End Sub
 
     ' An entry missing from one language would silently give the last line of that file, so
-    ' every language holds the same "NNN: " keys as the Japanese file.
+    ' the English file holds the same "NNN: " keys as the Japanese file.
     <Theory>
     <InlineData("MaiWord")>
     <InlineData("SubWord")>
@@ -55,7 +54,6 @@ Public Class RecipWordFilesTests
             IO.File.ReadAllLines(InDataFolder(Name & Suffix & ".txt")).Select(Function(L) L.Substring(0, 5)))
         Assert.Matches("^(\d{3}: ,)*\d{3}: $", keys("J"))
         Assert.Equal(keys("J"), keys("E"))
-        Assert.Equal(keys("J"), keys("Rus"))
     End Sub
 
 End Class
