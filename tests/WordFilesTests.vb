@@ -14,16 +14,6 @@ Public Class WordFilesTests
     Private Const JPN As String = "Ejpn_Wjpn_Pjpn_Upcg_Lfac"
     Private Const ENG As String = "Ejpn_Wusa_Pjpn_Upcg_Lfac"
 
-    ' The runner loads a shadow copy of the program, whose folder (GetAppPath) lacks the data files
-    ' the build puts beside the exe: bring them there.
-    Public Sub New()
-        Common.basCommon.GetAppPath()
-        For Each Source As String In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
-            Dim Name As String = IO.Path.GetFileName(Source)
-            If (Name.EndsWith(".dat") Or Name.EndsWith(".txt")) AndAlso Not IO.File.Exists(Name) Then IO.File.Copy(Source, Name)
-        Next
-    End Sub
-
     ' Runs a reader that shows a message box, closes the box and returns "title|text"
     ' (Mono's message box keeps its text in the field msgbox_text).
     Private Function Box(ByVal Show As Action) As String
