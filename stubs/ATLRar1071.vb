@@ -92,7 +92,8 @@ Namespace ATLRar1071
         Private Sub Stage(ByVal strRef As String, ByVal dblVth As Double, ByVal dblT1 As Double, ByVal dblP1 As Double, ByVal dblP2 As Double,
                           ByVal dblEvCoeff As Double, ByRef dblEv As Double, ByRef dblG As Double, ByRef dblKw As Double, ByRef dblT2 As Double)
             Dim r As Double = dblP2 / dblP1
-            dblEv = (1 - 0.05 * (r ^ (1 / Kappa(strRef, dblT1)) - 1)) * (1 - 0.03 * (r - 1)) * dblEvCoeff
+            ' 隙間容積の再膨張と漏れ・加熱の損失 (圧力比 20 ほどで 0)
+            dblEv = (1 - 0.05 * (r ^ (1 / Kappa(strRef, dblT1)) - 1) - 0.03 * (r - 1)) * dblEvCoeff
             dblG = dblVth * dblEv / SpecificVolume(strRef, dblT1, dblP1)
             ' 断熱効率 × 機械効率
             dblKw = dblG * IsentropicWork(strRef, dblT1, dblP1, dblP2) / (Math.Max(0.5, 0.85 - 0.02 * (r - 2)) * 0.9) / 860
