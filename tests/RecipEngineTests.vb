@@ -6,24 +6,6 @@ Imports C = CalroLio.Common.basGlobal
 ' レシプロ計算の代替 (ATLRar1071) を三つの画面の経路で確かめる: 入力欄 → Inouts → 計算 → 結果表示と datarres.tmp
 Public Class RecipEngineTests
 
-    ' 実行器は dll の影の複製を動かすので、プログラムが GetAppPath で移るその場所にビルドのデータファイルを置く
-    ' (並行して動く他のテストがファイルを開いている間は待つ)
-    Private Shared ReadOnly mstrAppPath As String = IO.Path.GetDirectoryName(GetType(R.basRECIPW).Assembly.Location)
-
-    Shared Sub New()
-        For Each strFile As String In IO.Directory.GetFiles(IO.Path.GetDirectoryName(New Uri(GetType(R.basRECIPW).Assembly.CodeBase).LocalPath))
-            Dim strTo As String = IO.Path.Combine(mstrAppPath, IO.Path.GetFileName(strFile))
-            For i As Integer = 1 To 50
-                Try
-                    If Not IO.File.Exists(strTo) Then IO.File.Copy(strFile, strTo)
-                    Exit For
-                Catch e As IO.IOException
-                    Threading.Thread.Sleep(100)
-                End Try
-            Next
-        Next
-    End Sub
-
     ' 起動 (DraviDor) と開始画面 (frmRecipW) の Init と同じく字体と言葉ファイル (日本語版) を読み、ボタンと同じく
     ' 画面を置いて開く (画面の Init が一覧を埋める)。メッセージは出さない
     Private Function Open(Of T As Form)(ByVal f As T) As T
@@ -43,7 +25,7 @@ Public Class RecipEngineTests
     End Sub
 
     Private Function Result() As String
-        Return IO.File.ReadAllText(IO.Path.Combine(mstrAppPath, "datarres.tmp"), Text.Encoding.Default)
+        Return IO.File.ReadAllText("datarres.tmp", Text.Encoding.Default)
     End Function
 
     ' 単段: 機種・能力・動力が出て、能力も動力も回転数に比例し、詳細の datarres.tmp が書かれる
