@@ -268,6 +268,7 @@ Exit_ReadFileFont:
         Exit Sub
 Err_Renamed:
         ' If loading fails, the user is asked to choose a font, and that choice is saved.
+        FileClose() 'LoadFileFont が開いたままのファイルを閉じる(閉じないと保存できない)
         Call MsgDRAVIDOR(2) '初期設定を行います
         Call CommonDialogFont(frmCMDIALOG) 'V5.0 7/14バグ取り
         Resume Exit_ReadFileFont
