@@ -1,0 +1,154 @@
+Imports System.Linq
+Imports System.Runtime.InteropServices
+Imports CalroLio.Project
+
+''' <summary>
+''' Jobs of the launcher, Common and Project (issue 9) run through the program's own handlers: start,
+''' launcher buttons, project toolbar, Common dialogs and the progress window. Dialogs are answered
+''' from a queued call, as a user would; the program's message flag keeps boxes from waiting.
+''' </summary>
+Public Class LauncherJobsTests
+
+    Private Shared ReadOnly Host As New Form
+
+    Private Shared ReadOnly Property MyForms As Global.CalroLio.My.MyProject.MyForms
+        Get
+            Return Global.CalroLio.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Runs click, which opens a modal dialog, and answers the dialog with answer.</summary>
+    Private Shared Sub Answer(ByVal answer As Action(Of Form), ByVal click As Action)
+        If Not Host.IsHandleCreated Then Host.Handle.ToString()
+        Host.BeginInvoke(Sub() answer(Application.OpenForms(Application.OpenForms.Count - 1)))
+        click()
+    End Sub
+
+    ' The X display of the tests: other programs' windows (the Notepad stand-in, a second CalroLio)
+    ' are found by title and answered with a key, as a user would.
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11.so.6" (ByVal d As IntPtr) As IntPtr
+    Private Declare Function XQueryTree Lib "libX11.so.6" (ByVal d As IntPtr, ByVal w As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef n As Integer) As Integer
+    Private Declare Function XFetchName Lib "libX11.so.6" (ByVal d As IntPtr, ByVal w As IntPtr, ByRef name As IntPtr) As Integer
+    Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (ByVal d As IntPtr, ByVal keysym As IntPtr) As Byte
+    Private Declare Function XSendEvent Lib "libX11.so.6" (ByVal d As IntPtr, ByVal w As IntPtr, ByVal propagate As Boolean, ByVal mask As IntPtr, ByVal ev() As Long) As Integer
+    Private Declare Function XFlush Lib "libX11.so.6" (ByVal d As IntPtr) As Integer
+    Private Shared ReadOnly Display As IntPtr = XOpenDisplay(IntPtr.Zero)
+
+    ''' <summary>The top windows of the display titled strTitle.</summary>
+    Private Shared Function TopWindows(ByVal strTitle As String) As List(Of IntPtr)
+        Dim root, parent, children, name As IntPtr, n As Integer
+        TopWindows = New List(Of IntPtr)
+        XQueryTree(Display, XDefaultRootWindow(Display), root, parent, children, n)
+        For i As Integer = 0 To n - 1
+            Dim w As IntPtr = Marshal.ReadIntPtr(children, i * IntPtr.Size)
+            If XFetchName(Display, w, name) <> 0 AndAlso Marshal.PtrToStringAnsi(name) = strTitle Then TopWindows.Add(w)
+        Next
+    End Function
+
+    ''' <summary>Presses Return in window w (an XKeyEvent in the 24 longs of an XEvent).</summary>
+    Private Shared Sub PressReturn(ByVal w As IntPtr)
+        Dim ev(23) As Long
+        ev(2) = 1 : ev(3) = Display.ToInt64() : ev(4) = w.ToInt64() : ev(11) = 1
+        ev(10) = CLng(XKeysymToKeycode(Display, New IntPtr(&HFF0D))) << 32
+        ev(0) = 2 : XSendEvent(Display, w, True, New IntPtr(1), ev)
+        ev(0) = 3 : XSendEvent(Display, w, True, New IntPtr(2), ev)
+        XFlush(Display)
+    End Sub
+
+    ''' <summary>Job 1: splash, captions and the font of datafont.dat; the marker files decide the buttons.</summary>
+    <Fact>
+    Public Sub StartShowsSplashCaptionsFontAndTheEditionsButtons()
+        Common.basCommon.GetAppPath()
+        IO.File.WriteAllLines("datafont.dat", {"IPAGothic", "11", "False", "False", "False", "False", "0"})
+        Dim blnSplash As Boolean
+        AddHandler MyForms.frmOpening.VisibleChanged, Sub(s, e) blnSplash = blnSplash Or CType(s, Form).Visible
+        Dim f As New DraviDor.frmStart
+        f.Show()
+        Assert.True(blnSplash)
+        Assert.Equal({"終了", "バージョン情報", "フォント", "スクリュー", "レシプロ", "取扱説明"},
+                     {f._cmdAction_0.Text, f._cmdAction_1.Text, f._cmdAction_2.Text, f._lblTitle_0.Text, f._lblTitle_1.Text, f._lblTitle_3.Text})
+        Assert.Equal("IPAGothic 11", f._cmdAction_0.Font.Name & " " & f._cmdAction_0.Font.SizeInPoints)
+        Assert.True(f._cmd3DAction_0.Visible And f._cmd3DAction_3.Visible)
+        f.Dispose()
+        ' Without the Japanese and the not-Thai markers: English, no Instructions, no Screw
+        IO.File.Move("kagienvjp.dat", "kagienvjp.off") : IO.File.Move("kagivernothai.dat", "kagivernothai.off")
+        Try
+            f = New DraviDor.frmStart
+            f.Show()
+            Assert.Equal("Eusa_Wusa_Pjpn_Upcg_Ltai", Common.gstrEdition)
+            Assert.Equal("Exit", f._cmdAction_0.Text)
+            Assert.False(f._cmd3DAction_3.Visible Or f._cmd3DAction_0.Visible)
+            Assert.True(f._cmd3DAction_1.Visible)
+        Finally
+            f.Dispose()
+            IO.File.Move("kagienvjp.off", "kagienvjp.dat") : IO.File.Move("kagivernothai.off", "kagivernothai.dat")
+            DraviDor.basDravidor.Main()
+        End Try
+    End Sub
+
+    ''' <summary>Job 1: with no performance marker the program shows message 1 and ends, writing nothing.</summary>
+    <Fact>
+    Public Sub StartWithoutMarkerFilesShowsMessage1AndEnds()
+        Common.basCommon.GetAppPath()
+        Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "calrolio-nomarker")
+        IO.Directory.CreateDirectory(strDir)
+        IO.File.Delete(IO.Path.Combine(strDir, "dataenv.dat"))
+        For Each strFile As String In {"CalroLio.exe", "Stubs.dll", "mmsgus.dat"}
+            IO.File.Copy(strFile, IO.Path.Combine(strDir, strFile), True)
+        Next
+        Dim lstBefore As List(Of IntPtr) = TopWindows("DRAVIDOR"), lstNew As New List(Of IntPtr)
+        Using p As Process = Process.Start(New ProcessStartInfo("mono", "CalroLio.exe") With {.WorkingDirectory = strDir, .UseShellExecute = False})
+            ' the launcher's window and, over it, the message box
+            For i As Integer = 1 To 600
+                If lstNew.Count >= 2 Or p.HasExited Then Exit For
+                Threading.Thread.Sleep(100)
+                lstNew = TopWindows("DRAVIDOR").Except(lstBefore).ToList()
+            Next
+            Assert.Equal(2, lstNew.Count)
+            lstNew.ForEach(AddressOf PressReturn)
+            Assert.True(p.WaitForExit(30000))
+        End Using
+        Assert.False(IO.File.Exists(IO.Path.Combine(strDir, "dataenv.dat")))
+    End Sub
+
+    ''' <summary>Job 2: Version, Font, Instructions (Notepad), Screw and Reciprocating from the launcher.</summary>
+    <Fact>
+    Public Sub LauncherButtonsOpenTheirScreensAndFiles()
+        Common.basCommon.GetAppPath()
+        Common.gblnFlgRetrieve = False
+        Common.glngMyAppID = 0
+        Dim f As New DraviDor.frmStart
+        f.Show()
+        Dim strNotes As String = Nothing
+        Answer(Sub(v)
+                   strNotes = CType(v, DraviDor.frmVersion).txtVer.Text
+                   v.Close()
+               End Sub, AddressOf f._cmdAction_1.PerformClick)
+        Assert.StartsWith(IO.File.ReadAllLines("mverjp.dat")(0), strNotes)
+        ' the font dialog opens on the launcher's font; OK saves it and puts it on the buttons
+        f.Font = New Drawing.Font("IPAGothic", 12)
+        Answer(Sub(d) CType(d.AcceptButton, Button).PerformClick(), AddressOf f._cmdAction_2.PerformClick)
+        Assert.Equal({"IPAGothic", "12"}, IO.File.ReadAllLines("datafont.dat").Take(2))
+        Assert.Equal(12.0F, f._cmdAction_0.Font.SizeInPoints)
+        f._cmd3DAction_3.PerformClick()
+        Using p As Process = Process.GetProcessById(Common.glngMyAppID)
+            For i As Integer = 1 To 300
+                If TopWindows("mycomwjp.txt - Notepad").Count > 0 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Single(TopWindows("mycomwjp.txt - Notepad"))
+            p.Kill()
+        End Using
+        f._cmd3DAction_0.PerformClick()
+        Assert.False(f.Visible)
+        Assert.True(MyForms.CalroLio_SCREWW_frmStart.Visible)
+        MyForms.CalroLio_SCREWW_frmStart.Close()
+        f.Show()
+        f._cmd3DAction_1.PerformClick()
+        Assert.True(MyForms.frmRecipW.Visible)
+        MyForms.frmRecipW.Close()
+        f.Dispose()
+        Common.gblnFlgRetrieve = True
+    End Sub
+End Class
