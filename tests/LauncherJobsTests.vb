@@ -112,6 +112,18 @@ Public Class LauncherJobsTests
         Assert.False(IO.File.Exists(IO.Path.Combine(strDir, "dataenv.dat")))
     End Sub
 
+    ''' <summary>Job 1: a datafont.dat that does not read brings the font dialog, and its choice is saved.</summary>
+    <Fact>
+    Public Sub UnreadableFontFileIsRewrittenFromTheFontDialog()
+        Common.basCommon.GetAppPath()
+        Common.gblnFlgRetrieve = False
+        IO.File.WriteAllLines("datafont.dat", {"IPAGothic", "abc"})
+        Answer(Sub(d) CType(d.AcceptButton, Button).PerformClick(), AddressOf DraviDor.basDravidor.Main)
+        Common.basCommon.LoadFileFont()
+        Assert.Equal(7, IO.File.ReadAllLines("datafont.dat").Length)
+        Common.gblnFlgRetrieve = True
+    End Sub
+
     ''' <summary>Job 2: Version, Font, Instructions (Notepad), Screw and Reciprocating from the launcher.</summary>
     <Fact>
     Public Sub LauncherButtonsOpenTheirScreensAndFiles()
@@ -149,6 +161,129 @@ Public Class LauncherJobsTests
         Assert.True(MyForms.frmRecipW.Visible)
         MyForms.frmRecipW.Close()
         f.Dispose()
+        Common.gblnFlgRetrieve = True
+    End Sub
+
+    ''' <summary>A SCREWW single-stage screen opened the way its start menu opens it.</summary>
+    Private Shared Function OpenSing() As SCREWW.frmSing
+        DraviDor.basDravidor.Main()
+        SCREWW.basStart.Main()
+        SCREWW.gintCycle = 3
+        SCREWW.frmSing_1 = New SCREWW.frmSing
+        SCREWW.frmSing_1.Show()
+        Return SCREWW.frmSing_1
+    End Function
+
+    Private Shared Function Projects() As String()()
+        Return IO.File.ReadAllLines(basProjectFile.mcstrFileName).Select(Function(l) l.Split(" "c)).ToArray()
+    End Function
+
+    Private Shared Sub ChooseFirst(ByVal d As Form)
+        CType(d, frmProjectList).lvwProject.Items(0).Selected = True
+        CType(d, frmProjectList).btnOK.PerformClick()
+    End Sub
+
+    ''' <summary>Job 3: the project toolbar of a screen: New (empty name refused), Update, Retrieve, Delete.</summary>
+    <Fact>
+    Public Sub ProjectToolbarSavesUpdatesReopensAndDeletes()
+        Common.basCommon.GetAppPath()
+        IO.File.Delete(basProjectFile.mcstrFileName)
+        Common.gstrProjectId = Nothing : Common.gstrArea = Nothing : Common.gblnFlgRetrieve = False
+        Dim bar As ctlProject = OpenSing().ctlProject1
+        Dim blnRefused As Boolean
+        Answer(Sub(d)
+                   Dim i As frmProjectInfo = CType(d, frmProjectInfo)
+                   i.txtProjectName.Text = ""
+                   blnRefused = Not i.btnOK.Enabled
+                   i.txtProjectName.Text = "Plant A"
+                   i.btnOK.PerformClick()
+               End Sub, AddressOf bar.tsbNewProject.PerformClick)
+        Assert.True(blnRefused)
+        Dim strId As String = Common.gstrProjectId
+        Assert.Equal({strId, "Plant%20A", "スクリュー単段"}, Projects().Select(Function(r) {r(0), r(3), r(4)}).Single())
+        ' Update rewrites the open project with the screen's values
+        SCREWW.gdblTc = 38
+        Answer(Sub(d) CType(d, frmProjectInfo).btnOK.PerformClick(), AddressOf bar.tsbUpdate.PerformClick)
+        Assert.Equal({strId, "38"}, Projects().Select(Function(r) {r(0), r(6)}).Single())
+        ' Retrieve reopens the screen with the chosen project's values
+        SCREWW.gdblTc = 20
+        Answer(AddressOf ChooseFirst, AddressOf bar.tsbRetrieve.PerformClick)
+        Assert.Equal(38.0, SCREWW.gdblTc)
+        Assert.EndsWith("Project:Plant A", SCREWW.frmSing_1.Text)
+        ' Delete removes it after Yes in the confirmation
+        bar = SCREWW.frmSing_1.ctlProject1
+        Answer(Sub(d) Answer(Sub(c) CType(c, frmProjectDeleteConfirm).btnYes.PerformClick(), Sub() ChooseFirst(d)), AddressOf bar.tsbDelete.PerformClick)
+        Assert.Empty(Projects())
+        Assert.Null(Common.gstrProjectId)
+        SCREWW.frmSing_1.Close()
+        Common.gblnFlgRetrieve = True
+    End Sub
+
+    ''' <summary>Job 4: SideLoad (negative refused), About and Customize (used by the next screen start) from a screen's menus.</summary>
+    <Fact>
+    Public Sub CommonDialogsFromTheScreensMenus()
+        Common.basCommon.GetAppPath()
+        Common.gstrProjectId = Nothing : Common.gstrArea = Nothing : Common.gblnFlgRetrieve = False
+        Dim strFiles() As String = {"datascus.dat", "datascuss1.dat"}
+        Dim strOld() As String = strFiles.Select(AddressOf IO.File.ReadAllText).ToArray()
+        Dim s As SCREWW.frmSing = OpenSing()
+        Dim blnStayed As Boolean
+        Answer(Sub(d)
+                   Dim l As Common.frmSideLoad = CType(d, Common.frmSideLoad)
+                   l.txtSL.Text = "-5"
+                   l._cmdSL_0.PerformClick()
+                   blnStayed = l.Visible
+                   l.txtSL.Text = "20"
+                   l._cmdSL_0.PerformClick()
+               End Sub, Sub() s.mnuSL_Click(Nothing, Nothing))
+        Assert.True(blnStayed)
+        Assert.Equal(Common.CalcUnitCh_Heat("kW", 20), SCREWW.gdblSL)
+        Dim strAbout As String = Nothing
+        Answer(Sub(d)
+                   Dim v As Common.frmVersion = CType(d, Common.frmVersion)
+                   strAbout = v._lblVer_0.Text & " " & v._lblVer_1.Text
+                   v._cmdVer_0.PerformClick()
+               End Sub, Sub() s.mnuVersion_Click(Nothing, Nothing))
+        Assert.Equal("スクリュー圧縮機 性能計算 2015.ver1", strAbout)
+        Try
+            Answer(Sub(d)
+                       Dim c As Common.frmCustomize = CType(d, Common.frmCustomize)
+                       c.txtTc.Text = "30"
+                       c._optFrequency_1.Checked = True
+                       c._cmdCustomize_0.PerformClick()
+                   End Sub, Sub() s.mnuCustomize_Click(Nothing, Nothing))
+            Assert.Equal("3550", IO.File.ReadAllLines("datascus.dat")(1))
+            s.Close()
+            OpenSing().Close()
+            Assert.Equal(30.0, SCREWW.gdblTc)
+        Finally
+            For i As Integer = 0 To 1
+                IO.File.WriteAllText(strFiles(i), strOld(i))
+            Next
+            Common.gblnFlgRetrieve = True
+        End Try
+    End Sub
+
+    ''' <summary>Job 5: the progress window shows while SCREWW starts; its Cancel stops RecipW's CO2 search.</summary>
+    <Fact>
+    Public Sub ProgressWindowShowsAndItsStopIsHonoured()
+        Common.basCommon.GetAppPath()
+        DraviDor.basDravidor.Main()
+        Common.gblnFlgRetrieve = False
+        Dim blnShown As Boolean, ind As Form = MyForms.frmIndicator
+        AddHandler ind.VisibleChanged, Sub(s, e) blnShown = blnShown Or ind.Visible
+        MyForms.CalroLio_SCREWW_frmStart.Show()
+        Assert.True(blnShown And ind.IsDisposed)
+        MyForms.CalroLio_SCREWW_frmStart.Close()
+        ' Cancel at the first step: the search ends, keeps the entry pressure and reports failure
+        Dim sngPc As Single = 100
+        Host.BeginInvoke(Sub()
+                             ind = MyForms.frmIndicator
+                             CType(ind, Common.frmIndicator).cmdStop.PerformClick()
+                         End Sub)
+        RecipW.basRECIPW.modCo2GusCoolerPdcla("R744", 0, 0, 5, -5, 30, sngPc)
+        Assert.Equal(100.0F, sngPc)
+        Assert.True(RecipW.gblnFlgFatalErr And ind.IsDisposed)
         Common.gblnFlgRetrieve = True
     End Sub
 End Class
