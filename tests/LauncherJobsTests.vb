@@ -20,7 +20,7 @@ Public Class LauncherJobsTests
     ''' <summary>Runs click, which opens a modal dialog, and answers the dialog with answer.</summary>
     Private Shared Sub Answer(ByVal answer As Action(Of Form), ByVal click As Action)
         If Not Host.IsHandleCreated Then Host.Handle.ToString()
-        Host.BeginInvoke(Sub() answer(Application.OpenForms(Application.OpenForms.Count - 1)))
+        Host.BeginInvoke(Sub() answer(Application.OpenForms.Cast(Of Form)().Last(Function(d) d.Modal)))
         click()
     End Sub
 
@@ -105,9 +105,11 @@ Public Class LauncherJobsTests
                 Threading.Thread.Sleep(100)
                 lstNew = TopWindows("DRAVIDOR").Except(lstBefore).ToList()
             Next
-            Assert.Equal(2, lstNew.Count)
             lstNew.ForEach(AddressOf PressReturn)
-            Assert.True(p.WaitForExit(30000))
+            Dim blnEnded As Boolean = lstNew.Count = 2 AndAlso p.WaitForExit(30000)
+            If Not p.HasExited Then p.Kill()
+            Assert.Equal(2, lstNew.Count)
+            Assert.True(blnEnded)
         End Using
         Assert.False(IO.File.Exists(IO.Path.Combine(strDir, "dataenv.dat")))
     End Sub
@@ -118,10 +120,13 @@ Public Class LauncherJobsTests
         Common.basCommon.GetAppPath()
         Common.gblnFlgRetrieve = False
         IO.File.WriteAllLines("datafont.dat", {"IPAGothic", "abc"})
-        Answer(Sub(d) CType(d.AcceptButton, Button).PerformClick(), AddressOf DraviDor.basDravidor.Main)
-        Common.basCommon.LoadFileFont()
-        Assert.Equal(7, IO.File.ReadAllLines("datafont.dat").Length)
-        Common.gblnFlgRetrieve = True
+        Try
+            Answer(Sub(d) CType(d.AcceptButton, Button).PerformClick(), AddressOf DraviDor.basDravidor.Main)
+            Assert.Equal(7, IO.File.ReadAllLines("datafont.dat").Length)
+        Finally
+            Common.basCommon.SaveFileFont()
+            Common.gblnFlgRetrieve = True
+        End Try
     End Sub
 
     ''' <summary>Job 2: Version, Font, Instructions (Notepad), Screw and Reciprocating from the launcher.</summary>
