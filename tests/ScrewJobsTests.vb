@@ -59,15 +59,23 @@ Public Class ScrewJobsTests
         End Sub
     End Class
 
-    ' 1. 起動メニュー: 単段・単機２段・組合せ２段がそれぞれの画面とサイクルを開く
+    ' 1. 起動メニュー: 単段・単機２段・組合せ２段がそれぞれの画面とサイクルを開き、Esc (隠れた Cancel ボタン) で版情報
     <Fact>
-    Public Sub StartMenuOpensEachScreen()
+    Public Sub StartMenuOpensEachScreenAndVersion()
         For Each intButton As Integer In {0, 1, 2}
             Dim frm As Form = OpenScreen(intButton)
             Assert.True(frm.Visible)
             Assert.Equal({3S, 1S, 2S}(intButton), G.gintCycle)
             frm.Close()
         Next
+        Using d As New Dialogs
+            d.Answer("frmVersion", Sub(f) f.Close())
+            Dim frmMenu As S.frmStart = Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart
+            frmMenu.Show()
+            Run(frmMenu, "ProcessDialogKey", Keys.Escape)
+            Assert.Equal({"frmVersion"}, d.Shown)
+            frmMenu.Close()
+        End Using
     End Sub
 
     ' 2. 単段の計算: Tc/Te を入れて Enter で能力・動力が出る; 負荷を下げると能力が減る

@@ -77,6 +77,13 @@ Friend Class frmStart
         End Select
     End Sub
 
+    ' VB6 の Cancel ボタンは非表示でも Esc で押された (.NET の CancelButton は表示中だけ)
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If keyData <> Keys.Escape Then Return MyBase.ProcessDialogKey(keyData)
+        cmdAction_Click(_cmdAction_1, EventArgs.Empty)
+        Return True
+    End Function
+
     Private Sub frmStart_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
     End Sub
 
