@@ -6,9 +6,10 @@ Imports G = CalroLio.SCREWW.basGlobal
 Public Class ScrewJobsTests
 
     ' ランチャーと同じく起動し、SCREWW 起動メニューのボタン (0 単段, 1 単機２段, 2 組合せ２段) で画面を開く
+    ' (メッセージは画面と同じく出るので、Dialogs の中で使う)
     Friend Shared Function OpenScreen(ByVal intButton As Integer) As Form
         DraviDor.basDravidor.Main()
-        Common.gblnFlgRetrieve = False
+        Common.gblnFlgRetrieve = True
         Dim frmMenu As S.frmStart = Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart
         frmMenu.Show()
         CType(frmMenu.Controls("_cmd3DAction_" & intButton), Button).PerformClick()
@@ -18,6 +19,11 @@ Public Class ScrewJobsTests
     ' 画面の非公開の手続きをプログラムが呼ぶのと同じく呼ぶ (Enter キーの KeyPress など)
     Friend Shared Sub Run(ByVal frm As Form, ByVal strName As String, ParamArray args() As Object)
         frm.GetType().GetMethod(strName, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(frm, args)
+    End Sub
+
+    ' ダイアログのボタンを押す
+    Friend Shared Sub Press(ByVal frm As Form, ByVal strButton As String)
+        CType(frm.Controls.Find(strButton, True)(0), Button).PerformClick()
     End Sub
 
     ' 文字を入れて Enter を押す
@@ -49,7 +55,16 @@ Public Class ScrewJobsTests
                 ElseIf answers.ContainsKey(frm.Name) Then
                     done.Add(frm)
                     Shown.Add(frm.Name)
-                    answers(frm.Name)(frm)
+                    Dim act As Action(Of Form) = answers(frm.Name)
+                    ' タイマーの外 (画面のメッセージ) で答える: 答えが開く次のダイアログもタイマーが見る
+                    frm.BeginInvoke(Sub()
+                                        Try
+                                            act(frm)
+                                        Catch ex As Exception
+                                            Shown.Add(ex.Message)
+                                            frm.Close()
+                                        End Try
+                                    End Sub)
                 End If
             Next
         End Sub
@@ -78,16 +93,94 @@ Public Class ScrewJobsTests
         End Using
     End Sub
 
-    ' 2. 単段の計算: Tc/Te を入れて Enter で能力・動力が出る; 負荷を下げると能力が減る
+    ' ツリーの機種 (葉) をクリックする
+    Friend Shared Sub ClickModel(ByVal frm As Form, ByVal tvw As TreeView, ByVal strModel As String)
+        Dim nod As TreeNode = tvw.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).First(Function(n) n.Text = strModel)
+        Run(frm, "tvwModel_NodeMouseClick", tvw, New TreeNodeMouseClickEventArgs(nod, MouseButtons.Left, 1, 0, 0))
+    End Sub
+
+    ' 2. 単段の計算: 温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が結果を動かす
     <Fact>
-    Public Sub SingleStageComputesFromTheTypedConditions()
-        Dim frm As S.frmSing = OpenScreen(0)
-        Enter(frm, "txtTc", "35") : Enter(frm, "txtTe", "-10")
-        Dim dblRt As Double = CDbl(frm.txtRt.Text)
-        Assert.InRange(dblRt, 100.0, 2000.0)
-        Assert.True(CDbl(frm.txtBkw.Text) > 0)
-        Enter(frm, "txtIndiLo", "50")
-        Assert.InRange(CDbl(frm.txtRt.Text), 0.3 * dblRt, 0.6 * dblRt)
-        frm.Close()
+    Public Sub SingleStageScreenComputesFromEachInput()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "35") : Enter(frm, "txtTe", "-10")
+            Dim dblRt As Double = CDbl(frm.txtRt.Text)
+            Assert.InRange(dblRt, 100.0, 2000.0)
+            Assert.True(CDbl(frm.txtBkw.Text) > 0)
+            Enter(frm, "cboRpm", "3550")
+            Assert.InRange(CDbl(frm.txtRt.Text) / dblRt, 1.1, 1.3)
+            Enter(frm, "txtIndiLo", "50")
+            Assert.InRange(CDbl(frm.txtRt.Text), 0.4 * dblRt, 0.7 * dblRt)
+            Enter(frm, "txtIndiLo", "100") : Enter(frm, "cboRpm", "2950")
+            Enter(frm, "txtPd", "1.5")
+            Assert.InRange(CDbl(frm.txtTc.Text), 38.0, 39.0)
+            dblRt = CDbl(frm.txtRt.Text)
+            frm.chkElectromizer.CheckState = CheckState.Checked
+            Assert.True(CDbl(frm.txtRt.Text) > dblRt)
+            ClickModel(frm, frm.tvwModel, "250VL*-M")
+            Assert.Equal("A250VL*-M", frm.lblModelIndi.Text)
+            Assert.True(CDbl(frm.txtRt.Text) > 2 * dblRt)
+            d.Shown.Clear()
+            frm.cboRef.Text = "R134a"
+            Assert.Equal("R250VL*-M", frm.lblModelIndi.Text)
+            Assert.Contains("R134aを選択しました。潤滑油の種類を確認してください。", d.Shown)
+            frm.Close()
+        End Using
+    End Sub
+
+    ' 計算できない条件 (Tc < Te) は警告 45 を出し、印刷と結果を止める
+    <Fact>
+    Public Sub ImpossibleConditionsShowTheWarningAndDisableResults()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "-20") : Enter(frm, "txtTe", "-10")
+            Assert.Contains("温度と圧力の初期値が逆転しています。", d.Shown)
+            Assert.False(frm.cmdPrint.Enabled)
+            frm.Close()
+        End Using
+    End Sub
+
+    ' 単機２段: 中間温度が Te と Tc の間; 1290SSC は R404A (Umyk 版) でショートカットロータを選べ、能力が減る
+    <Fact>
+    Public Sub CompoundScreenComputesAndShortcutRotorCutsCapacity()
+        Using d As New Dialogs
+            d.Answer("frmMHSini", Sub(f) Press(f, "_cmdMHS_0"))
+            d.Answer("frmOilCooler", Sub(f) Press(f, "_cmdOilCooler_0"))
+            Dim frm As S.frmComp = OpenScreen(1)
+            Common.gstrEdition = "Ejpn_Wjpn_Plab_Umyk_Lfac"
+            Enter(frm, "txtTc", "35") : Enter(frm, "txtTe", "-35")
+            Assert.InRange(G.gdblTm, -35.0, 35.0)
+            Assert.True(CDbl(frm.txtRt.Text) > 0)
+            frm.cboRef.Text = "R404A"
+            ClickModel(frm, frm._tvwModel_0, "1290SSC")
+            Assert.Equal("R1290SSC", frm.lblModelIndiH.Text)
+            Dim dblRt As Double = CDbl(frm.txtRt.Text)
+            Assert.True(frm._chkShortcutRotor_1.Visible)
+            frm._chkShortcutRotor_1.CheckState = CheckState.Checked
+            Run(frm, "chkShortcutRotor_MouseUp", frm._chkShortcutRotor_1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Assert.Equal("10", G.gstrFlgCutRatioL)
+            Assert.True(CDbl(frm.txtRt.Text) < dblRt)
+            frm.Close()
+        End Using
+    End Sub
+
+    ' 組合せ２段: 両ツリーで機種を選び OK で計算; 低段 J は油分離器を入れ、詳細結果の流れが「特殊」になる
+    <Fact>
+    Public Sub SeparateScreenComputesWithOilSeparator()
+        Using d As New Dialogs
+            Dim frm As S.frmComp = OpenScreen(2)
+            Enter(frm, "txtTc", "35") : Enter(frm, "txtTe", "-35")
+            Assert.Equal(CheckState.Checked, frm.chkOilSeparator.CheckState)
+            Assert.Contains("フロー：特殊", IO.File.ReadAllText("datasres.tmp"))
+            ClickModel(frm, frm._tvwModel_0, "250VM*-M") : ClickModel(frm, frm._tvwModel_1, "250VLLD-M")
+            Assert.Equal("-", frm.txtRt.Text)
+            Run(frm, "cmdCalc_Click", frm.cmdCalc, EventArgs.Empty)
+            Assert.Equal({"A250VM*-M", "A250VLLD-M"}, {frm.lblModelIndiH.Text, frm.lblModelIndiL.Text})
+            Assert.True(CDbl(frm.txtRt.Text) > 0)
+            frm.chkOilSeparator.CheckState = CheckState.Unchecked
+            Assert.Contains("フロー：標準", IO.File.ReadAllText("datasres.tmp"))
+            frm.Close()
+        End Using
     End Sub
 End Class

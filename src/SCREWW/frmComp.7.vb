@@ -317,7 +317,7 @@ C1:
                 ' Series J forces the oil separator on without enabling the box. Otherwise it is
                 ' only enabled.
                 If gstrSeriL = "J" Then
-                    chkOilSeparator.Checked = True
+                    chkOilSeparator.CheckState = CheckState.Checked
                 Else
                     chkOilSeparator.Enabled = True
                 End If
