@@ -48,14 +48,16 @@ Public Class ScrewJobsTests
         Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
             For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If Not frm.Visible OrElse done.Contains(frm) Then Continue For
-                If frm.GetType().Name = "MessageBoxForm" Then
+                Dim strName As String = If(frm.Name = "", frm.GetType().Name, frm.Name)
+                If strName = "MessageBoxForm" Then
+                    ' 最初のボタン (OK / はい) で答える
                     done.Add(frm)
-                    Shown.Add(CStr(frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)))
-                    frm.Close()
-                ElseIf answers.ContainsKey(frm.Name) Then
+                    Shown.Add(CStr(Field(frm, "msgbox_text")))
+                    CType(Field(frm, "buttons"), Button())(0).PerformClick()
+                ElseIf answers.ContainsKey(strName) Then
                     done.Add(frm)
-                    Shown.Add(frm.Name)
-                    Dim act As Action(Of Form) = answers(frm.Name)
+                    Shown.Add(strName)
+                    Dim act As Action(Of Form) = answers(strName)
                     ' タイマーの外 (画面のメッセージ) で答える: 答えが開く次のダイアログもタイマーが見る
                     frm.BeginInvoke(Sub()
                                         Try
@@ -68,6 +70,10 @@ Public Class ScrewJobsTests
                 End If
             Next
         End Sub
+
+        Private Shared Function Field(ByVal frm As Form, ByVal strField As String) As Object
+            Return frm.GetType().GetField(strField, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+        End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
             tmr.Dispose()
@@ -180,6 +186,39 @@ Public Class ScrewJobsTests
             Assert.True(CDbl(frm.txtRt.Text) > 0)
             frm.chkOilSeparator.CheckState = CheckState.Unchecked
             Assert.Contains("フロー：標準", IO.File.ReadAllText("datasres.tmp"))
+            frm.Close()
+        End Using
+    End Sub
+    ' 3. 詳細結果: 計算結果のファイルを表に出し、名前を付けて保存 (タイトル + "IS" + 表)、コピー、印刷 (PNG ページ)
+    <Fact>
+    Public Sub DetailResultShowsSavesCopiesAndPrintsTheResult()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "35")
+            frm.cmdDetail.PerformClick()
+            Dim frmResult As S.frmDResult = S.frmDResultInstance(S.MFrmDResultCount - 1)
+            Dim strRows() As String = IO.File.ReadAllLines("datasres.tmp").Where(Function(x) x <> "IS").ToArray()
+            Assert.Equal(strRows.Length + 1, frmResult.grdDResult.Rows)
+            Dim strFile As String = IO.Path.GetFullPath("screw-result.txt")
+            IO.File.Delete(strFile)
+            d.Answer("DialogForm", Sub(f)
+                                       Dim ctls As IEnumerable(Of Control) = f.Controls.Cast(Of Control)
+                                       ctls.OfType(Of ComboBox).First(Function(c) c.Text = "*.txt").Text = strFile
+                                       ctls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                   End Sub)
+            frmResult.txtTitle.Text = "案件A"
+            frmResult.mnuNewSave.PerformClick()
+            Dim strSaved() As String = IO.File.ReadAllLines(strFile)
+            Assert.Equal({"案件A", "IS", strRows(0)}, strSaved.Take(3))
+            With frmResult.grdDResult
+                .Row = 6 : .Col = 1 : .RowSel = 6 : .ColSel = 3
+            End With
+            frmResult.mnuCopyItem.PerformClick()
+            Assert.Equal(strRows(5), Clipboard.GetText())
+            Dim strPage As String = "print_SCREWW_1.png"
+            IO.File.Delete(strPage)
+            frmResult.mnuPrint.PerformClick()
+            Assert.True(IO.File.Exists(strPage))
             frm.Close()
         End Using
     End Sub
