@@ -222,4 +222,68 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
+    ' 4. 連続計算: Tc 40→30 を 5 おきに 3 点、結果は詳細結果の 3 列になり、ファイル›印刷で PNG ページになる
+    <Fact>
+    Public Sub SweepComputesEachPointIntoTheDetailTable()
+        Using d As New Dialogs
+            d.Answer("frmCalc", Sub(f)
+                                    Dim frmSweep As S.frmCalc = f
+                                    frmSweep.txtTcMax.Text = "40" : frmSweep.txtTcMin.Text = "30" : frmSweep.txtTcInt.Text = "5"
+                                    Press(f, "_cmdCalc_0")
+                                End Sub)
+            Dim frm As S.frmSing = OpenScreen(0)
+            Dim intCount As Integer = S.MFrmDResultCount
+            frm.mnuCalc.PerformClick()
+            Assert.Equal(intCount + 1, S.MFrmDResultCount)
+            Dim frmResult As S.frmDResult = S.frmDResultInstance(S.MFrmDResultCount - 1)
+            Dim strTc() As String = IO.File.ReadAllLines("datasres.tmp").First(Function(x) x.StartsWith("凝縮温度")).Split(vbTab)
+            Assert.Equal({"40.0", "35.0", "30.0"}, strTc.Skip(2))
+            Assert.Equal(6, frmResult.grdDResult.Cols)
+            Assert.False(G.gblnFlgRepeat)
+            IO.File.Delete("print_SCREWW_1.png")
+            frm.mnuPrint.PerformClick()
+            Assert.True(IO.File.Exists("print_SCREWW_1.png"))
+            frm.Close()
+        End Using
+    End Sub
+    ' 全機種: 冷媒・ポートに合う機種を表に並べ (コピーで取り出せる)、選んでいた機種 (J はポート V) に戻る
+    <Fact>
+    Public Sub AllModelsListsTheModelsAndReturnsToTheChosenOne()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            frm.cboRef.Text = "R22"
+            Dim strModel As String = frm.lblModelIndi.Text
+            Assert.Equal("R170JL-V", strModel)
+            frm.cmdAModels.PerformClick()
+            Dim frmModels As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Name = "frmAModels")
+            Press(frmModels, "cmdCopy")
+            Dim strRows() As String = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.None)
+            Assert.Equal(vbTab & "R22" & vbTab & "Capacity" & vbTab & "Absorbed Power" & vbTab & "Swept Volume", strRows(0))
+            Assert.StartsWith(vbTab & "R125S**-M" & vbTab, strRows(3))
+            Assert.StartsWith(vbTab & "Ri160L-M" & vbTab, strRows(40))
+            Assert.Equal(strModel, frm.lblModelIndi.Text)
+            frmModels.Close()
+            frm.Close()
+        End Using
+    End Sub
+
+    ' 機種検索: 満たす機種がなければ注記して元の機種 (ポートも) に戻り、あればその機種をツリーで選ぶ
+    <Fact>
+    Public Sub SearchPicksTheFirstModelAboveTheNeededCapacity()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            For Each strCase As String In {"100000 A170JL-V", "1000 A250VM*-M"}
+                d.Answer("Form", Sub(f)
+                                     f.Controls.OfType(Of TextBox).First().Text = Split(strCase)(0)
+                                     f.AcceptButton.PerformClick()
+                                 End Sub)
+                frm.mnuSearch.PerformClick()
+                Assert.Equal(Split(strCase)(1), frm.lblModelIndi.Text)
+            Next
+            Assert.Contains("必要な冷凍能力を満たす機種がありません。", d.Shown)
+            Assert.Equal("250VM*-M", frm.tvwModel.SelectedNode.Text)
+            Assert.True(CDbl(frm.txtRt.Text) > 1000)
+            frm.Close()
+        End Using
+    End Sub
 End Class

@@ -17,6 +17,7 @@ Partial Friend Class frmSing
         Dim strSamGDiam As String
         Dim strSamGleng As String
         Dim strSamGMdName As String
+        Dim strSamGPort As String
 
         Dim strComp As String
         Dim strUnit As String
@@ -73,6 +74,7 @@ Partial Friend Class frmSing
         strSamGDiam = gstrDiam
         strSamGleng = gstrLeng
         strSamGMdName = gstrModel_name
+        strSamGPort = gstrPort
 
         Select Case gstrPort
             Case "L  "
@@ -337,6 +339,7 @@ Partial Friend Class frmSing
                 gstrDiam = strSamGDiam
                 gstrLeng = strSamGleng
                 gstrModel_name = strSamGMdName
+                gstrPort = strSamGPort
                 GoTo exit_Gseri
             End If
             Exit Do

@@ -24,8 +24,8 @@ Partial Friend Class frmSing
 		' that recompute runs with it False.
 		gblnFlgAllModels = True
 		
-		' The sweep overwrites these four globals for every model, so the user's selection is
-		' saved here and written back after the sweep. gstrPort is never changed by this method.
+		' The sweep overwrites these globals for every model (frmSingMainComputing forces gstrPort
+		' to "V  " or "M  "), so the user's selection is saved here and written back after the sweep.
 		strSeri = gstrSeri
 		strDiam = gstrDiam
 		strLeng = gstrLeng
@@ -743,6 +743,7 @@ Partial Friend Class frmSing
 		gstrDiam = strDiam
 		gstrLeng = strLeng
 		gstrModel_name = strModel_name
+		gstrPort = strPort
 		
 		' The last frmSingMainComputing call in the sweep was for another model. Running it again
 		' for the restored selection brings its results back in line with that selection.
