@@ -286,4 +286,40 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
+    ' 5. 表示: SI/GI/FI で単位、警告音、詳細、English で英語の単語ファイル; カスタマイズの Tc は次に開く画面の初期値
+    <Fact>
+    Public Sub ViewMenusChangeUnitsLanguageAndDefaults()
+        Dim strFiles() As String = {"datascus.dat", "datascuss1.dat"}
+        Dim strKept() As String = strFiles.Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "35")
+            frm._mnuUnit_2.PerformClick()
+            Assert.Equal({"95.0", "F", "kBTU/H", "rpm"}, {frm.txtTc.Text, frm.cboTc.Text, frm.cboRT.Text, frm.lblURpm.Text})
+            frm._mnuUnit_1.PerformClick()
+            Assert.Equal({"13.9", "kgf/cm2A"}, {frm.txtPd.Text, frm.cboPd.Text})
+            frm._mnuUnit_0.PerformClick()
+            frm.mnuBeep.PerformClick()
+            Assert.Equal("N", G.gstrFlgBeep)
+            Dim intCount As Integer = S.MFrmDResultCount
+            frm.mnuDetail.PerformClick()
+            Assert.Equal(intCount + 1, S.MFrmDResultCount)
+            frm.mnuUSIndi.PerformClick()
+            Assert.Equal({"File", "Capacity"}, {frm.mnuFile.Text, frm.lblRT.Text})
+            frm.mnuUSIndi.PerformClick()
+            Assert.Equal("ファイル", frm.mnuFile.Text)
+            d.Answer("frmCustomize", Sub(f)
+                                         f.Controls.Find("txtTc", True)(0).Text = "40"
+                                         Press(f, "_cmdCustomize_0")
+                                     End Sub)
+            frm.mnuCustomize.PerformClick()
+            frm.Close()
+            frm = OpenScreen(0)
+            Assert.Equal("40.0", frm.txtTc.Text)
+            frm.Close()
+        End Using
+        For i As Integer = 0 To 1
+            IO.File.WriteAllText(strFiles(i), strKept(i))
+        Next
+    End Sub
 End Class
