@@ -322,4 +322,128 @@ Public Class ScrewJobsTests
             IO.File.WriteAllText(strFiles(i), strKept(i))
         Next
     End Sub
+    ' 詳細結果ファイルの行 (項目 タブ 単位 タブ 値)
+    Private Shared Function Result(ByVal ParamArray strCells() As String) As Boolean
+        Return IO.File.ReadAllText("datasres.tmp").Contains(String.Join(vbTab, strCells))
+    End Function
+
+    ' ラジオボタンを選び、文字を入れて、ボタンを押す答え
+    Private Shared Function Fill(ByVal strOption As String, ByVal strPairs() As String, ByVal strButton As String) As Action(Of Form)
+        Return Sub(f)
+                   If strOption <> "" Then CType(f.Controls.Find(strOption, True)(0), RadioButton).Checked = True
+                   For i As Integer = 0 To strPairs.Length - 1 Step 2
+                       f.Controls.Find(strPairs(i), True)(0).Text = strPairs(i + 1)
+                   Next
+                   Press(f, strButton)
+               End Sub
+    End Function
+
+    ' 6. 設定・特殊のダイアログ: 給油温度、サーモサイフォン、吸込過熱度、圧力損失、サイドロード、トルクの圧力が次の結果を変える
+    <Fact>
+    Public Sub SetupDialogsChangeTheNextResult()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "35")
+            Dim dblTd As Double = G.gdblTd
+            d.Answer("frmOil", Fill("", {"txtToil", "60"}, "_cmdOil_0"))
+            frm.mnuOil.PerformClick()
+            Assert.True(Result("給油温度", "[degC]", "60.0*") And G.gdblTd > dblTd)
+            d.Answer("frmOilCooler", Fill("_optOilCooler_1", {}, "_cmdOilCooler_0"))
+            frm.mnuOilCooler.PerformClick()
+            Assert.True(Result("<<サーモサイフォン式オイルクーラー>>"))
+            dblTd = G.gdblTd
+            d.Answer("frmSuperHeat", Fill("_optSh_1", {"txtSh", "2"}, "_cmdSh_0"))
+            frm.mnuSh.PerformClick()
+            Assert.True(G.gstrFlgLgc = "Y" And G.gdblTd < dblTd)
+            Dim dblRt As Double = CDbl(frm.txtRt.Text)
+            d.Answer("frmDropPress", Fill("", {"txtDrPs", "0.01", "txtDrPd", "0.02"}, "_cmdAction_0"))
+            frm.mnuDropPress.PerformClick()
+            Assert.Equal({"0.276", "1.38"}, {frm.txtPs.Text, frm.txtPd.Text})
+            Assert.True(CDbl(frm.txtRt.Text) < dblRt)
+            Dim dblKw As Double = CDbl(frm.txtBkw.Text)
+            d.Answer("frmSideLoad", Fill("rdoSL", {"txtSL", "50"}, "_cmdSL_0"))
+            frm.mnuSL.PerformClick()
+            Assert.True(frm.mnuSL.Checked And CDbl(frm.txtBkw.Text) > dblKw)
+            frm._mnuSpecial_ktrq_Pra_1.PerformClick()
+            d.Answer("frmKtrq", Fill("_optPresCondition_1", {"_txtPres_0", "0.3", "_txtPres_1", "1.6"}, "_cmdAction_0"))
+            frm._mnuSpecial_ktrq_Pra_3.PerformClick()
+            Assert.True(Result("トルク計算：標準ロータ"))
+            Assert.True(Result("吸込圧力", "[MPaA]", "0.300") And Result("吐出圧力", "[MPaA]", "1.60"))
+            frm.Close()
+        End Using
+    End Sub
+
+    ' 特殊 B (Umyk 版でパスワード後に出るメニュー; 試験はメニューを直に押す): 効率の行、保護解除、PN46 油、係数、解除、
+    ' 冷媒の追加、REFPROP とその冷媒一覧、旧 R134a
+    <Fact>
+    Public Sub OptionMenusChangeTheNextResult()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            Common.gstrEdition = "Ejpn_Wjpn_Plab_Umyk_Lfac"
+            ClickModel(frm, frm.tvwModel, "160VL*-M")
+            frm.mnuEv.PerformClick() : frm.mnuSEad.PerformClick() : frm.mnuSEis.PerformClick()
+            Assert.True(Result("体積効率比", "[%]", "100") And Result("断熱効率", "[%]") And Result("等温効率", "[%]"))
+            frm.mnuPro.PerformClick() : frm.mnuProO.PerformClick()
+            Assert.False(G.gblnFlgProtIn Or G.gblnFlgProtOut)
+            frm._mnuSpecialB_Oilsup_0.PerformClick()
+            Assert.True(Result("潤滑油：PN46油"))
+            frm.mnuInjStop.PerformClick()
+            Assert.True(G.gblnFlgInjStop)
+            Dim dblRt As Double = CDbl(frm.txtRt.Text)
+            d.Answer("frmOptionFactor", Fill("", {"txtEvFH", "-10"}, "_cmdFactor_0"))
+            frm.mnuKeisuu.PerformClick()
+            Assert.Equal(0.9 * dblRt, CDbl(frm.txtRt.Text), 0)
+            d.Answer("frmOptionClear", Sub(f) Press(f, "_cmdOpEnd_0"))
+            frm.mnuCloseB.PerformClick()
+            Assert.Equal(dblRt, CDbl(frm.txtRt.Text))
+            Assert.Equal("N", G.gstrFlgEv)
+            frm.mnuRef.PerformClick()
+            Assert.Equal(G.gobjRefrigerant.ZList().Split(vbTab).Length, frm.cboRef.Items.Count)
+            frm.mnuRef.PerformClick()
+            d.Answer("frmRefpropVer", Sub(f) Press(f, "_cmdRefVer_0"))
+            frm.mnuRefprop_Click(frm.mnuRefprop, EventArgs.Empty)
+            Assert.Equal({800S, 2S}, {G.gobjRefrigerant.intRefpropVer, G.gintRefpropFlg})
+            frm.mnuRefpropB.PerformClick()
+            Assert.Equal(3S, G.gintRefpropFlg)
+            Assert.Equal({"冷媒を追加しました。", "追加した冷媒を解除しました。", "REFPROPの物性値で計算します。", "冷媒と潤滑油の物性値を初期化しました。"},
+                         d.Shown.Where(Function(x) x.Contains("冷媒") Or x.Contains("REFPROP")))
+            frm.mnuRefprop_Click(frm.mnuRefprop, EventArgs.Empty)
+            frm.cboRef.Text = "R134a"
+            frm.mnuSpecial_OldR134a.PerformClick()
+            Assert.True(Result("R134a：旧特性で計算しています。"))
+            frm.Close()
+        End Using
+    End Sub
+
+    ' 単機２段の 1290SSC: 設定›MHS の選択、旧 R404A 特性の行、低段油噴射停止、エコノマイザ解除; 組合せ２段の高段 170JL の
+    ' ロータ GD2 は単段の 170JL と同じ
+    <Fact>
+    Public Sub CompoundDialogsChangeTheNextResult()
+        Using d As New Dialogs
+            Dim frmSing As S.frmSing = OpenScreen(0)
+            frmSing._mnuSpecial_ktrq_Pra_1.PerformClick()
+            Dim strGD2 As String = IO.File.ReadAllLines("datasres.tmp").First(Function(x) x.StartsWith("慣性モーメント"))
+            frmSing.Close()
+            Dim frm As S.frmComp = OpenScreen(2)
+            frm._mnuSpecial_ktrq_Pra_1.PerformClick()
+            Assert.True(Result(strGD2))
+            Dim dblRt As Double = CDbl(frm.txtRt.Text)
+            frm.mnuLsc.PerformClick()
+            Assert.True(G.gstrFlgLsc = "N" And CDbl(frm.txtRt.Text) < dblRt)
+            frm.mnuInjStopL.PerformClick()
+            Assert.Contains("低段の油噴射を停止して計算します。", d.Shown)
+            frm.Close()
+            d.Answer("frmMHSini", Sub(f) Press(f, "_cmdMHS_0"))
+            d.Answer("frmOilCooler", Sub(f) Press(f, "_cmdOilCooler_0"))
+            frm = OpenScreen(1)
+            frm.cboRef.Text = "R404A"
+            ClickModel(frm, frm._tvwModel_0, "1290SSC")
+            frm.mnuSpecial_OldR404AR507A.PerformClick()
+            Assert.True(Result("R404A/R507A：旧特性で計算しています。"))
+            d.Answer("frmMHSini", Fill("_optMotor_1", {}, "_cmdMHS_0"))
+            frm.mnuMHS.PerformClick()
+            Assert.Equal("27H", G.gstrFlgMotor)
+            frm.Close()
+        End Using
+    End Sub
 End Class

@@ -267,7 +267,7 @@ Partial Friend Class frmComp
             ' Characters 6 to 9 of the edition string are passed on; a shorter edition gives a
             ' shorter or empty string. gdblKtrq and gdblGD2 are the results kept; intSTemp and
             ' strSData are not read afterwards.
-            gobjKtrq.C_T(Mid(Common.basGlobal.gstrEdition, 6, 4), gstrRef, gstrSeri, gstrDiam, gdblRpm,
+            gobjKtrq.C_T(Mid(Common.basGlobal.gstrEdition, 6, 4), gstrRef, gstrSeri, gstrModelH, gdblRpm,
                                     gstrSpeedRegH, gdblKtrqPs, gdblKtrqPd, gdblKtrqPm,
                                     gdblKwPH, GetRotorMaterial(gintFlgKtrq), gdblKtrq, gdblGD2, intSTemp, strSData)
         End If
