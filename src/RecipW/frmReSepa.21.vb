@@ -11,7 +11,7 @@ Partial Friend Class frmReSepa
     ''' Enter (13) commits the value through the Leave handler. Setting the key to 0 and marking it
     ''' handled stops the Enter character from reaching the text box.
     ''' </summary>
-    Private Sub txtTe_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtTe_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles txtTe.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
         If KeyAscii = 13 Then
             KeyAscii = 0
@@ -22,7 +22,7 @@ Partial Friend Class frmReSepa
             eventArgs.Handled = True
         End If
     End Sub
-    Private Sub txtTe_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub txtTe_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTe.Leave
         Dim IntcondUnit As String = Trim(cboTe.Text)
         ' If the displayed text still equals the stored temperature formatted in the selected
         ' unit, nothing was edited, so the pressure update and recalculation are skipped.
@@ -251,7 +251,7 @@ Partial Friend Class frmReSepa
         Inouts(97) = msngCOPt
     End Sub
 
-    Sub mnuRefprop_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Sub mnuRefprop_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuRefprop.Click
         Dim ErrorRefrigerant As Short
         Dim ErrorTypes As String = String.Empty
         Dim Errors As Short
