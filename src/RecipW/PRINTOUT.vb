@@ -383,9 +383,8 @@ Partial Module PRINTOUT
         '  汎用変数値の設定
         mintStrHeight = Printer.TextHeight(mstrTitle)      '  標準的文字の大きさ(縦)を入れる
 
-        ' Rounds up by adding 0.9 before truncating. For example, 12 conditions at 5 per page
-        ' gives Int(2.4 + 0.9) = 3 side pages, and 10 conditions gives Int(2.9) = 2.
-        mintSidePage = VB.Int(mintConditions / mintCondPerPage + 0.9) '  サイドページ数
+        ' Rounds up: 12 conditions at 5 per page give 3 side pages, 1 condition at 11 per page gives 1.
+        mintSidePage = -VB.Int(-mintConditions / mintCondPerPage) '  サイドページ数
         '  最大行数/ページ
         Dim ColumnFooter As Short = 3
         ' The page height between the margins is divided into text rows, then the 5 footer rows
