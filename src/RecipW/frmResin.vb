@@ -98,6 +98,9 @@ Partial Friend Class frmResin
                     intCylCnt = CShort(Val(strGuide))
 
                     For intCylNum = 1 To intCylCnt
+                        'Rar4.cls項目No.002（使用台数）
+                        Call gobjRar4.ResinCylEntry(mstrSeri, intCylNum, strGuide)
+                        mintCyl = CShort(Val(strGuide))
                         If Not mnuProtect.Checked Then
                             'レシプシリーズリミットチェック
 
@@ -114,9 +117,6 @@ Partial Friend Class frmResin
                             End If
                         End If
 
-                        'Rar4.cls項目No.002（使用台数）
-                        Call gobjRar4.ResinCylEntry(mstrSeri, intCylNum, strGuide)
-                        mintCyl = CShort(Val(strGuide))
 
                         'Ver.01.05 1000ｒｐｍ仮置きからスタート
                         sngGapRpm1 = 1000
