@@ -67,10 +67,10 @@ Namespace RecipW
                     ' Each value is converted from the unit shown in its own combo to the stored
                     ' unit before it goes into the globals. A box and its combo must therefore
                     ' stay paired.
-                    gsngdTPinch = CalcUnitCh_Temp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text))
+                    gsngdTPinch = CalcUnitCh_dTemp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text))
                     gsngTwIn = CalcUnitCh_Temp(VB.Trim(cboTWaterIn.Text), CSng(txtTWaterIn.Text))
                     gsngTwOut = CalcUnitCh_Temp(VB.Trim(CboTWaterOut.Text), CSng(txtTWaterOut.Text))
-                    gsngdTapro = CalcUnitCh_Temp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text))
+                    gsngdTapro = CalcUnitCh_dTemp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text))
                     If gflgGCPinchTempInput = True Then
                         ' In pinch mode the outlet temperature is derived rather than read from
                         ' the hidden outlet box. For example, a water inlet of 20 plus an approach

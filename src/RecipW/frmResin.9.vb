@@ -226,8 +226,8 @@ Partial Friend Class frmResin
 				'           Tc(℃)の設定
 				msngTc = CalcUnitCh_Temp(Trim(cboTc.Text), CSng(txtTc.Text))
 				msngTe = CalcUnitCh_Temp(Trim(cboTe.Text), CSng(txtTe.Text))
-				msngSc = CalcUnitCh_Temp(Trim(cboSc.Text), CSng(txtSc.Text))
-				msngSh = CalcUnitCh_Temp(Trim(cboSh.Text), CSng(txtSh.Text))
+				msngSc = CalcUnitCh_dTemp(Trim(cboSc.Text), CSng(txtSc.Text))
+				msngSh = CalcUnitCh_dTemp(Trim(cboSh.Text), CSng(txtSh.Text))
 				'2010/08
 				Call modCo2GusCoolerSetting(Me, mstrSeri, mstrRef, msngGcOut, msngdTPinch, msngTwIn, msngTwOut, msngdTapro, Trim(cboTc.Text))
 				msngRpm = CSng(txtRpm.Text)
