@@ -446,4 +446,29 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
+    ' 7. ファイルメニューの切替: レシプロへ行き戻ると単段は前の冷媒・機種で計算を続ける; 単機２段・組合せ２段・単段を行き来する
+    <Fact>
+    Public Sub FileMenusSwitchScreensAndComeBackFromRecip()
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            frm.cboRef.Text = "R22"
+            ClickModel(frm, frm.tvwModel, "250VL*-M")
+            frm.mnuRecip.PerformClick()
+            Dim frmRecip As RecipW.frmRecipW = Application.OpenForms("frmRecipW")
+            Assert.True(frmRecip.Visible And Not frm.Visible)
+            frmRecip.mnuScrew.PerformClick()
+            Dim frmMenu As S.frmStart = Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart
+            frmMenu._cmd3DAction_0.PerformClick()
+            Assert.Same(frm, S.frmSing_1)
+            Enter(frm, "txtTc", "35")
+            Assert.Equal("R250VL*-M", frm.lblModelIndi.Text)
+            For Each strStep As String In {"mnuSComp 1", "mnuSSepa 2", "mnuSSepa 1", "mnuSSing 3", "mnuSSepa 2", "mnuSSing 3"}
+                Dim frmNow As Form = If(G.gintCycle = 3, CType(S.frmSing_1, Form), S.frmComp_1)
+                CType(frmNow.GetType().GetField("_" & Split(strStep)(0), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frmNow), ToolStripMenuItem).PerformClick()
+                Assert.Equal(CShort(Split(strStep)(1)), G.gintCycle)
+                Assert.True(If(G.gintCycle = 3, CType(S.frmSing_1, Form), S.frmComp_1).Visible And frmNow.IsDisposed)
+            Next
+            S.frmSing_1.Close()
+        End Using
+    End Sub
 End Class

@@ -56,8 +56,6 @@ Friend Class frmStart
                 Call OpenTextFile(0)
                 Exit Sub
         End Select
-        ' Runs after the chosen screen has been shown.
-        Call InitializePublicValue()
     End Sub
 
     Private Sub cmdAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cmdAction_0.Click, _cmdAction_1.Click
