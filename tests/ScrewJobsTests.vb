@@ -46,6 +46,8 @@ Public Class ScrewJobsTests
         End Sub
 
         Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
+            ' 既定インスタンスのダイアログは閉じても捨てられず、次にまた開く
+            done.RemoveWhere(Function(f) Not f.Visible)
             For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If Not frm.Visible OrElse done.Contains(frm) Then Continue For
                 Dim strName As String = If(frm.Name = "", frm.GetType().Name, frm.Name)
@@ -374,7 +376,7 @@ Public Class ScrewJobsTests
     End Sub
 
     ' 特殊 B (Umyk 版でパスワード後に出るメニュー; 試験はメニューを直に押す): 効率の行、保護解除、PN46 油、係数、解除、
-    ' 冷媒の追加、REFPROP とその冷媒一覧、旧 R134a
+    ' 冷媒の追加、REFPROP とその冷媒一覧、JK ポートの機種ツリー、旧 R134a
     <Fact>
     Public Sub OptionMenusChangeTheNextResult()
         Using d As New Dialogs
@@ -408,6 +410,9 @@ Public Class ScrewJobsTests
             Assert.Equal({"冷媒を追加しました。", "追加した冷媒を解除しました。", "REFPROPの物性値で計算します。", "冷媒と潤滑油の物性値を初期化しました。"},
                          d.Shown.Where(Function(x) x.Contains("冷媒") Or x.Contains("REFPROP")))
             frm.mnuRefprop_Click(frm.mnuRefprop, EventArgs.Empty)
+            frm.mnuJKport.PerformClick()
+            Assert.Contains("160L**-M", frm.tvwModel.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).Select(Function(n) n.Text))
+            frm.mnuJKport.PerformClick()
             frm.cboRef.Text = "R134a"
             frm.mnuSpecial_OldR134a.PerformClick()
             Assert.True(Result("R134a：旧特性で計算しています。"))
@@ -469,6 +474,27 @@ Public Class ScrewJobsTests
                 Assert.True(If(G.gintCycle = 3, CType(S.frmSing_1, Form), S.frmComp_1).Visible And frmNow.IsDisposed)
             Next
             S.frmSing_1.Close()
+        End Using
+    End Sub
+    ' 8. 版の関門: F5 は Umyk 版でだけパスワード画面を開き、違うパスワードでは注記して特殊メニューを出さない (両画面)
+    <Fact>
+    Public Sub F5OpensThePasswordDialogOnlyInTheUmykEdition()
+        Using d As New Dialogs
+            d.Answer("frmPassword", Fill("", {"txtOpPath", "x"}, "_cmdOp_0"))
+            Dim frm As S.frmSing = OpenScreen(0)
+            Run(frm, "tvwModel_KeyDown", frm.tvwModel, New KeyEventArgs(Keys.F5))
+            Assert.Empty(d.Shown)
+            Common.gstrEdition = "Ejpn_Wjpn_Plab_Umyk_Lfac"
+            Run(frm, "tvwModel_KeyDown", frm.tvwModel, New KeyEventArgs(Keys.F5))
+            Assert.Equal({"frmPassword", "パスワードが違います。"}, d.Shown)
+            Assert.False(frm.mnuOptiB.Visible Or frm.mnuOptiC.Visible)
+            frm.Close()
+            Dim frmComp As S.frmComp = OpenScreen(1)
+            Common.gstrEdition = "Ejpn_Wjpn_Plab_Umyk_Lfac"
+            Run(frmComp, "tvwModel_KeyDown", frmComp._tvwModel_0, New KeyEventArgs(Keys.F5))
+            Assert.Equal(4, d.Shown.Count)
+            Assert.False(frmComp.mnuOptiB.Visible)
+            frmComp.Close()
         End Using
     End Sub
 End Class
