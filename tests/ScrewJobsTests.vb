@@ -107,7 +107,7 @@ Public Class ScrewJobsTests
         Run(frm, "tvwModel_NodeMouseClick", tvw, New TreeNodeMouseClickEventArgs(nod, MouseButtons.Left, 1, 0, 0))
     End Sub
 
-    ' 2. 単段の計算: 温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が結果を動かす
+    ' 2. 単段の計算: 温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が結果を動かし、警告 (#T#) は警告欄に出る
     <Fact>
     Public Sub SingleStageScreenComputesFromEachInput()
         Using d As New Dialogs
@@ -116,6 +116,7 @@ Public Class ScrewJobsTests
             Dim dblRt As Double = CDbl(frm.txtRt.Text)
             Assert.InRange(dblRt, 100.0, 2000.0)
             Assert.True(CDbl(frm.txtBkw.Text) > 0)
+            Assert.Contains("使用冷媒は単段では運転出来ない差圧です。", frm.txtWarning.Text)
             Enter(frm, "cboRpm", "3550")
             Assert.InRange(CDbl(frm.txtRt.Text) / dblRt, 1.1, 1.3)
             Enter(frm, "txtIndiLo", "50")
