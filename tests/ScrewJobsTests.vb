@@ -85,18 +85,18 @@ Public Class ScrewJobsTests
     ' 1. 起動メニュー: 単段・単機２段・組合せ２段がそれぞれの画面とサイクルを開き、Esc (隠れた Cancel ボタン) で版情報
     <Fact>
     Public Sub StartMenuOpensEachScreenAndVersion()
-        For Each intButton As Integer In {0, 1, 2}
-            Dim frm As Form = OpenScreen(intButton)
-            Assert.True(frm.Visible)
-            Assert.Equal({3S, 1S, 2S}(intButton), G.gintCycle)
-            frm.Close()
-        Next
         Using d As New Dialogs
+            For Each intButton As Integer In {0, 1, 2}
+                Dim frm As Form = OpenScreen(intButton)
+                Assert.True(frm.Visible)
+                Assert.Equal({3S, 1S, 2S}(intButton), G.gintCycle)
+                frm.Close()
+            Next
             d.Answer("frmVersion", Sub(f) f.Close())
             Dim frmMenu As S.frmStart = Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart
             frmMenu.Show()
             Run(frmMenu, "ProcessDialogKey", Keys.Escape)
-            Assert.Equal({"frmVersion"}, d.Shown)
+            Assert.Equal({"frmVersion"}, d.Shown.Where(Function(x) x = "frmVersion"))
             frmMenu.Close()
         End Using
     End Sub
@@ -172,6 +172,7 @@ Public Class ScrewJobsTests
             Assert.True(CDbl(frm.txtRt.Text) < dblRt)
             frm.Close()
         End Using
+        DraviDor.basDravidor.Main()   ' 版を元に戻す
     End Sub
 
     ' 組合せ２段: 両ツリーで機種を選び OK で計算; 低段 J は油分離器を入れ、詳細結果の流れが「特殊」になる
@@ -419,6 +420,7 @@ Public Class ScrewJobsTests
             Assert.True(Result("R134a：旧特性で計算しています。"))
             frm.Close()
         End Using
+        DraviDor.basDravidor.Main()   ' 版を元に戻す
     End Sub
 
     ' 単機２段の 1290SSC: 設定›MHS の選択、旧 R404A 特性の行、低段油噴射停止、エコノマイザ解除; 組合せ２段の高段 170JL の
@@ -497,5 +499,6 @@ Public Class ScrewJobsTests
             Assert.False(frmComp.mnuOptiB.Visible)
             frmComp.Close()
         End Using
+        DraviDor.basDravidor.Main()   ' 版を元に戻す
     End Sub
 End Class
