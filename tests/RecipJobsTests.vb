@@ -1,0 +1,220 @@
+Imports System.Linq
+Imports System.Reflection
+Imports R = CalroLio.RecipW
+Imports G = CalroLio.RecipW.basGlobal
+Imports C = CalroLio.Common.basGlobal
+
+' レシプロの仕事を起動と同じ道 (DraviDor のレシプロボタン → frmRecipW → 計算画面) で確かめる。
+' 出たメッセージは閉じて文を Said に集め、名前を登録したダイアログには利用者と同じ操作で答える
+Public Class RecipJobsTests
+
+    Private Shared ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
+    Private Shared ReadOnly Answered As New HashSet(Of Form)
+    Private Shared Said As String = ""
+    Private Shared WithEvents Watch As New Timer With {.Interval = 100}
+
+    Private Shared Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
+        Answered.RemoveWhere(Function(frm) Not frm.Visible)
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If frm.GetType().Name = "MessageBoxForm" Then          ' Mono の MsgBox
+                Said &= frm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm) & vbLf
+                frm.Close()
+            ElseIf frm.Visible AndAlso Answers.ContainsKey(frm.Name) AndAlso Answered.Add(frm) Then
+                Dim dlg As Form = frm
+                dlg.BeginInvoke(Sub() Answers(dlg.Name)(dlg))
+            End If
+        Next
+    End Sub
+
+    Private Shared ReadOnly Property Recip As R.frmRecipW
+        Get
+            Return Global.CalroLio.My.MyProject.Forms.frmRecipW
+        End Get
+    End Property
+
+    ' 起動画面のレシプロボタンで開始画面を開き、画面ボタン (0 単段, 1 単機二段, 2 組合せ二段) で計算画面を開く。
+    ' 版は起動が決めたものを試しの版で置き換える
+    Private Function Open(ByVal intScreen As Integer, Optional ByVal strEdition As String = "Ejpn_Wjpn_Pjpn_Upcg_Lfac") As Form
+        Watch.Start() : Answers.Clear() : Said = ""
+        Dim start As DraviDor.frmStart = Global.CalroLio.My.MyProject.Forms.CalroLio_DraviDor_frmStart
+        start.Show()
+        C.gstrEdition = strEdition : C.gblnFlgRetrieve = True
+        start._cmd3DAction_1.PerformClick()
+        CType({Recip._cmdRecip_0, Recip._cmdRecip_1, Recip._cmdRecip_2}(intScreen), Button).PerformClick()
+        Return If(intScreen = 0, CType(G.frmResin_1, Form), If(intScreen = 1, G.frmReCom_1, G.frmReSepa_1))
+    End Function
+
+    Private Shared Function Find(ByVal frm As Form, ByVal strName As String) As Control
+        Return frm.Controls.Find(strName, True)(0)
+    End Function
+
+    Private Shared Function Menu(ByVal frm As Form, ByVal strName As String) As ToolStripMenuItem
+        Return CType(CallByName(frm, strName, CallType.Get), ToolStripMenuItem)
+    End Function
+
+    Private Shared Sub Raise(ByVal ctl As Control, ByVal strEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod("On" & strEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ctl, {e})
+    End Sub
+
+    ' 入力欄に打って離れる (画面の Leave に結ばれた処理が走る)
+    Private Shared Sub Type(ByVal frm As Form, ByVal strBox As String, ByVal strText As String)
+        Find(frm, strBox).Text = strText
+        Raise(Find(frm, strBox), "Leave", EventArgs.Empty)
+    End Sub
+
+    Private Shared Sub Click(ByVal frm As Form, ByVal strButton As String)
+        CType(Find(frm, strButton), Button).PerformClick()
+    End Sub
+
+    ' ダイアログの入力欄を埋めてボタンを押す答え
+    Private Shared Sub Reply(ByVal strDialog As String, ByVal strButton As String, ParamArray ByVal astrBoxText() As String)
+        Answers(strDialog) = Sub(dlg)
+                                 For i As Integer = 0 To astrBoxText.Length - 1 Step 2
+                                     Find(dlg, astrBoxText(i)).Text = astrBoxText(i + 1)
+                                 Next
+                                 Click(dlg, strButton)
+                             End Sub
+    End Sub
+
+    Private Shared Function Result() As String
+        Return IO.File.ReadAllText(G.conResultFile)
+    End Function
+
+    Private Shared Function Row(ByVal strLabel As String) As String
+        Return Result().Split({vbCrLf}, StringSplitOptions.None).First(Function(s) s.StartsWith(strLabel & vbTab))
+    End Function
+
+    ' 1. 開始画面: 三つの画面、英語表示、スクリューへ、終了
+    <Fact>
+    Public Sub StartScreenOpensEachScreenEnglishScrewAndExit()
+        For i As Integer = 0 To 2
+            Dim f As Form = Open(i)
+            Assert.True(f.Visible And Not Recip.Visible)
+            f.Dispose()
+        Next
+        Recip.Show()
+        Recip.mnuUSindi.PerformClick()
+        Assert.Equal("Single Stage", Recip._lblRecip_0.Text)
+        Recip.mnuUSindi.PerformClick()
+        Assert.Equal("単段", Recip._lblRecip_0.Text)
+        Recip.mnuScrew.PerformClick()
+        Assert.True(Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart.Visible And Not Recip.Visible)
+        Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart.Hide()
+        Recip.Show()
+        Recip.mnuExit.PerformClick()
+        Assert.False(Global.CalroLio.My.MyProject.Forms.CalroLio_DraviDor_frmStart.Visible)
+    End Sub
+    ' 2. 計算: 自動計算 (gflgCalc = -1) では入力のたびに計算して制限の言葉を出し、冷媒・回転数で結果が変わり、
+    ' datarres.tmp に書く
+    <Fact>
+    Public Sub EachScreenRecalculatesOnInputAndWritesTheResult()
+        For i As Integer = 0 To 2
+            Dim f As Form = Open(i)
+            G.gflgCalc = -1
+            Type(f, "txtTc", "35") : Type(f, "txtTe", If(i = 0, "-10", "-40"))
+            Dim strRT As String = Find(f, "lblRTIndi").Text
+            Assert.NotEqual("", strRT)
+            Assert.Contains("アンモニア冷媒で計算しています。", Said)
+            Type(f, If(i = 2, "txtRpmL", "txtRpm"), "1200")
+            Assert.True(Val(Find(f, "lblRTIndi").Text) > Val(strRT))
+            CType(Find(f, "cboRef"), ComboBox).Text = "R22"
+            Click(f, "cmdCalc")
+            Assert.Equal("冷媒" & vbTab & "R22", Row("冷媒"))
+            f.Dispose()
+        Next
+        G.gflgCalc = 0
+    End Sub
+
+    ' 3. 組合せ二段: 蒸発温度を打って Enter / 離れると Pe を直し、Refprop メニューが冷媒一覧を切り替える
+    <Fact>
+    Public Sub SeparateTwoStageTeAndRefpropMenuAreJoined()
+        Dim f As Form = Open(2, "Ejpn_Wjpn_Pjpn_Umyk_Lfac")
+        Dim Pe = Function(sngTe As Single) G.gobjRar3.RoundFormat(Common.basUnit.IndiUnitCh_Pres("MPaA", G.gobjRefrigerant.Zpres("AMMONIA", sngTe)), "Off", "MPaA")
+        Find(f, "txtTe").Text = "-40"
+        Raise(Find(f, "txtTe"), "KeyPress", New KeyPressEventArgs(Chr(13)))
+        Assert.Equal(Pe(-40), Find(f, "txtPe").Text)
+        Type(f, "txtTe", "-30")
+        Assert.Equal(Pe(-30), Find(f, "txtPe").Text)
+        Reply("frmRefprop", "ok")
+        Menu(f, "mnuRefprop").PerformClick()
+        Assert.True(Menu(f, "mnuRefprop").Checked And G.gflgRefprop)
+        Assert.Contains("PROPANE", CType(Find(f, "cboRef"), ComboBox).Items.Cast(Of String))
+        Menu(f, "mnuRefprop").PerformClick()
+        Assert.False(G.gflgRefprop)
+        f.Dispose()
+    End Sub
+
+    ' 印字された点 (暗い点) がページ上部にあるか
+    Private Shared Function Inked(ByVal strFile As String) As Boolean
+        Using bmp As New Drawing.Bitmap(strFile)
+            Return Enumerable.Range(0, bmp.Height \ 20).Any(Function(y) Enumerable.Range(0, bmp.Width \ 4).Any(Function(x) bmp.GetPixel(x * 4, y * 4).GetBrightness() < 0.5))
+        End Using
+    End Function
+
+    ' 4. 詳細結果 (表・コピー)、印刷、繰り返し計算、所要能力からの機種検索
+    <Fact>
+    Public Sub DetailPrintRepeatAndModelSearch()
+        Dim f As Form = Open(0)
+        Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
+        Click(f, "cmdCalc")
+        Click(f, "cmdIndi")
+        With R.frmDResultInstance(R.MFrmDResultCount - 1).grdDResult
+            .Row = 3 : .Col = 1 : .RowSel = 3 : .ColSel = 2
+        End With
+        R.frmDResultInstance(R.MFrmDResultCount - 1).mnuCopyItem_Click(Nothing, Nothing)
+        Assert.Equal("機種" & vbTab & "2K", Clipboard.GetText())
+        IO.File.Delete("print_RECIPW_1.png")
+        Click(f, "cmdPrint")                                  ' 1 条件でも 1 ページに印字する
+        Assert.True(Inked("print_RECIPW_1.png"))
+        Reply("frmRepeat", "_btnAct_0", "txtRpmS", "1000", "txtRpmE", "1200", "txtRpmD", "200")
+        Menu(f, "mnuCalc").PerformClick()
+        Assert.Equal("回転数" & vbTab & "[min-1]" & vbTab & " 1000" & vbTab & " 1200", Row("回転数"))
+        Menu(f, "mnuSelectModel").PerformClick()
+        Find(f, "txtRequiredRT").Text = "50"
+        Click(f, "_btnSelect_0")
+        Dim cbo As ComboBox = Find(f, "cboSelectModel")
+        Assert.Contains("4 HK x 720 min-1", cbo.Items.Cast(Of String))     ' HK は自分の気筒数で調べる
+        cbo.SelectedIndex = 0
+        Assert.Equal("2K", Find(f, "lblModelIndi").Text)
+        f.Dispose()
+    End Sub
+
+    ' 5. 設定ダイアログの値が次の計算結果を変える (L 形 4 気筒、過熱度 5 K)
+    <Theory>
+    <InlineData("mnuSh", "frmShSetting", "BtnOK", "TxtTtlDeg", "10", "過熱度" & vbTab & "[degC]" & vbTab & "10.0")>
+    <InlineData("mnuDropPress", "frmDropPress", "_cmdAction_0", "txtDrPs", "0.01", "吸入圧力損失" & vbTab & "[MPaA]" & vbTab & "0.010")>
+    <InlineData("mnuCoeff", "frmOptionFactor", "_cmdFactor_0", "txtEvF", "90", "<*TitleN ")>
+    <InlineData("mnuGD2", "frmGD2", "cmdOK", "cboFlyWheel", "", "慣性モーメント J")>
+    Public Sub SettingDialogsChangeTheNextResult(strMenu As String, strDialog As String, strButton As String, strBox As String, strValue As String, strExpected As String)
+        Dim f As Form = Open(0)
+        CType(Find(f, "cboSeri"), ComboBox).Text = "L"
+        Type(f, "txtTc", "35") : Type(f, "txtTe", "-10") : Type(f, "txtSh", "5")
+        Click(f, "cmdCalc")
+        Assert.DoesNotContain(strExpected, Result())
+        Reply(strDialog, strButton, strBox, strValue)
+        Menu(f, strMenu).PerformClick()
+        Click(f, "cmdCalc")
+        Assert.Contains(strExpected, Result())
+        f.Dispose()
+        G.gsngEvCoeff = 1 : G.gsngDrPs = 0 : G.gblnFlgGD2 = False
+    End Sub
+
+    ' 5. 設定メニュー: 油冷却器・弁・加熱能力・体積効率・性能地域・出力保護
+    <Theory>
+    <InlineData("_mnuOilCoolerType_1", "オイルクーラー: 直膨式")>
+    <InlineData("_mnuValve_2", "機種" & vbTab & "2K-B")>
+    <InlineData("mnuRTh", "加熱能力")>
+    <InlineData("mnuEv", "体積効率")>
+    <InlineData("_mnuPerformance_1", "< TitleU >")>
+    <InlineData("mnuOutFormProtect", "出力保護を解除しています。")>
+    Public Sub OptionMenusChangeTheResult(strMenu As String, strExpected As String)
+        Dim f As Form = Open(0)
+        Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
+        Click(f, "cmdCalc")
+        Assert.DoesNotContain(strExpected, Result())
+        Menu(f, strMenu).PerformClick()
+        Click(f, "cmdCalc")
+        Assert.Contains(strExpected, Result())
+        f.Dispose()
+    End Sub
+End Class
