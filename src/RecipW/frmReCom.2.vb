@@ -424,10 +424,6 @@ Partial Friend Class frmReCom
         Call gobjRar1.CompNidan(Inouts)
         Call frmReplaceValue()
 
-        ' The count is set before the fatal-error exit, so cboSelectModel becomes active even when
-        ' this calculation fails.
-        mintCalcCount = 1
-
         If gblnFlgFatalErr Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             If gblnFlgRetrieve Then
@@ -435,6 +431,7 @@ Partial Friend Class frmReCom
             End If
             Exit Sub
         End If
+        mintCalcCount = 1
 
         ' ReDim without Preserve discards the previous results before frmResultArraySetting fills
         ' them again.

@@ -548,9 +548,6 @@ Partial Friend Class frmReCom
         'Replace Output Values from Test
         frmReplaceValue()
 
-        '計算条件の設定
-        mintCalcCount = 1
-
         ' A fatal error stops before the result arrays are resized, so earlier contents of
         ' msngResult stay.
         If gblnFlgFatalErr = True Then
@@ -558,6 +555,8 @@ Partial Friend Class frmReCom
             Cursor.Current = Cursors.Default
             Exit Sub
         End If
+        '計算条件の設定
+        mintCalcCount = 1
 
         'Result Array Setting
         ReDim msngResult(1, 51)

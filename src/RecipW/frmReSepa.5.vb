@@ -208,7 +208,6 @@ Partial Friend Class frmReSepa
         Call frmReplaceArray()
         Call gobjRar1.SepaNidan(Inouts)
         Call frmReplaceValue()
-        mintCalcCount = 1
 
 
         ' On a fatal error the result arrays are not resized or filled, and the results stay
@@ -220,6 +219,7 @@ Partial Friend Class frmReSepa
             End If
             Exit Sub
         End If
+        mintCalcCount = 1
         ' ReDim without Preserve clears both arrays. msngResult holds 2 x 53 values, and
         ' msngResultmsg holds 2 x 2.
         ReDim msngResult(1, 52)

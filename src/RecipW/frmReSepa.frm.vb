@@ -348,12 +348,12 @@ Partial Friend Class frmReSepa
 
         frmReplaceValue()
 
-        mintCalcCount = 1
         ' A fatal error ends the run before the result arrays are reallocated.
         If gblnFlgFatalErr = True Then
             System.Windows.Forms.Cursor.Current = Cursors.Default 'ｶｰｿﾙを元に戻す
             Exit Sub
         End If ':メモリ確保
+        mintCalcCount = 1
         ' Upper bounds are inclusive, so this is 2 by 53 elements. ReDim without Preserve drops
         ' the previous results.
         ReDim msngResult(1, 52)

@@ -180,13 +180,12 @@ Partial Friend Class frmResin
         Call gobjRar1.tandan(Inouts)
         Call frmReplaceValue()
 
-        ' Set before the fatal-error check, so it holds 1 even when the calculation stops here.
-        mintCalcCount = 1                   'ADD 2010/08/30
         If gblnFlgFatalErr = True Then      'Add 2010/04/01
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default 'ADD 2010/12/01
             If gblnFlgRetrieve Then MsgBox(mstrLimitMsg, vbOKOnly + vbApplicationModal + vbDefaultButton1, "RECIPW") 'mod 2011.05.24
             Exit Sub
         End If
+        mintCalcCount = 1                   'ADD 2010/08/30
         ' ReDim without Preserve drops the previous results; the bounds give 2 x 34 and 2 x 3
         ' entries.
         ReDim msngResult(1, 33)              'ADD 2010/09/02

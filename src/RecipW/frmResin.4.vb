@@ -102,14 +102,11 @@ Partial Friend Class frmResin
         gobjRar1.tandan(Inouts)
         frmReplaceValue()
 
-        ' Set before the fatal-error check, so the count is 1 even when the calculation stops
-        ' here.
-        mintCalcCount = 1
-
         If gblnFlgFatalErr Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             Exit Sub
         End If
+        mintCalcCount = 1
 
         '配列再定義
         ReDim msngResult(1, 33)
