@@ -217,4 +217,154 @@ Public Class RecipJobsTests
         Assert.Contains(strExpected, Result())
         f.Dispose()
     End Sub
+    ' 5. 起動トルク (詳細を結果に)、サイドロード、電卓、カスタマイズ (次の画面の初期値)
+    <Fact>
+    Public Sub TorqueSideLoadCalculatorAndCustomize()
+        Dim f As Form = Open(0)
+        CType(Find(f, "cboSeri"), ComboBox).Text = "L"
+        Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
+        Answers("frmRstrq") = Sub(dlg)
+                                  CType(dlg, R.frmRstrq).mnuDetail_Click(Nothing, Nothing)
+                                  CType(dlg, R.frmRstrq).mnuExit_Click(Nothing, Nothing)
+                              End Sub
+        Menu(f, "mnuRSTrq").PerformClick()
+        Click(f, "cmdCalc")
+        Assert.StartsWith("To" & vbTab & "[N.m]" & vbTab, Row("To"))
+        R.gstrdetail = "off"
+        Answers("frmInpCalc") = Sub(dlg)
+                                    For Each strKey As String In {"_btnNum_1", "_btnNum_2", "_btnNum_0", "_btnNum_0", "btnEnter"}
+                                        Click(dlg, strKey)
+                                    Next
+                                End Sub
+        Raise(Find(f, "lblRpm"), "DoubleClick", EventArgs.Empty)
+        Assert.Equal("1200", Trim(Find(f, "txtRpm").Text))
+        Reply("frmCustomize", "_cmdCustomize_0", "txtTc", "30", "txtTe", "-15")
+        Menu(f, "mnucustmize").PerformClick()
+        f.Dispose()
+        f = Open(0)
+        Assert.Equal({"30.0", "-15.0"}, {Find(f, "txtTc").Text, Find(f, "txtTe").Text})
+        f.Dispose()
+        IO.File.Delete("datascus.dat") : IO.File.Delete("datascusr1.dat")
+        Dim h As Form = Open(1)
+        Type(h, "txtTc", "35") : Type(h, "txtTe", "-40")
+        Reply("frmSideLoad", "_cmdSL_0", "txtSL", "10")
+        Menu(h, "mnuSideLoad").PerformClick()
+        Click(h, "cmdCalc")
+        Assert.Equal("サイドロード熱量" & vbTab & "[kW]" & vbTab & "10.00", Row("サイドロード熱量"))
+        h.Dispose()
+        G.gsngCSL = 0
+    End Sub
+
+    ' 5. 初期ファイル設定: 解説ページを RecipW.dat に足し、開き直して題と本文を読む (日本語の Windows と同じ
+    ' 文字コード 932 で書く)
+    <Fact>
+    Public Sub InitialFileKeepsManualPages()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
+        Dim f As Form = Open(0)
+        Dim strTitle As String = "選定の手順" & Now.Ticks Mod 1000
+        Answers("frmIniFile") = Sub(dlg)
+                                    Find(dlg, "cboTitl").Text = strTitle
+                                    Find(dlg, "txtManu").Text = "所要能力から機種を探す。"
+                                    Click(dlg, "_btnManu_0")
+                                    Click(dlg, "_btnFile_1")
+                                End Sub
+        Menu(f, "mnuInitFile").PerformClick()
+        Dim strText As String = ""
+        Answers("frmIniFile") = Sub(dlg)
+                                    Find(dlg, "cboTitl").Text = strTitle
+                                    Click(dlg, "btnDisp")
+                                    strText = Find(dlg, "txtManu").Text
+                                    Click(dlg, "_btnFile_1")
+                                End Sub
+        Menu(f, "mnuInitFile").PerformClick()
+        Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal("所要能力から機種を探す。", Trim(strText))
+        f.Dispose()
+    End Sub
+
+    ' 5. CO2 超臨界 (Refprop、ガスクーラー): FI 単位でも過熱度・ピンチ温度差は温度差として換算する
+    <Fact>
+    Public Sub GasCoolerInFahrenheitKeepsTemperatureDifferences()
+        Dim f As Form = Open(0, "Ejpn_Wjpn_Pjpn_Umyk_Lfac")
+        Menu(f, "_mnuUnit_2").PerformClick()
+        Reply("frmRefprop", "ok")
+        Menu(f, "mnuRefprop").PerformClick()
+        CType(Find(f, "cboRef"), ComboBox).Text = "CO2"
+        CType(Find(f, "cboSeri"), ComboBox).Text = "HT"
+        Reply("frmGusCooler", "_cmdFactor_0", "txtTpinch", "5.4")
+        Type(f, "txtTe", "14") : Type(f, "txtTc", "95")
+        Assert.True(G.gflgSuperCritical)
+        Assert.Equal(3.0, G.gsngdTPinch, 3)
+        Click(f, "cmdCalc")
+        Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "0.0", Row("過熱度"))
+        Menu(f, "mnuRefprop").PerformClick()
+        Menu(f, "_mnuUnit_0").PerformClick()
+        f.Dispose()
+    End Sub
+
+    ' 6. 単位系 SI/GI/FI の切替と、画面どうし・スクリューへの切替
+    <Fact>
+    Public Sub UnitSystemsAndScreenSwitching()
+        For i As Integer = 2 To 1 Step -1                     ' 計算できなかった (Tc = Te) 直後の切替
+            Dim h As Form = Open(i)
+            Click(h, "cmdCalc")
+            Menu(h, "_mnuUnit_2").PerformClick()
+            Menu(h, "_mnuUnit_0").PerformClick()
+            h.Dispose()
+        Next
+        Dim f As Form = Open(0)
+        Click(f, "cmdCalc")
+        Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
+        Click(f, "cmdCalc")
+        Dim dblKw As Double = Val(Find(f, "lblRTIndi").Text)
+        Menu(f, "_mnuUnit_2").PerformClick()
+        Assert.Equal("95.0", Find(f, "txtTc").Text)
+        Assert.InRange(Val(Find(f, "lblRTIndi").Text) / dblKw, 3.41, 3.42)      ' kBTU/H
+        Menu(f, "_mnuUnit_1").PerformClick()
+        Assert.InRange(Val(Find(f, "lblRTIndi").Text) / dblKw, 0.855, 0.865)    ' Mcal/h
+        Menu(f, "_mnuUnit_0").PerformClick()
+        Menu(f, "mnuReCom").PerformClick()
+        Assert.True(G.frmReCom_1.Visible And Not f.Visible)
+        G.frmReCom_1.mnuReSepa_Click(Nothing, Nothing)
+        Assert.True(G.frmReSepa_1.Visible And Not G.frmReCom_1.Visible)
+        G.frmReSepa_1.mnuScrew_Click(Nothing, Nothing)
+        Assert.True(Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart.Visible)
+        Global.CalroLio.My.MyProject.Forms.CalroLio_SCREWW_frmStart.Hide()
+        G.frmReSepa_1.Dispose()
+    End Sub
+
+    ' 7. 版の門 (Umyk): F5 で合言葉の画面が開き、違う合言葉では設定画面は開かない。設定画面 (門の先) の
+    ' 自動計算の選択は RecipW.dat に残り、開始画面が読み戻す。Upcg 版では F5 は何もしない
+    <Fact>
+    Public Sub EditionGateAndInitialSettings()
+        Open(0, "Ejpn_Wjpn_Pjpn_Upcg_Lfac").Dispose()
+        Recip.Show()
+        Dim blnAsked As Boolean = False
+        Answers("frmPWord") = Sub(dlg)
+                                  blnAsked = True
+                                  Find(dlg, "txtPassWord").Text = "wrong"
+                                  Click(dlg, "_btnAct_0")
+                              End Sub
+        Answers("frmIniFile") = Sub(dlg) dlg.Close()
+        Dim F5 As New KeyEventArgs(Keys.F5)
+        Raise(Recip, "KeyDown", F5)
+        Assert.False(blnAsked)
+        C.gstrEdition = "Ejpn_Wjpn_Pjpn_Umyk_Lfac"
+        Raise(Recip, "KeyDown", F5)
+        Assert.True(blnAsked)
+        Assert.Equal(0S, R.gflgPword)
+        Answers("frmIniFile") = Sub(dlg)
+                                    CType(Find(dlg, "_optCalc_0"), RadioButton).Checked = True
+                                    Click(dlg, "_btnFile_0")
+                                End Sub
+        R.gintInitFile = 10
+        Dim ini As New R.frmIniFile
+        ini.ShowDialog()
+        Recip.Hide() : Recip.Show()
+        Assert.Equal(-1S, G.gflgCalc)
+        G.gflgCalc = 0
+        R.basRECIPW.modEnvironmentWordPerformance()
+        Recip.Hide()
+    End Sub
 End Class
