@@ -6,15 +6,6 @@ Imports C = CalroLio.Common.basGlobal
 ' レシプロ計算の代替 (ATLRar1071) を三つの画面の経路で確かめる: 入力欄 → Inouts → 計算 → 結果表示と datarres.tmp
 Public Class RecipEngineTests
 
-    ' 実行器は dll の影の複製を動かすので、プログラムが GetAppPath で移る先にビルドのデータファイルを置く
-    Shared Sub New()
-        Dim strBuild As String = IO.Path.GetDirectoryName(New Uri(GetType(R.basRECIPW).Assembly.CodeBase).LocalPath)
-        Common.basCommon.GetAppPath()
-        For Each strFile As String In IO.Directory.GetFiles(strBuild)
-            If Not IO.File.Exists(IO.Path.GetFileName(strFile)) Then IO.File.Copy(strFile, IO.Path.GetFileName(strFile))
-        Next
-    End Sub
-
     ' 起動 (DraviDor) と開始画面 (frmRecipW) の Init と同じく字体と言葉ファイル (日本語版) を読み、ボタンと同じく
     ' 画面を置いて開く (画面の Init が一覧を埋める)。メッセージは出さない
     Private Function Open(Of T As Form)(ByVal f As T) As T
