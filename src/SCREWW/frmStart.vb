@@ -56,8 +56,6 @@ Friend Class frmStart
                 Call OpenTextFile(0)
                 Exit Sub
         End Select
-        ' Runs after the chosen screen has been shown.
-        Call InitializePublicValue()
     End Sub
 
     Private Sub cmdAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cmdAction_0.Click, _cmdAction_1.Click
@@ -76,6 +74,13 @@ Friend Class frmStart
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Select
     End Sub
+
+    ' VB6 の Cancel ボタンは非表示でも Esc で押された (.NET の CancelButton は表示中だけ)
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If keyData <> Keys.Escape Then Return MyBase.ProcessDialogKey(keyData)
+        cmdAction_Click(_cmdAction_1, EventArgs.Empty)
+        Return True
+    End Function
 
     Private Sub frmStart_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
     End Sub
