@@ -230,7 +230,7 @@ Public Class LauncherJobsTests
         Common.basCommon.GetAppPath()
         Common.gstrProjectId = Nothing : Common.gstrArea = Nothing : Common.gblnFlgRetrieve = False
         Dim strFiles() As String = {"datascus.dat", "datascuss1.dat"}
-        Dim strOld() As String = strFiles.Select(AddressOf IO.File.ReadAllText).ToArray()
+        Dim strOld() As String = strFiles.Select(Function(n) If(IO.File.Exists(n), IO.File.ReadAllText(n), Nothing)).ToArray()
         Dim s As SCREWW.frmSing = OpenSing()
         Dim blnStayed As Boolean
         Answer(Sub(d)
@@ -263,7 +263,7 @@ Public Class LauncherJobsTests
             Assert.Equal(30.0, SCREWW.gdblTc)
         Finally
             For i As Integer = 0 To 1
-                IO.File.WriteAllText(strFiles(i), strOld(i))
+                If strOld(i) Is Nothing Then IO.File.Delete(strFiles(i)) Else IO.File.WriteAllText(strFiles(i), strOld(i))
             Next
             Common.gblnFlgRetrieve = True
         End Try
