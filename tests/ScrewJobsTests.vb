@@ -479,6 +479,33 @@ Public Class ScrewJobsTests
             S.frmSing_1.Close()
         End Using
     End Sub
+    ' 吸込過熱度と圧力損失の設定は、プロジェクトの保存で失われず、開き直したプロジェクトにも戻る
+    <Fact>
+    Public Sub SuperHeatAndDropPressSettingsAreKeptWithTheProject()
+        Common.basCommon.GetAppPath()
+        IO.File.Delete(Project.basProjectFile.mcstrFileName)
+        Common.gstrProjectId = Nothing
+        Using d As New Dialogs
+            Dim frm As S.frmSing = OpenScreen(0)
+            d.Answer("frmSuperHeat", Fill("_optSh_1", {"txtSh", "2"}, "_cmdSh_0"))
+            frm.mnuSh.PerformClick()
+            d.Answer("frmDropPress", Fill("", {"txtDrPs", "0.01", "txtDrPd", "0.02"}, "_cmdAction_0"))
+            frm.mnuDropPress.PerformClick()
+            d.Answer("frmProjectInfo", Sub(f) Press(f, "btnOK"))
+            frm.ctlProject1.tsbNewProject.PerformClick()
+            Assert.True(G.gintFlgOptSh = 1 And G.gblnfrmSuperHeat And G.gblnfrmDropPress)
+            G.gintFlgOptSh = 0 : G.gblnfrmSuperHeat = False : G.gblnfrmDropPress = False
+            d.Answer("frmProjectList", Sub(f)
+                                           CType(f, Project.frmProjectList).lvwProject.Items(0).Selected = True
+                                           Press(f, "btnOK")
+                                       End Sub)
+            frm.ctlProject1.tsbRetrieve.PerformClick()
+            Assert.True(G.gintFlgOptSh = 1 And G.gblnfrmSuperHeat And G.gblnfrmDropPress)
+            S.frmSing_1.Close()
+        End Using
+        Common.gstrProjectId = Nothing
+    End Sub
+
     ' 8. 版の関門: F5 は Umyk 版でだけパスワード画面を開き、違うパスワードでは注記して特殊メニューを出さない (両画面)
     <Fact>
     Public Sub F5OpensThePasswordDialogOnlyInTheUmykEdition()

@@ -28,7 +28,7 @@ Partial Friend Class frmDropPress
 				' show them again.
 				gdblFlgTxtDrPdTemp = CDbl(txtDrPd.Text)
 				gdblFlgTxtDrPsTemp = CDbl(txtDrPs.Text)
-				gblnfrmDropPress = True
+				gblnfrmDropPressTemp = True
 				Me.Close()
 				
 			Case 1

@@ -55,10 +55,9 @@ Friend Class frmSuperHeat
                 ' Keeps the entry as typed, in the input unit, so Load can put it back when a
                 ' project is open.
                 gdblTxtShTemp = CDbl(txtSh.Text)
-
-                ' Cleared so the restore branch in Load is skipped until this flag is set True
-                ' again.
-                gblnfrmSuperHeat = False
+                gintFlgOptShTemp = gintFlgOptSh
+                ' Kept with the project like the other dialogs' flags (ControlToProject copies it).
+                gblnfrmSuperHeatTemp = True
 
                 Me.Close()
 
