@@ -70,8 +70,8 @@ Partial Module PRINTOUT
         '  単位の右端は 項目幅 + 項目タブ + 単位幅、データ巾は 500 か 1000
         mintUnitEndPosi = LeftMargin + sngWidth(0) + TabSpaceItem + sngWidth(1)
         If sngWidth(2) + Printer.TextWidth(" ") <= TabSpaceMin Then dataTab = TabSpaceMin Else dataTab = TabSpaceMax
-        '  RcPrintOut のサイドページ数 Int(条件数 / 条件数毎ページ + 0.9) が合うのは 10 条件/ページまで
-        mintCondPerPage = Math.Min(10, Int((Printer.ScaleWidth - RightMargin - mintUnitEndPosi) / dataTab))
+        '  1 ページの条件数は単位の右からページ右余白までに入るデータ巾の数
+        mintCondPerPage = Int((Printer.ScaleWidth - RightMargin - mintUnitEndPosi) / dataTab)
     End Sub
 
     ''' <summary>
