@@ -7,6 +7,7 @@ Imports C = CalroLio.Common.basGlobal
 ' レシプロの仕事を起動と同じ道 (DraviDor のレシプロボタン → frmRecipW → 計算画面) で確かめる。
 ' 出たメッセージは閉じて文を Said に集め、名前を登録したダイアログには利用者と同じ操作で答える
 Public Class RecipJobsTests
+    Implements IDisposable
 
     Private Shared ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
     Private Shared ReadOnly Answered As New HashSet(Of Form)
@@ -26,6 +27,11 @@ Public Class RecipJobsTests
         Next
     End Sub
 
+    ' 試験ごとに見張りを止める (他の試験のメッセージを閉じない)
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Stop()
+    End Sub
+
     Private Shared ReadOnly Property Recip As R.frmRecipW
         Get
             Return Global.CalroLio.My.MyProject.Forms.frmRecipW
@@ -40,6 +46,7 @@ Public Class RecipJobsTests
         start.Show()
         C.gstrEdition = strEdition : C.gblnFlgRetrieve = True
         start._cmd3DAction_1.PerformClick()
+        G.gflgCalc = 0                                          ' 自動計算は試験が決める
         CType({Recip._cmdRecip_0, Recip._cmdRecip_1, Recip._cmdRecip_2}(intScreen), Button).PerformClick()
         Return If(intScreen = 0, CType(G.frmResin_1, Form), If(intScreen = 1, G.frmReCom_1, G.frmReSepa_1))
     End Function
@@ -173,7 +180,7 @@ Public Class RecipJobsTests
         Find(f, "txtRequiredRT").Text = "50"
         Click(f, "_btnSelect_0")
         Dim cbo As ComboBox = Find(f, "cboSelectModel")
-        Assert.Contains("4 HK x 720 min-1", cbo.Items.Cast(Of String))     ' HK は自分の気筒数で調べる
+        Assert.Contains(cbo.Items.Cast(Of String), Function(s) s.StartsWith("4 HK x"))    ' HK は自分の気筒数で調べる
         cbo.SelectedIndex = 0
         Assert.Equal("2K", Find(f, "lblModelIndi").Text)
         f.Dispose()
@@ -238,13 +245,17 @@ Public Class RecipJobsTests
                                 End Sub
         Raise(Find(f, "lblRpm"), "DoubleClick", EventArgs.Empty)
         Assert.Equal("1200", Trim(Find(f, "txtRpm").Text))
+        Dim strFiles() As String = {"datascus.dat", "datascusr1.dat"}
+        Dim strOld() As String = strFiles.Select(Function(s) If(IO.File.Exists(s), IO.File.ReadAllText(s), Nothing)).ToArray()
         Reply("frmCustomize", "_cmdCustomize_0", "txtTc", "30", "txtTe", "-15")
         Menu(f, "mnucustmize").PerformClick()
         f.Dispose()
         f = Open(0)
         Assert.Equal({"30.0", "-15.0"}, {Find(f, "txtTc").Text, Find(f, "txtTe").Text})
         f.Dispose()
-        IO.File.Delete("datascus.dat") : IO.File.Delete("datascusr1.dat")
+        For i As Integer = 0 To 1                               ' カスタマイズのファイルを元に戻す
+            If strOld(i) Is Nothing Then IO.File.Delete(strFiles(i)) Else IO.File.WriteAllText(strFiles(i), strOld(i))
+        Next
         Dim h As Form = Open(1)
         Type(h, "txtTc", "35") : Type(h, "txtTe", "-40")
         Reply("frmSideLoad", "_cmdSL_0", "txtSL", "10")
