@@ -301,14 +301,14 @@ Public Class RecipJobsTests
         Menu(f, "_mnuUnit_2").PerformClick()
         Reply("frmRefprop", "ok")
         Menu(f, "mnuRefprop").PerformClick()
+        Reply("frmGusCooler", "_cmdFactor_0", "txtTpinch", "5.4")
         CType(Find(f, "cboRef"), ComboBox).Text = "CO2"
         CType(Find(f, "cboSeri"), ComboBox).Text = "HT"
-        Reply("frmGusCooler", "_cmdFactor_0", "txtTpinch", "5.4")
         Type(f, "txtTe", "14") : Type(f, "txtTc", "95")
         Assert.True(G.gflgSuperCritical)
         Assert.Equal(3.0, G.gsngdTPinch, 3)
         Click(f, "cmdCalc")
-        Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "0.0", Row("過熱度"))
+        Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "9.0", Row("過熱度"))     ' 既定の 5 K
         Menu(f, "mnuRefprop").PerformClick()
         Menu(f, "_mnuUnit_0").PerformClick()
         f.Dispose()
