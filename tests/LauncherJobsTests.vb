@@ -56,16 +56,21 @@ Public Class LauncherJobsTests
         XFlush(Display)
     End Sub
 
-    ''' <summary>Job 1: splash, captions and the font of datafont.dat; the marker files decide the buttons.</summary>
+    ''' <summary>Job 1: splash, dataenv.dat written and read back, captions and the font of datafont.dat; the marker files decide the buttons.</summary>
     <Fact>
     Public Sub StartShowsSplashCaptionsFontAndTheEditionsButtons()
         Common.basCommon.GetAppPath()
+        IO.File.Delete("dataenv.dat")
+        Common.gstrMycomwv = Nothing
         IO.File.WriteAllLines("datafont.dat", {"IPAGothic", "11", "False", "False", "False", "False", "0"})
         Dim blnSplash As Boolean
         AddHandler MyForms.frmOpening.VisibleChanged, Sub(s, e) blnSplash = blnSplash Or CType(s, Form).Visible
         Dim f As New DraviDor.frmStart
         f.Show()
         Assert.True(blnSplash)
+        Assert.Equal("Ejpn_Wjpn_Pjpn_Upcg_Lfac", Common.gstrEdition)
+        Assert.True(IO.File.Exists("dataenv.dat"))
+        Assert.Equal("DRAVIDOR " & Common.basCommon.GetVersionNumber(), Common.gstrMycomwv)
         Assert.Equal({"終了", "バージョン情報", "フォント", "スクリュー", "レシプロ", "取扱説明"},
                      {f._cmdAction_0.Text, f._cmdAction_1.Text, f._cmdAction_2.Text, f._lblTitle_0.Text, f._lblTitle_1.Text, f._lblTitle_3.Text})
         Assert.Equal("IPAGothic 11", f._cmdAction_0.Font.Name & " " & f._cmdAction_0.Font.SizeInPoints)
