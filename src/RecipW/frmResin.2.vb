@@ -429,6 +429,9 @@ Partial Friend Class frmResin
 
         mnuRefpropB.Enabled = False 'ADD 2010/12/11
 
+        ' Enabled is set from MnuScrollC, though the menu is hidden further down.
+        mnuScroll.Enabled = MnuScrollC.checked
+
         Linint.Visible = False      '2013.02.20
 
         _cliticalLine_0.Visible = False '2013/06/10

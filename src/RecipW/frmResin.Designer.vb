@@ -24,6 +24,7 @@ Partial Friend Class frmResin
 	Public WithEvents mnuReSepa As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuScrew As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuScroll As System.Windows.Forms.ToolStripMenuItem
+	Public MnuScrollC As New System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuf1 As System.Windows.Forms.ToolStripSeparator
 	Public WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
