@@ -144,7 +144,7 @@ Namespace ATLRas1005
             Dim dblEta As Double = Math.Max(0.2, (0.82 - 0.1 * Math.Abs(Math.Log(dblPi / s.Vi ^ dblK))) * (0.55 + 0.45 * dblLo))
             s.Lad = s.G * RefProps.IsentropicWork(strRef, dblT1, dblP1, dblP2) / 860
             s.W = s.Lad / dblEta * CDbl(v(157 + k))
-            s.Lis = dblP1 * 98066.5 * s.Qvs / 3600 * Math.Log(dblPi) / 1000
+            s.Lis = New ATLStandardization210.Thermodynamics().IsothermalCompression(dblP1, dblP2, s.Qvs)
             Dim dblTa As Double = dblT1 + (RefProps.DischargeTemp(strRef, dblT1, dblP1, dblP2) - dblT1) / dblEta
             s.Td = dblTa
             ' 油インジェクションは吐出ガスを油温側へ冷やし、その分を油が持ち去る
