@@ -86,7 +86,7 @@ Public Class ControlsTests
     End Function
 
     ''' <summary>True when the page image has printed (dark) dots in the band from y1 to y2 (fractions of the page).</summary>
-    Private Function Inked(strFile As String, y1 As Double, y2 As Double) As Boolean
+    Friend Shared Function Inked(strFile As String, y1 As Double, y2 As Double) As Boolean
         Using bmp As New Bitmap(strFile)
             For y As Integer = CInt(bmp.Height * y1) To CInt(bmp.Height * y2) - 1 Step 2
                 For x As Integer = 0 To bmp.Width - 1 Step 2

@@ -5,31 +5,15 @@ Imports G = CalroLio.RecipW.basGlobal
 Imports C = CalroLio.Common.basGlobal
 
 ' レシプロの仕事を起動と同じ道 (DraviDor のレシプロボタン → frmRecipW → 計算画面) で確かめる。
-' 出たメッセージは閉じて文を Said に集め、名前を登録したダイアログには利用者と同じ操作で答える
+' 出たメッセージは閉じて文を Boxes.Shown に集め、名前を登録したダイアログには利用者と同じ操作で答える
 Public Class RecipJobsTests
     Implements IDisposable
 
-    Private Shared ReadOnly Answers As New Dictionary(Of String, Action(Of Form))
-    Private Shared ReadOnly Answered As New HashSet(Of Form)
-    Private Shared Said As String = ""
-    Private Shared WithEvents Watch As New Timer With {.Interval = 100}
-
-    Private Shared Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
-        Answered.RemoveWhere(Function(frm) Not frm.Visible)
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If frm.GetType().Name = "MessageBoxForm" Then          ' Mono の MsgBox
-                Said &= frm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm) & vbLf
-                frm.Close()
-            ElseIf frm.Visible AndAlso Answers.ContainsKey(frm.Name) AndAlso Answered.Add(frm) Then
-                Dim dlg As Form = frm
-                dlg.BeginInvoke(Sub() Answers(dlg.Name)(dlg))
-            End If
-        Next
-    End Sub
+    Private ReadOnly Boxes As New ScrewJobsTests.Dialogs
 
     ' 試験ごとに見張りを止める (他の試験のメッセージを閉じない)
     Public Sub Dispose() Implements IDisposable.Dispose
-        Watch.Stop()
+        Boxes.Dispose()
     End Sub
 
     Private Shared ReadOnly Property Recip As R.frmRecipW
@@ -41,7 +25,7 @@ Public Class RecipJobsTests
     ' 起動画面のレシプロボタンで開始画面を開き、画面ボタン (0 単段, 1 単機二段, 2 組合せ二段) で計算画面を開く。
     ' 版は起動が決めたものを試しの版で置き換える
     Private Function Open(ByVal intScreen As Integer, Optional ByVal strEdition As String = "Ejpn_Wjpn_Pjpn_Upcg_Lfac") As Form
-        Watch.Start() : Answers.Clear() : Said = ""
+        Boxes.Shown.Clear()
         Dim start As DraviDor.frmStart = Global.CalroLio.My.MyProject.Forms.CalroLio_DraviDor_frmStart
         start.Show()
         C.gstrEdition = strEdition : C.gblnFlgRetrieve = True
@@ -69,18 +53,14 @@ Public Class RecipJobsTests
         Raise(Find(frm, strBox), "Leave", EventArgs.Empty)
     End Sub
 
-    Private Shared Sub Click(ByVal frm As Form, ByVal strButton As String)
-        CType(Find(frm, strButton), Button).PerformClick()
-    End Sub
-
     ' ダイアログの入力欄を埋めてボタンを押す答え
-    Private Shared Sub Reply(ByVal strDialog As String, ByVal strButton As String, ParamArray ByVal astrBoxText() As String)
-        Answers(strDialog) = Sub(dlg)
-                                 For i As Integer = 0 To astrBoxText.Length - 1 Step 2
-                                     Find(dlg, astrBoxText(i)).Text = astrBoxText(i + 1)
-                                 Next
-                                 Click(dlg, strButton)
-                             End Sub
+    Private Sub Reply(ByVal strDialog As String, ByVal strButton As String, ParamArray ByVal astrBoxText() As String)
+        Boxes.Answer(strDialog, Sub(dlg)
+                                    For i As Integer = 0 To astrBoxText.Length - 1 Step 2
+                                        Find(dlg, astrBoxText(i)).Text = astrBoxText(i + 1)
+                                    Next
+                                    ScrewJobsTests.Press(dlg, strButton)
+                                End Sub)
     End Sub
 
     Private Shared Function Result() As String
@@ -121,11 +101,11 @@ Public Class RecipJobsTests
             Type(f, "txtTc", "35") : Type(f, "txtTe", If(i = 0, "-10", "-40"))
             Dim strRT As String = Find(f, "lblRTIndi").Text
             Assert.NotEqual("", strRT)
-            Assert.Contains("アンモニア冷媒で計算しています。", Said)
+            Assert.Contains("アンモニア冷媒で計算しています。", String.Join(vbLf, Boxes.Shown))
             Type(f, If(i = 2, "txtRpmL", "txtRpm"), "1200")
             Assert.True(Val(Find(f, "lblRTIndi").Text) > Val(strRT))
             CType(Find(f, "cboRef"), ComboBox).Text = "R22"
-            Click(f, "cmdCalc")
+            ScrewJobsTests.Press(f, "cmdCalc")
             Assert.Equal("冷媒" & vbTab & "R22", Row("冷媒"))
             f.Dispose()
         Next
@@ -151,34 +131,27 @@ Public Class RecipJobsTests
         f.Dispose()
     End Sub
 
-    ' 印字された点 (暗い点) がページ上部にあるか
-    Private Shared Function Inked(ByVal strFile As String) As Boolean
-        Using bmp As New Drawing.Bitmap(strFile)
-            Return Enumerable.Range(0, bmp.Height \ 20).Any(Function(y) Enumerable.Range(0, bmp.Width \ 4).Any(Function(x) bmp.GetPixel(x * 4, y * 4).GetBrightness() < 0.5))
-        End Using
-    End Function
-
     ' 4. 詳細結果 (表・コピー)、印刷、繰り返し計算、所要能力からの機種検索
     <Fact>
     Public Sub DetailPrintRepeatAndModelSearch()
         Dim f As Form = Open(0)
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
-        Click(f, "cmdCalc")
-        Click(f, "cmdIndi")
+        ScrewJobsTests.Press(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdIndi")
         With R.frmDResultInstance(R.MFrmDResultCount - 1).grdDResult
             .Row = 3 : .Col = 1 : .RowSel = 3 : .ColSel = 2
         End With
         R.frmDResultInstance(R.MFrmDResultCount - 1).mnuCopyItem_Click(Nothing, Nothing)
         Assert.Equal("機種" & vbTab & "2K", Clipboard.GetText())
         IO.File.Delete("print_RECIPW_1.png")
-        Click(f, "cmdPrint")                                  ' 1 条件でも 1 ページに印字する
-        Assert.True(Inked("print_RECIPW_1.png"))
+        ScrewJobsTests.Press(f, "cmdPrint")                                  ' 1 条件でも 1 ページに印字する
+        Assert.True(ControlsTests.Inked("print_RECIPW_1.png", 0, 0.2))
         Reply("frmRepeat", "_btnAct_0", "txtRpmS", "1000", "txtRpmE", "1200", "txtRpmD", "200")
         Menu(f, "mnuCalc").PerformClick()
         Assert.Equal("回転数" & vbTab & "[min-1]" & vbTab & " 1000" & vbTab & " 1200", Row("回転数"))
         Menu(f, "mnuSelectModel").PerformClick()
         Find(f, "txtRequiredRT").Text = "50"
-        Click(f, "_btnSelect_0")
+        ScrewJobsTests.Press(f, "_btnSelect_0")
         Dim cbo As ComboBox = Find(f, "cboSelectModel")
         Assert.Contains(cbo.Items.Cast(Of String), Function(s) s.StartsWith("4 HK x"))    ' HK は自分の気筒数で調べる
         cbo.SelectedIndex = 0
@@ -196,11 +169,11 @@ Public Class RecipJobsTests
         Dim f As Form = Open(0)
         CType(Find(f, "cboSeri"), ComboBox).Text = "L"
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10") : Type(f, "txtSh", "5")
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Assert.DoesNotContain(strExpected, Result())
         Reply(strDialog, strButton, strBox, strValue)
         Menu(f, strMenu).PerformClick()
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Contains(strExpected, Result())
         f.Dispose()
         G.gsngEvCoeff = 1 : G.gsngDrPs = 0 : G.gblnFlgGD2 = False
@@ -217,10 +190,10 @@ Public Class RecipJobsTests
     Public Sub OptionMenusChangeTheResult(strMenu As String, strExpected As String)
         Dim f As Form = Open(0)
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Assert.DoesNotContain(strExpected, Result())
         Menu(f, strMenu).PerformClick()
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Contains(strExpected, Result())
         f.Dispose()
     End Sub
@@ -230,19 +203,19 @@ Public Class RecipJobsTests
         Dim f As Form = Open(0)
         CType(Find(f, "cboSeri"), ComboBox).Text = "L"
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
-        Answers("frmRstrq") = Sub(dlg)
-                                  CType(dlg, R.frmRstrq).mnuDetail_Click(Nothing, Nothing)
-                                  CType(dlg, R.frmRstrq).mnuExit_Click(Nothing, Nothing)
-                              End Sub
+        Boxes.Answer("frmRstrq", Sub(dlg)
+                                     CType(dlg, R.frmRstrq).mnuDetail_Click(Nothing, Nothing)
+                                     CType(dlg, R.frmRstrq).mnuExit_Click(Nothing, Nothing)
+                                 End Sub)
         Menu(f, "mnuRSTrq").PerformClick()
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Assert.StartsWith("To" & vbTab & "[N.m]" & vbTab, Row("To"))
         R.gstrdetail = "off"
-        Answers("frmInpCalc") = Sub(dlg)
-                                    For Each strKey As String In {"_btnNum_1", "_btnNum_2", "_btnNum_0", "_btnNum_0", "btnEnter"}
-                                        Click(dlg, strKey)
-                                    Next
-                                End Sub
+        Boxes.Answer("frmInpCalc", Sub(dlg)
+                                       For Each strKey As String In {"_btnNum_1", "_btnNum_2", "_btnNum_0", "_btnNum_0", "btnEnter"}
+                                           ScrewJobsTests.Press(dlg, strKey)
+                                       Next
+                                   End Sub)
         Raise(Find(f, "lblRpm"), "DoubleClick", EventArgs.Empty)
         Assert.Equal("1200", Trim(Find(f, "txtRpm").Text))
         Dim strFiles() As String = {"datascus.dat", "datascusr1.dat"}
@@ -260,7 +233,7 @@ Public Class RecipJobsTests
         Type(h, "txtTc", "35") : Type(h, "txtTe", "-40")
         Reply("frmSideLoad", "_cmdSL_0", "txtSL", "10")
         Menu(h, "mnuSideLoad").PerformClick()
-        Click(h, "cmdCalc")
+        ScrewJobsTests.Press(h, "cmdCalc")
         Assert.Equal("サイドロード熱量" & vbTab & "[kW]" & vbTab & "10.00", Row("サイドロード熱量"))
         h.Dispose()
         G.gsngCSL = 0
@@ -274,20 +247,20 @@ Public Class RecipJobsTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
         Dim f As Form = Open(0)
         Dim strTitle As String = "選定の手順" & Now.Ticks Mod 1000
-        Answers("frmIniFile") = Sub(dlg)
-                                    Find(dlg, "cboTitl").Text = strTitle
-                                    Find(dlg, "txtManu").Text = "所要能力から機種を探す。"
-                                    Click(dlg, "_btnManu_0")
-                                    Click(dlg, "_btnFile_1")
-                                End Sub
+        Boxes.Answer("frmIniFile", Sub(dlg)
+                                       Find(dlg, "cboTitl").Text = strTitle
+                                       Find(dlg, "txtManu").Text = "所要能力から機種を探す。"
+                                       ScrewJobsTests.Press(dlg, "_btnManu_0")
+                                       ScrewJobsTests.Press(dlg, "_btnFile_1")
+                                   End Sub)
         Menu(f, "mnuInitFile").PerformClick()
         Dim strText As String = ""
-        Answers("frmIniFile") = Sub(dlg)
-                                    Find(dlg, "cboTitl").Text = strTitle
-                                    Click(dlg, "btnDisp")
-                                    strText = Find(dlg, "txtManu").Text
-                                    Click(dlg, "_btnFile_1")
-                                End Sub
+        Boxes.Answer("frmIniFile", Sub(dlg)
+                                       Find(dlg, "cboTitl").Text = strTitle
+                                       ScrewJobsTests.Press(dlg, "btnDisp")
+                                       strText = Find(dlg, "txtManu").Text
+                                       ScrewJobsTests.Press(dlg, "_btnFile_1")
+                                   End Sub)
         Menu(f, "mnuInitFile").PerformClick()
         Threading.Thread.CurrentThread.CurrentCulture = culture
         Assert.Equal("所要能力から機種を探す。", Trim(strText))
@@ -307,7 +280,7 @@ Public Class RecipJobsTests
         Type(f, "txtTe", "14") : Type(f, "txtTc", "95")
         Assert.True(G.gflgSuperCritical)
         Assert.Equal(3.0, G.gsngdTPinch, 3)
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "9.0", Row("過熱度"))     ' 既定の 5 K
         Menu(f, "mnuRefprop").PerformClick()
         Menu(f, "_mnuUnit_0").PerformClick()
@@ -319,15 +292,15 @@ Public Class RecipJobsTests
     Public Sub UnitSystemsAndScreenSwitching()
         For i As Integer = 2 To 1 Step -1                     ' 計算できなかった (Tc = Te) 直後の切替
             Dim h As Form = Open(i)
-            Click(h, "cmdCalc")
+            ScrewJobsTests.Press(h, "cmdCalc")
             Menu(h, "_mnuUnit_2").PerformClick()
             Menu(h, "_mnuUnit_0").PerformClick()
             h.Dispose()
         Next
         Dim f As Form = Open(0)
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
-        Click(f, "cmdCalc")
+        ScrewJobsTests.Press(f, "cmdCalc")
         Dim dblKw As Double = Val(Find(f, "lblRTIndi").Text)
         Menu(f, "_mnuUnit_2").PerformClick()
         Assert.Equal("95.0", Find(f, "txtTc").Text)
@@ -352,12 +325,12 @@ Public Class RecipJobsTests
         Open(0, "Ejpn_Wjpn_Pjpn_Upcg_Lfac").Dispose()
         Recip.Show()
         Dim blnAsked As Boolean = False
-        Answers("frmPWord") = Sub(dlg)
-                                  blnAsked = True
-                                  Find(dlg, "txtPassWord").Text = "wrong"
-                                  Click(dlg, "_btnAct_0")
-                              End Sub
-        Answers("frmIniFile") = Sub(dlg) dlg.Close()
+        Boxes.Answer("frmPWord", Sub(dlg)
+                                     blnAsked = True
+                                     Find(dlg, "txtPassWord").Text = "wrong"
+                                     ScrewJobsTests.Press(dlg, "_btnAct_0")
+                                 End Sub)
+        Boxes.Answer("frmIniFile", Sub(dlg) dlg.Close())
         Dim F5 As New KeyEventArgs(Keys.F5)
         Raise(Recip, "KeyDown", F5)
         Assert.False(blnAsked)
@@ -365,10 +338,10 @@ Public Class RecipJobsTests
         Raise(Recip, "KeyDown", F5)
         Assert.True(blnAsked)
         Assert.Equal(0S, R.gflgPword)
-        Answers("frmIniFile") = Sub(dlg)
-                                    CType(Find(dlg, "_optCalc_0"), RadioButton).Checked = True
-                                    Click(dlg, "_btnFile_0")
-                                End Sub
+        Boxes.Answer("frmIniFile", Sub(dlg)
+                                       CType(Find(dlg, "_optCalc_0"), RadioButton).Checked = True
+                                       ScrewJobsTests.Press(dlg, "_btnFile_0")
+                                   End Sub)
         R.gintInitFile = 10
         Dim ini As New R.frmIniFile
         ini.ShowDialog()
