@@ -197,19 +197,29 @@ Public Class RecipJobsTests
         Assert.Contains(strExpected, Result())
         f.Dispose()
     End Sub
-    ' 5. 起動トルク (詳細を結果に)、サイドロード、電卓、カスタマイズ (次の画面の初期値)
+    ' 5. 起動トルク (印刷は PDF プリンタ stubs/pdf-printer へ、詳細を結果に)、サイドロード、電卓、カスタマイズ (次の画面の初期値)
     <Fact>
     Public Sub TorqueSideLoadCalculatorAndCustomize()
         Dim f As Form = Open(0)
         CType(Find(f, "cboSeri"), ComboBox).Text = "L"
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
+        Dim strPdf As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim strOldPdf() As String = If(IO.Directory.Exists(strPdf), IO.Directory.GetFiles(strPdf, "*.pdf"), {})
         Boxes.Answer("frmRstrq", Sub(dlg)
+                                     CType(dlg, R.frmRstrq).mnuPrint_Click(Nothing, Nothing)
                                      CType(dlg, R.frmRstrq).mnuDetail_Click(Nothing, Nothing)
                                      CType(dlg, R.frmRstrq).mnuExit_Click(Nothing, Nothing)
                                  End Sub)
         Menu(f, "mnuRSTrq").PerformClick()
         ScrewJobsTests.Press(f, "cmdCalc")
         Assert.StartsWith("To" & vbTab & "[N.m]" & vbTab, Row("To"))
+        Dim strNewPdf() As String = {}
+        For i As Integer = 1 To 300                             ' 印刷の列は後から PDF を書く
+            If IO.Directory.Exists(strPdf) Then strNewPdf = IO.Directory.GetFiles(strPdf, "*.pdf").Except(strOldPdf).Where(Function(s) IO.File.ReadAllText(s).TrimEnd().EndsWith("%%EOF")).ToArray()
+            If strNewPdf.Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Single(strNewPdf)
         R.gstrdetail = "off"
         Boxes.Answer("frmInpCalc", Sub(dlg)
                                        For Each strKey As String In {"_btnNum_1", "_btnNum_2", "_btnNum_0", "_btnNum_0", "btnEnter"}
