@@ -107,11 +107,15 @@ Public Class ScrewJobsTests
         Run(frm, "tvwModel_NodeMouseClick", tvw, New TreeNodeMouseClickEventArgs(nod, MouseButtons.Left, 1, 0, 0))
     End Sub
 
-    ' 2. 単段の計算: 温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が結果を動かし、警告 (#T#) は警告欄に出る
+    ' 2. 単段の計算: 範囲外の Tc は警告 13 で限界値に直り、温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が
+    ' 結果を動かし、警告 (#T#) は警告欄に出る
     <Fact>
     Public Sub SingleStageScreenComputesFromEachInput()
         Using d As New Dialogs
             Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "70")
+            Assert.Contains("凝縮温度が使用範囲外です。", d.Shown)
+            Assert.Equal("58.5", frm.txtTc.Text)
             Enter(frm, "txtTc", "35") : Enter(frm, "txtTe", "-10")
             Dim dblRt As Double = CDbl(frm.txtRt.Text)
             Assert.InRange(dblRt, 100.0, 2000.0)
