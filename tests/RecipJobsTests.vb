@@ -351,4 +351,37 @@ Public Class RecipJobsTests
         R.basRECIPW.modEnvironmentWordPerformance()
         Recip.Hide()
     End Sub
+
+    ' 2. 使用範囲: 範囲外の吐出圧力・回転数は限界値に直され、保護解除で計算すると回転数の限界の言葉が結果に入る
+    <Fact>
+    Public Sub OutOfRangeSpeedAndPressureAreLimited()
+        Dim f As R.frmResin = Open(0)
+        Type(f, "txtTe", "-10") : Type(f, "txtTc", "60")        ' NH3 60 °C は K の最高吐出圧力を超える
+        Assert.InRange(Val(f.txtTc.Text), 45, 55)
+        Type(f, "txtRpm", "2500")
+        Assert.Equal("1800", Trim(f.txtRpm.Text))
+        Menu(f, "mnuProtect").PerformClick()
+        Type(f, "txtRpm", "2500")
+        ScrewJobsTests.Press(f, "cmdCalc")
+        Assert.Equal("2500", Trim(f.txtRpm.Text))
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 224), Result())
+        f.Dispose()
+    End Sub
+
+    ' 2. 計算できない点: 単段は致命的エラーで結果を出さず、二段は計算不能 (52 = 0) の列に印を書く
+    <Fact>
+    Public Sub ImpossiblePointsAreReported()
+        Dim f As Form = Open(0)
+        Type(f, "txtTe", "-60") : Type(f, "txtTc", "45")         ' 圧力比が大きすぎて体積効率がない
+        ScrewJobsTests.Press(f, "cmdCalc")
+        Assert.True(G.gblnFlgFatalErr)
+        Assert.Equal("", Find(f, "lblRTIndi").Text)
+        f.Dispose()
+        Dim h As Form = Open(1)
+        Type(h, "txtTe", "-40") : Type(h, "txtTc", "35") : Type(h, "txtScm", "60")   ' 中間冷却器で過冷却できない
+        ScrewJobsTests.Press(h, "cmdCalc")
+        Assert.False(G.gblnFlgFatalErr)
+        Assert.Contains(vbTab & "XXXXX", Result())               ' 計算不能の列の印
+        h.Dispose()
+    End Sub
 End Class
