@@ -220,9 +220,15 @@ Public Class LauncherJobsTests
         Answer(AddressOf ChooseFirst, AddressOf bar.tsbRetrieve.PerformClick)
         Assert.Equal(38.0, SCREWW.gdblTc)
         Assert.EndsWith("Project:Plant A", SCREWW.frmSing_1.Text)
-        ' Delete removes it after Yes in the confirmation
+        ' Delete asks first: after No the list stays open and the project is kept; Yes removes it
         bar = SCREWW.frmSing_1.ctlProject1
-        Answer(Sub(d) Answer(Sub(c) CType(c, frmProjectDeleteConfirm).btnYes.PerformClick(), Sub() ChooseFirst(d)), AddressOf bar.tsbDelete.PerformClick)
+        Dim blnKept As Boolean
+        Answer(Sub(d)
+                   Answer(Sub(c) CType(c, frmProjectDeleteConfirm).btnNo.PerformClick(), Sub() ChooseFirst(d))
+                   blnKept = d.Visible And Projects().Length = 1
+                   Answer(Sub(c) CType(c, frmProjectDeleteConfirm).btnYes.PerformClick(), Sub() ChooseFirst(d))
+               End Sub, AddressOf bar.tsbDelete.PerformClick)
+        Assert.True(blnKept)
         Assert.Empty(Projects())
         Assert.Null(Common.gstrProjectId)
         SCREWW.frmSing_1.Close()
@@ -274,22 +280,25 @@ Public Class LauncherJobsTests
         End Try
     End Sub
 
-    ''' <summary>Job 5: the progress window shows while SCREWW starts; its Cancel stops RecipW's CO2 search.</summary>
+    ''' <summary>Job 5: the progress window shows while SCREWW starts (without its Cancel); its Cancel stops RecipW's CO2 search.</summary>
     <Fact>
     Public Sub ProgressWindowShowsAndItsStopIsHonoured()
         Common.basCommon.GetAppPath()
         DraviDor.basDravidor.Main()
         Common.gblnFlgRetrieve = False
-        Dim blnShown As Boolean, ind As Form = MyForms.frmIndicator
-        AddHandler ind.VisibleChanged, Sub(s, e) blnShown = blnShown Or ind.Visible
+        Dim blnShown, blnStop As Boolean, ind As Common.frmIndicator = MyForms.frmIndicator
+        AddHandler ind.VisibleChanged, Sub(s, e)
+                                           blnShown = blnShown Or ind.Visible
+                                           blnStop = blnStop Or ind.cmdStop.Visible
+                                       End Sub
         MyForms.CalroLio_SCREWW_frmStart.Show()
-        Assert.True(blnShown And ind.IsDisposed)
+        Assert.True(blnShown And Not blnStop And ind.IsDisposed)
         MyForms.CalroLio_SCREWW_frmStart.Close()
         ' Cancel at the first step: the search ends, keeps the entry pressure and reports failure
         Dim sngPc As Single = 100
         Host.BeginInvoke(Sub()
                              ind = MyForms.frmIndicator
-                             CType(ind, Common.frmIndicator).cmdStop.PerformClick()
+                             ind.cmdStop.PerformClick()
                          End Sub)
         RecipW.basRECIPW.modCo2GusCoolerPdcla("R744", 0, 0, 5, -5, 30, sngPc)
         Assert.Equal(100.0F, sngPc)
