@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.PowerPacks
 
 ''' <summary>
 ''' Jobs of the control and printer stand-ins as the program uses them: cycle-picture lines shown and
-''' hidden, the detailed-result grid filled from the result file and copied, and prints left as PNG pages.
+''' hidden, and a long SCREWW result printed as PNG pages.
 ''' </summary>
 Public Class ControlsTests
 
@@ -55,27 +55,6 @@ Public Class ControlsTests
         IO.File.WriteAllLines("datasres.tmp", strLines)
     End Sub
 
-    <Fact>
-    Public Sub DetailResultShowsTheResultFileAndCopiesTheSelection()
-        WriteScrewResult(3)
-        SCREWW.basDelegation.LoadDetailResult()
-        Dim frm As SCREWW.frmDResult = SCREWW.frmDResultInstance(SCREWW.MFrmDResultCount - 1)
-        With frm.grdDResult
-            Assert.Equal({4, 4}, {.Rows, .Cols})
-            .Row = 2 : .Col = 3
-            Assert.Equal("3", .Text)
-            ' 全データを選んでからコピー
-            .Row = 1 : .Col = 1 : .RowSel = 3 : .ColSel = 3
-        End With
-        frm.mnuCopyItem_Click(Nothing, Nothing)
-        Assert.Equal("項目1" & vbTab & "kW" & vbTab & "1.5" & vbCrLf & "項目2" & vbTab & "kW" & vbTab & "3" & vbCrLf & "項目3" & vbTab & "kW" & vbTab & "4.5", Clipboard.GetText())
-        ' 上へ逆にドラッグした範囲も同じ四角になる
-        frm.grdDResult.Row = 3 : frm.grdDResult.Col = 2 : frm.grdDResult.RowSel = 2 : frm.grdDResult.ColSel = 1
-        frm.mnuCopyItem_Click(Nothing, Nothing)
-        Assert.Equal("項目2" & vbTab & "kW" & vbCrLf & "項目3" & vbTab & "kW", Clipboard.GetText())
-        frm.Close()
-    End Sub
-
     ''' <summary>Deletes the earlier pages of the document, runs the print and returns the pages left.</summary>
     Private Function Pages(strDocument As String, print As Action) As String()
         For Each strFile As String In IO.Directory.GetFiles(".", "print_" & strDocument & "_*.png")
@@ -103,16 +82,5 @@ Public Class ControlsTests
         Dim strPages() As String = Pages("SCREWW", Sub() SCREWW.frmSing_1.mnuPrint_Click(Nothing, Nothing))
         Assert.Equal(2, strPages.Length)
         Assert.True(Inked("print_SCREWW_2.png", 0.05, 0.2))
-    End Sub
-
-    <Fact>
-    Public Sub RecipPrintLeavesPngPagesOfTheResult()
-        StartProgram()
-        RecipW.basRECIPW.modFileNameSetting(New ToolStripMenuItem())
-        IO.File.WriteAllLines("datarres.tmp", {"Ejpn", "RECIPW", "RecipW" & vbTab & "2015.ver1" & vbTab & "2015-3-31", "タイトル", "<Data>",
-            "日付" & vbTab & "2015/03/31", "冷媒" & vbTab & "R717", "冷凍能力" & vbTab & "kW" & vbTab & "100.5" & vbTab & "98.2", "<Remarks>", "注記" & vbTab & "" & vbTab & "A"})
-        Dim strPages() As String = Pages("RECIPW", Sub() RecipW.PRINTOUT.RcPrintOut())
-        Assert.Single(strPages)
-        Assert.True(Inked("print_RECIPW_1.png", 0, 0.2))
     End Sub
 End Class

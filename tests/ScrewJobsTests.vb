@@ -197,7 +197,7 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
-    ' 3. 詳細結果: 計算結果のファイルを表に出し、名前を付けて保存 (タイトル + "IS" + 表)、コピー、印刷 (PNG ページ)
+    ' 3. 詳細結果: 計算結果のファイルを表に出し、名前を付けて保存 (タイトル + "IS" + 表)、2 行のコピー、印刷 (PNG ページ)
     <Fact>
     Public Sub DetailResultShowsSavesCopiesAndPrintsTheResult()
         Using d As New Dialogs
@@ -219,10 +219,10 @@ Public Class ScrewJobsTests
             Dim strSaved() As String = IO.File.ReadAllLines(strFile)
             Assert.Equal({"案件A", "IS", strRows(0)}, strSaved.Take(3))
             With frmResult.grdDResult
-                .Row = 6 : .Col = 1 : .RowSel = 6 : .ColSel = 3
+                .Row = 6 : .Col = 1 : .RowSel = 7 : .ColSel = 3
             End With
             frmResult.mnuCopyItem.PerformClick()
-            Assert.Equal(strRows(5), Clipboard.GetText())
+            Assert.Equal(strRows(5) & vbCrLf & strRows(6), Clipboard.GetText())     ' 行の区切りは CR LF
             Dim strPage As String = "print_SCREWW_1.png"
             IO.File.Delete(strPage)
             frmResult.mnuPrint.PerformClick()
