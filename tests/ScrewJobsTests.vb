@@ -294,11 +294,9 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
-    ' 5. 表示: SI/GI/FI で単位、警告音、詳細、English で英語の単語ファイル; カスタマイズの Tc は次に開く画面の初期値
+    ' 5. 表示: SI/GI/FI で単位、警告音、詳細、English で英語の単語ファイル (カスタマイズは LauncherJobsTests)
     <Fact>
-    Public Sub ViewMenusChangeUnitsLanguageAndDefaults()
-        Dim strFiles() As String = {"datascus.dat", "datascuss1.dat"}
-        Dim strKept() As String = strFiles.Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+    Public Sub ViewMenusChangeUnitsBeepDetailAndLanguage()
         Using d As New Dialogs
             Dim frm As S.frmSing = OpenScreen(0)
             Enter(frm, "txtTc", "35")
@@ -316,19 +314,8 @@ Public Class ScrewJobsTests
             Assert.Equal({"File", "Capacity"}, {frm.mnuFile.Text, frm.lblRT.Text})
             frm.mnuUSIndi.PerformClick()
             Assert.Equal("ファイル", frm.mnuFile.Text)
-            d.Answer("frmCustomize", Sub(f)
-                                         f.Controls.Find("txtTc", True)(0).Text = "40"
-                                         Press(f, "_cmdCustomize_0")
-                                     End Sub)
-            frm.mnuCustomize.PerformClick()
-            frm.Close()
-            frm = OpenScreen(0)
-            Assert.Equal("40.0", frm.txtTc.Text)
             frm.Close()
         End Using
-        For i As Integer = 0 To 1
-            IO.File.WriteAllText(strFiles(i), strKept(i))
-        Next
     End Sub
     ' 詳細結果ファイルの行 (項目 タブ 単位 タブ 値)
     Private Shared Function Result(ByVal ParamArray strCells() As String) As Boolean
