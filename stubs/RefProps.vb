@@ -77,10 +77,6 @@ Namespace ATLRefcat913
             Return Fl(strRef).Tc - TK
         End Function
 
-        Function CriticalPres(ByVal strRef As String) As Double
-            Return Fl(strRef).Pc / KGF
-        End Function
-
         ' Lee-Kesler: ln Pr = f0(Tr) + ω f1(Tr)
         Private Function LnPr(ByVal f As Fluid, ByVal Tr As Double) As Double
             Return 5.92714 - 6.09648 / Tr - 1.28862 * Math.Log(Tr) + 0.169347 * Tr ^ 6 _
