@@ -107,11 +107,15 @@ Public Class ScrewJobsTests
         Run(frm, "tvwModel_NodeMouseClick", tvw, New TreeNodeMouseClickEventArgs(nod, MouseButtons.Left, 1, 0, 0))
     End Sub
 
-    ' 2. 単段の計算: 温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が結果を動かし、警告 (#T#) は警告欄に出る
+    ' 2. 単段の計算: 範囲外の Tc は警告 13 で限界値に直り、温度・回転数・負荷・圧力・エコノマイザ・機種・冷媒の各入力が
+    ' 結果を動かし、警告 (#T#) は警告欄に出る
     <Fact>
     Public Sub SingleStageScreenComputesFromEachInput()
         Using d As New Dialogs
             Dim frm As S.frmSing = OpenScreen(0)
+            Enter(frm, "txtTc", "70")
+            Assert.Contains("凝縮温度が使用範囲外です。", d.Shown)
+            Assert.Equal("58.5", frm.txtTc.Text)
             Enter(frm, "txtTc", "35") : Enter(frm, "txtTe", "-10")
             Dim dblRt As Double = CDbl(frm.txtRt.Text)
             Assert.InRange(dblRt, 100.0, 2000.0)
@@ -193,7 +197,7 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
-    ' 3. 詳細結果: 計算結果のファイルを表に出し、名前を付けて保存 (タイトル + "IS" + 表)、コピー、印刷 (PNG ページ)
+    ' 3. 詳細結果: 計算結果のファイルを表に出し、名前を付けて保存 (タイトル + "IS" + 表)、2 行のコピー、印刷 (PNG ページ)
     <Fact>
     Public Sub DetailResultShowsSavesCopiesAndPrintsTheResult()
         Using d As New Dialogs
@@ -215,10 +219,10 @@ Public Class ScrewJobsTests
             Dim strSaved() As String = IO.File.ReadAllLines(strFile)
             Assert.Equal({"案件A", "IS", strRows(0)}, strSaved.Take(3))
             With frmResult.grdDResult
-                .Row = 6 : .Col = 1 : .RowSel = 6 : .ColSel = 3
+                .Row = 6 : .Col = 1 : .RowSel = 7 : .ColSel = 3
             End With
             frmResult.mnuCopyItem.PerformClick()
-            Assert.Equal(strRows(5), Clipboard.GetText())
+            Assert.Equal(strRows(5) & vbCrLf & strRows(6), Clipboard.GetText())     ' 行の区切りは CR LF
             Dim strPage As String = "print_SCREWW_1.png"
             IO.File.Delete(strPage)
             frmResult.mnuPrint.PerformClick()
@@ -290,11 +294,9 @@ Public Class ScrewJobsTests
             frm.Close()
         End Using
     End Sub
-    ' 5. 表示: SI/GI/FI で単位、警告音、詳細、English で英語の単語ファイル; カスタマイズの Tc は次に開く画面の初期値
+    ' 5. 表示: SI/GI/FI で単位、警告音、詳細、English で英語の単語ファイル (カスタマイズは LauncherJobsTests)
     <Fact>
-    Public Sub ViewMenusChangeUnitsLanguageAndDefaults()
-        Dim strFiles() As String = {"datascus.dat", "datascuss1.dat"}
-        Dim strKept() As String = strFiles.Select(Function(f) IO.File.ReadAllText(f)).ToArray()
+    Public Sub ViewMenusChangeUnitsBeepDetailAndLanguage()
         Using d As New Dialogs
             Dim frm As S.frmSing = OpenScreen(0)
             Enter(frm, "txtTc", "35")
@@ -312,19 +314,8 @@ Public Class ScrewJobsTests
             Assert.Equal({"File", "Capacity"}, {frm.mnuFile.Text, frm.lblRT.Text})
             frm.mnuUSIndi.PerformClick()
             Assert.Equal("ファイル", frm.mnuFile.Text)
-            d.Answer("frmCustomize", Sub(f)
-                                         f.Controls.Find("txtTc", True)(0).Text = "40"
-                                         Press(f, "_cmdCustomize_0")
-                                     End Sub)
-            frm.mnuCustomize.PerformClick()
-            frm.Close()
-            frm = OpenScreen(0)
-            Assert.Equal("40.0", frm.txtTc.Text)
             frm.Close()
         End Using
-        For i As Integer = 0 To 1
-            IO.File.WriteAllText(strFiles(i), strKept(i))
-        Next
     End Sub
     ' 詳細結果ファイルの行 (項目 タブ 単位 タブ 値)
     Private Shared Function Result(ByVal ParamArray strCells() As String) As Boolean
