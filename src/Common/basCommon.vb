@@ -387,8 +387,9 @@ Close_Handler:
     ''' <returns>true:64bit false:32bit</returns>
     Function Is64bitOS() As Boolean
         ' For example, "AMD64" gives True and "x86" gives False. A 32-bit process on 64-bit
-        ' Windows sees "x86" here.
-        Return Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE").IndexOf("64") <> -1
+        ' Windows sees "x86" here, so PROCESSOR_ARCHITEW6432 is also checked.
+        Return Environment.GetEnvironmentVariable("PROCESSOR_ARCHITECTURE").IndexOf("64") <> -1 _
+            OrElse Not String.IsNullOrEmpty(Environment.GetEnvironmentVariable("PROCESSOR_ARCHITEW6432"))
     End Function
     ''' <summary>
     ''' Refprop標準パスの取得
