@@ -253,9 +253,13 @@ ERR_JUMP:
 		'オープンしたアプリケーションのIDを代入
 		glngMyAppID = pid
 
-		' Sends Alt+O then W to the focused window, which in Notepad toggles Word Wrap from the
-		' Format menu.
-		SendKeys.SendWait("%OW")
+		' Sends Alt+O then W to Notepad once it is ready for input and in front, which toggles
+		' Word Wrap from the Format menu.
+		If pid <> 0 Then
+			System.Diagnostics.Process.GetProcessById(pid).WaitForInputIdle()
+			AppActivate(pid)
+			SendKeys.SendWait("%OW")
+		End If
 		Exit Sub
 OPEN_ERR:
 		Call MsgDRAVIDOR(CShort(6))
@@ -370,6 +374,7 @@ ERR_JUMP:
 		msgTitle = "..."
 		msgStyle = CShort(vbOKOnly + vbCritical)
 		strWkAllMsg = "......"
+		If datNo <> 0 Then FileClose(datNo)
 		Resume SHOW_MSG
 
 	End Sub
