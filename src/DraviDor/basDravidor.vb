@@ -279,8 +279,11 @@ Err_Renamed:
         On Error GoTo Err_CloseNotepadFile
         ' If activation fails, the handler exits without sending keys.
         Call AppActivate(glngMyAppID)
-        ' Alt+F4 closes the activated window, and N is meant to answer a save prompt with No.
-        System.Windows.Forms.SendKeys.SendWait("%{F4}N")
+        ' Alt+F4 closes the activated window. N is sent only if the process still has a window,
+        ' which is the save prompt, to answer it with No.
+        System.Windows.Forms.SendKeys.SendWait("%{F4}")
+        Call AppActivate(glngMyAppID)
+        System.Windows.Forms.SendKeys.SendWait("N")
 Err_CloseNotepadFile:
         Exit Sub
     End Sub
