@@ -121,7 +121,7 @@ Err_Renamed:
         'ファイル(EXE)の内容を取り込む
         Dim s2 As New System.IO.MemoryStream
         ' FileMode.Open throws if the file does not exist.
-        Using stm As New System.IO.FileStream(strname, System.IO.FileMode.Open)
+        Using stm As New System.IO.FileStream(strname, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
             ' After the copy the stream position is at the end, so a reader must set Position to 0
             ' first.
             stm.CopyTo(s2, 4096)
