@@ -20,6 +20,7 @@ Public Class ctlProject
 
             RaiseEvent SaveProject(fLoadPro.strUserName, fLoadPro.strCompanyName, fLoadPro.strProjectName)
         End If
+        fLoadPro.Dispose()
     End Sub
     ''' <summary>
     ''' Update Project
@@ -44,6 +45,7 @@ Public Class ctlProject
                 RaiseEvent UpdateProject(fLoadPro.strUserName, fLoadPro.strCompanyName, fLoadPro.strProjectName)
             End If
         End If
+        fLoadPro.Dispose()
     End Sub
     ''' <summary>
     ''' Load Project
@@ -61,6 +63,7 @@ Public Class ctlProject
             ' whatever value the list returns.
             RaiseEvent LoadProject(fLoadPro.strProjectId, fLoadPro.strUserName, fLoadPro.strCompanyName, fLoadPro.strProjectName, fLoadPro.strArea)
         End If
+        fLoadPro.Dispose()
     End Sub
     ''' <summary>
     ''' Delete Project
@@ -77,6 +80,7 @@ Public Class ctlProject
 
             RaiseEvent DeleteProject(fLoadPro.strProjectId)
         End If
+        fLoadPro.Dispose()
     End Sub
 
     ''' <summary>
