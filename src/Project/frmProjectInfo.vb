@@ -12,9 +12,12 @@ Public Class frmProjectInfo
         Cursor.Current = Cursors.WaitCursor
         Call SCREWW.basPicture.SetFontsStyle(Me)
         Call Common.basCommon.ChangeFontStyle(Me)
-        ' Filling the text boxes raises their TextChanged handlers, so any field loaded empty is
+        ' The TextChanged handlers are run once after filling the text boxes, so any field loaded empty is
         ' already red with OK disabled when the dialog opens.
         Call frmProjectInfoCaption()
+        Call txtProjectName_TextChanged(txtProjectName, System.EventArgs.Empty)
+        Call txtUserCompany_TextChanged(txtUserCompany, System.EventArgs.Empty)
+        Call txtUserName_TextChanged(txtUserName, System.EventArgs.Empty)
     End Sub
     Private Sub frmProjectInfoCaption()
         btnOK.Text = Common.basWord.CaptionDRAVIDOR(10)
