@@ -394,8 +394,23 @@ Partial Module PRINTOUT
                 - ColumnFooter
 
         '  印刷総ページ数(サイドページ数*行数分のページ数)
-        printPage = VB.Int((7 + (HeaderRows + mintResultRows) _
-                + mintRemarkRows) / mintRowsPerPage + 0.9)
+        printPage = 1
+        PrintLine = HeaderRows + mintCommentRows + 3
+        For i = 1 To mintResultRows
+            If PrintLine >= mintRowsPerPage Then
+                printPage = printPage + 1
+                PrintLine = 2
+            End If
+            PrintLine = PrintLine + 1
+        Next
+        PrintLine = PrintLine + 1
+        For i = 1 To mintRemarkRows
+            If PrintLine >= mintRowsPerPage Then
+                printPage = printPage + 1
+                PrintLine = 2
+            End If
+            PrintLine = PrintLine + 1
+        Next
         printPage = printPage _
                 * mintSidePage
 
@@ -439,14 +454,15 @@ Partial Module PRINTOUT
 
             PrintLine = PrintLine + 1
             DataPos = mintUnitEndPosi
+            If Mid(gstrEdition, 1, 4) = "Erus" Then DataPos = DataPos + 500
             RowPos = TopMargin + mintStrHeight * (PrintLine - 1)
 
 
             ' Numbers the conditions of this slice, right-aligned to each data column edge at
-            ' mintUnitEndPosi plus n times dataTab.
+            ' mintUnitEndPosi plus n times dataTab, plus 500 for the editions that shift the data.
             For i = OPSNumPos To ColPos
                 DataPos = DataPos + dataTab
-                Printer.CurrentX = DataPos - Printer.TextWidth(Str(i))
+                Printer.CurrentX = DataPos - Printer.TextWidth(CStr(i))
                 Printer.CurrentY = RowPos
                 Printer.Print(CStr(i))
             Next
@@ -515,11 +531,12 @@ Partial Module PRINTOUT
                 Printer.CurrentY = RowPos
                 Printer.Print(mstrRemarkItem(i))
 
-                Printer.CurrentX = mintUnitEndPosi - Printer.TextWidth(mstrRemarkUnit(i))
+                Printer.CurrentX = mintUnitEndPosi - Printer.TextWidth(mstrRemarkUnit(i)) + IIf(Mid(gstrEdition, 1, 4) = "Erus", 500, 0)
                 Printer.CurrentY = RowPos
                 Printer.Print(mstrRemarkUnit(i))
 
                 DataPos = mintUnitEndPosi
+                If Mid(gstrEdition, 1, 4) = "Erus" Then DataPos = DataPos + 500
                 For k = OPSNumPos To ColPos
                     DataPos = DataPos + dataTab
                     Printer.CurrentX = DataPos - Printer.TextWidth(mstrRemarkData(i, k))
