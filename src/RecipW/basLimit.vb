@@ -271,7 +271,7 @@ Module basLimit
         If Seri = "M" Then
             ' Applies only to series M at 870 rpm or less and not 2 cylinders. The message depends
             ' on gstrUnitSystem.
-            If CDbl(Rpm) <= 870 Then
+            If RpmV <= 870 Then
                 If Cyl <> 2 Then
                     If gstrUnitSystem = "SI" Then
                         LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 277)
