@@ -300,8 +300,8 @@ Err_Renamed:
 		
 		On Error GoTo Err_Renamed
 		' Val returns 0 for unreadable text, so only a readable negative value is rejected here.
-		' Unreadable text reaches CSng below, which raises and ends the program through
-		' Err_Renamed.
+		' Unreadable text reaches CSng below, which raises, and Err_Renamed shows the previous
+		' superheat again.
 		If Val(txtSh.Text) < 0 Then
 			If gblnFlgRetrieve Then MsgBox(modWordReading(gstrMainWordFile, 244), MsgBoxStyle.OKOnly, "RECIPW")
 			txtSh.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(ShUnit, Sh), "Off", ShUnit)
@@ -333,7 +333,7 @@ Err_Renamed:
 		End If
 		Exit Sub
 Err_Renamed: 
-		End
+		txtSh.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(ShUnit, Sh), "Off", ShUnit)
 	End Sub
 	'(1998/02/26)
 	Public Sub modChkShSc(ByRef anyTxt As System.Windows.Forms.TextBox, ByRef UNIT As String, ByRef Value As Single, ByRef StdVal As Single)
@@ -439,9 +439,9 @@ Err_Renamed:
 		End If
 		
 		Exit Sub
-' Any error here, including text that is not a number, ends the program.
+' Any error here, including text that is not a number, shows the previous pressure again.
 Err_Renamed: 
-		End
+		txtPe.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(PeUnit, Pe), "Off", PeUnit)
 	End Sub
 	Public Sub modChngTc(ByRef txtPc As System.Windows.Forms.TextBox, ByRef txtTc As System.Windows.Forms.TextBox, ByRef mnuProtect As System.Windows.Forms.ToolStripMenuItem, ByRef PcUnit As String, ByRef TcUnit As String, ByRef Pc As Single, ByRef Te As Single, ByRef Tc As Single, ByRef DrPd As Single, ByRef Ref As String, ByRef Seri As String, ByRef Cyl As Short, ByRef Cor2 As Short)
 		Dim Temp As Single
@@ -509,7 +509,7 @@ Err_Renamed:
 		
 		Exit Sub
 Err_Renamed: 
-		End
+		txtTe.Text = gobjRar3.RoundFormat(IndiUnitCh_Temp(TeUnit, Te), "Off", TeUnit)
 	End Sub
 	
 	Public Sub modClickErr(ByRef KeyAscii As Short)
@@ -532,7 +532,7 @@ Err_Renamed:
 		YY = (anyForm.Height - 660) * Y / anyForm.ClientRectangle.Height
 		
 		If anyTxt.Left < XX And XX < anyTxt.Left + anyTxt.Width Then
-			If anyTxt.Top > YY And YY > anyTxt.Top - anyTxt.Height * 0.7 Or anyTxt.Top + anyTxt.Height * 0.7 < Y And Y < anyTxt.Top + anyTxt.Height * 1.7 Then
+			If anyTxt.Top > YY And YY > anyTxt.Top - anyTxt.Height * 0.7 Or anyTxt.Top + anyTxt.Height * 0.7 < YY And YY < anyTxt.Top + anyTxt.Height * 1.7 Then
 				gintInpCalRight = anyForm.Left + anyTxt.Left + anyTxt.Width
 				gintInpCalTop = anyForm.Top + anyTxt.Top
 				flgPoint = True
@@ -710,7 +710,7 @@ Err_Renamed:
 			gblnEdition = False
 		End If
 		
-		Edition = strTmp
+		If strTmp <> "" Then Edition = strTmp
 		
 	End Sub
 	Public Sub modEditionWordLoad(ByRef anyMenu As System.Windows.Forms.ToolStripMenuItem, ByRef Edition As String)
@@ -1110,6 +1110,7 @@ Err_Renamed:
 			gsngCSL = frmSLS.SL '' sidesetting
 			Tm = frmSLS.Tm '' sidesetting
 		End If '' sidesetting
+		frmSLS.Dispose()
 		
 		If Not gsngCSL = 0 Then
 			mnuSideLoad.Checked = True
@@ -2276,6 +2277,7 @@ NotguideErr:
         Dim Temp As Single
         Dim sngWork As Object
 
+        On Error GoTo SubErr
         Temp = CalcUnitCh_Temp(UNIT, CSng(anyTxt.Text))
         ' A value is accepted only if it is above Te and at most 100 in internal units; otherwise
         ' the previous value is shown again.
@@ -2294,10 +2296,10 @@ NotguideErr:
                                                    "Off", UNIT)
             End If
         End If
-        On Error GoTo SubErr
         Exit Sub
 SubErr:
-        End
+        anyTxt.Text = gobjRar3.RoundFormat(IndiUnitCh_Temp(UNIT, Value), _
+                                           "Off", UNIT)
     End Sub
 End Module
 End Namespace
