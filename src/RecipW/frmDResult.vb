@@ -13,8 +13,8 @@ Friend Class frmDResult
 	''' </summary>
 	Private Function AddLF(ByRef argStr As String) As String
 		
-		Dim intLen As Short
-		Dim intIdx As Short
+		Dim intLen As Integer
+		Dim intIdx As Integer
 		Dim strResult As String = String.Empty
 		
 		intLen = Len(argStr)
@@ -339,6 +339,8 @@ ErrorHandler:
 		txtTitle.Text = n
 		grdDResult.Row = 1
 		grdDResult.Col = 1
+		grdDResult.ColSel = grdDResult.Cols - 1
+		grdDResult.RowSel = grdDResult.Rows - 1
 		
 		Exit Sub
 		
@@ -429,6 +431,7 @@ ErrorHandler:
 		Dim intOldFile As Short
 		Dim intNewFile As Short
 		Dim sline As String
+		Dim blnTitleDone As Boolean
 		
 		' With an empty title the file is not rewritten before RcPrintOut is called.
 		If txtTitle.Text <> "" Then
@@ -444,7 +447,11 @@ ErrorHandler:
 			Do Until EOF(intOldFile)
 				i = i + 1
 				sline = LineInput(intOldFile)
-				If i = 4 Then sline = txtTitle.Text    'new title
+				If i >= 4 And Not blnTitleDone Then
+					If sline <> "<Data>" Then Continue Do
+					PrintLine(intNewFile, txtTitle.Text)    'new title
+					blnTitleDone = True
+				End If
 				PrintLine(intNewFile, sline)
 			Loop 
 			
