@@ -223,14 +223,14 @@ Friend Class frmDropPress
     End Sub
 
     Private Sub txtDrPd_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDrPd.Enter
-        ' For any text InStr of a string in itself is 1, so this always starts at 0 and the whole
-        ' entry is selected on focus.
-        txtDrPd.SelectionStart = InStr(txtDrPd.Text, txtDrPd.Text) - 1
+        ' The selection always starts at 0, so the whole entry is selected on focus, even when
+        ' the box is empty.
+        txtDrPd.SelectionStart = 0
         txtDrPd.SelectionLength = Len(txtDrPd.Text)
     End Sub
 
     Private Sub txtDrPs_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDrPs.Enter
-        txtDrPs.SelectionStart = InStr(txtDrPs.Text, txtDrPs.Text) - 1
+        txtDrPs.SelectionStart = 0
         txtDrPs.SelectionLength = Len(txtDrPs.Text)
     End Sub
 
