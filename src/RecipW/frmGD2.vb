@@ -7,6 +7,8 @@ Friend Class frmGD2
     '   処理名    : ＧＤ２設定
     '***********************************************************************************************
     Private mstrFlyWheelCombo As String
+    Private mflgFlyWheelSave As Short
+    Private mstrFlyWheelSave As String
     '-------- END --------
 
     '***********************************************************************************************
@@ -20,6 +22,7 @@ Friend Class frmGD2
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrMainWordFile, 272), MsgBoxStyle.OkOnly, "RECIPW")   '選択してください。
                 End If
+                Exit Sub
             Else
                 Close()
             End If
@@ -27,7 +30,7 @@ Friend Class frmGD2
             Close()
         End If
         ' Close does not leave this handler, so everything from here on runs on every OK click,
-        ' including one that left the form open above. mstrFlyWheelCombo is read back by Load when
+        ' except one that left the form open above. mstrFlyWheelCombo is read back by Load when
         ' gflgFlyWheel is -1.
         If _optType_1.Checked Then '＃１手動の時クリア
             mstrFlyWheelCombo = cboFlyWheel.Text
@@ -55,6 +58,8 @@ Friend Class frmGD2
     '   処理名    : ＧＤ２キャンセル
     '***********************************************************************************************
     Private Sub cmdCansel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCansel.Click
+        gflgFlyWheel = mflgFlyWheelSave
+        gstrFlyWheel = mstrFlyWheelSave
         Close()
     End Sub
     '-------- END --------
@@ -63,8 +68,8 @@ Friend Class frmGD2
     '   処理名    : フライホイール選択
     '***********************************************************************************************
 	Private Sub cboFlyWheel_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboFlyWheel.SelectedIndexChanged
-        ' This writes gstrFlyWheel as soon as the selection changes, before OK. Cancel does not
-        ' restore it. Setting SelectedIndex = 0 in frmFlyWheelCboSetting also lands here.
+        ' This writes gstrFlyWheel as soon as the selection changes, before OK. Cancel restores
+        ' the value saved at Load. Setting SelectedIndex = 0 in frmFlyWheelCboSetting also lands here.
         gstrFlyWheel = cboFlyWheel.Text
     End Sub
     '-------- END --------
@@ -96,6 +101,8 @@ Friend Class frmGD2
     '***********************************************************************************************
 	Private Sub frmGD2_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Cursor.Current = Cursors.WaitCursor
+        mflgFlyWheelSave = gflgFlyWheel
+        mstrFlyWheelSave = gstrFlyWheel
         'フォームの位置設定
         Call modPictCenter(Me)
         'キャプションの表示
@@ -158,8 +165,8 @@ Friend Class frmGD2
                 Index = 1
             End If
 
-            ' gflgFlyWheel follows the radio buttons immediately, so Cancel leaves the changed
-            ' value in place.
+            ' gflgFlyWheel follows the radio buttons immediately; Cancel restores the value
+            ' saved at Load.
             If _optType_1.Checked = True Then
                 cboFlyWheel.Enabled = True
                 gflgFlyWheel = -1 '高伝達数のフライホイール
@@ -213,10 +220,10 @@ Friend Class frmGD2
             End Select
         ElseIf gstrSeri = "C" Then
             Select Case gintCyl
-                Case 4, 62
+                Case 4
                     cboFlyWheel.Items.Add("D261 C-4")
                     cboFlyWheel.Items.Add("D261 SPC-4")
-                Case 6
+                Case 6, 62
                     cboFlyWheel.Items.Add("D261 C-6")
                     cboFlyWheel.Items.Add("D261 SPC-4")
                 Case 8
