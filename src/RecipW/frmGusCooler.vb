@@ -533,26 +533,30 @@ Err_Renamed:
 
             'アプローチより大きいピンチは設定できない
             str = VB.Trim(cboTapro.Text)
+            On Error GoTo Err_Renamed
             ' The approach has a floor of 5 and may not be below the pinch. Both checks compare
             ' values converted to the stored unit, so the limits hold whatever unit is displayed.
             ' An entry of 2 becomes 5.
-            If CalcUnitCh_Temp(str, CSng(txtTapro.Text)) < 5 Then
+            If CalcUnitCh_dTemp(str, CSng(txtTapro.Text)) < 5 Then
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrSubWordFile, 980), MsgBoxStyle.OkOnly, "RECIPW")
                 End If
                 txtTapro.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), 5), "Off", VB.Trim(str)))
             End If
-            If CalcUnitCh_Temp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text)) < CalcUnitCh_Temp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text)) Then
+            If CalcUnitCh_dTemp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text)) < CalcUnitCh_dTemp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text)) Then
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrSubWordFile, 980), MsgBoxStyle.OkOnly, "RECIPW")
                 End If
-                ' When the approach is below the pinch, it is raised to the number in the pinch
-                ' box.
-                txtTapro.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), CSng(txtTpinch.Text)), "Off", VB.Trim(str)))
+                ' When the approach is below the pinch, it is raised to the pinch, shown in the
+                ' approach unit.
+                txtTapro.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), CalcUnitCh_dTemp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text))), "Off", VB.Trim(str)))
             End If
-            ' The text always goes once more through IndiUnitCh_dTemp and RoundFormat, whether or
+            ' The text always goes once more through RoundFormat, whether or
             ' not a limit was applied.
-            txtTapro.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), CSng(txtTapro.Text)), "Off", VB.Trim(str)))
+            txtTapro.Text = CStr(gobjRar3.RoundFormat(CSng(txtTapro.Text), "Off", VB.Trim(str)))
+            Exit Sub
+Err_Renamed:
+            txtTapro.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), gsngdTapro), "Off", VB.Trim(str)))
         End Sub
 
         Private Sub txtTpinch_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTpinch.Enter
@@ -597,22 +601,26 @@ Err_Renamed:
 
             'プロセスガス/水温度差３℃未満ならエラー
             str = VB.Trim(cboTpinch.Text)
+            On Error GoTo Err_Renamed
             ' The pinch has a floor of 3 and may not exceed the approach. With an approach of 5, a
             ' pinch of 7 is lowered to 5, and a pinch of 1 becomes 3 before the second check.
-            If CalcUnitCh_Temp(str, CSng(txtTpinch.Text)) < 3 Then
+            If CalcUnitCh_dTemp(str, CSng(txtTpinch.Text)) < 3 Then
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrSubWordFile, 980), MsgBoxStyle.OkOnly, "RECIPW")
                 End If
                 txtTpinch.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), 3), "Off", VB.Trim(str)))
             End If
             'Tpinchがtaproより大きい場合エラー
-            If CalcUnitCh_Temp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text)) < CalcUnitCh_Temp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text)) Then
+            If CalcUnitCh_dTemp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text)) < CalcUnitCh_dTemp(VB.Trim(cboTpinch.Text), CSng(txtTpinch.Text)) Then
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrSubWordFile, 980), MsgBoxStyle.OkOnly, "RECIPW")
                 End If
-                txtTpinch.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), CSng(txtTapro.Text)), "Off", VB.Trim(str)))
+                txtTpinch.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), CalcUnitCh_dTemp(VB.Trim(cboTapro.Text), CSng(txtTapro.Text))), "Off", VB.Trim(str)))
             End If
-            txtTpinch.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), CSng(txtTpinch.Text)), "Off", VB.Trim(str)))
+            txtTpinch.Text = CStr(gobjRar3.RoundFormat(CSng(txtTpinch.Text), "Off", VB.Trim(str)))
+            Exit Sub
+Err_Renamed:
+            txtTpinch.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_dTemp(VB.Trim(str), gsngdTPinch), "Off", VB.Trim(str)))
         End Sub
 
         Private Sub txtTWaterIn_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTWaterIn.Enter
@@ -656,15 +664,19 @@ Err_Renamed:
 
             'Twin>TwOutならエラー
             str = VB.Trim(cboTWaterIn.Text)
+            On Error GoTo Err_Renamed
             ' The water inlet may not exceed the water outlet; if it does, it is lowered to the
-            ' number in the outlet box.
+            ' outlet temperature.
             If CalcUnitCh_Temp(VB.Trim(CboTWaterOut.Text), CSng(txtTWaterOut.Text)) < CalcUnitCh_Temp(VB.Trim(cboTWaterIn.Text), CSng(txtTWaterIn.Text)) Then
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrSubWordFile, 980), MsgBoxStyle.OkOnly, "RECIPW")
                 End If
-                txtTWaterIn.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), CSng(txtTWaterOut.Text)), "Off", VB.Trim(str)))
+                txtTWaterIn.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), CalcUnitCh_Temp(VB.Trim(CboTWaterOut.Text), CSng(txtTWaterOut.Text))), "Off", VB.Trim(str)))
             End If
-            txtTWaterIn.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), CSng(txtTWaterIn.Text)), "Off", VB.Trim(str)))
+            txtTWaterIn.Text = CStr(gobjRar3.RoundFormat(CSng(txtTWaterIn.Text), "Off", VB.Trim(str)))
+            Exit Sub
+Err_Renamed:
+            txtTWaterIn.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), gsngTwIn), "Off", VB.Trim(str)))
         End Sub
 
         Private Sub txtTWaterOut_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTWaterOut.Enter
@@ -708,6 +720,7 @@ Err_Renamed:
 
             '100度以上の場合はエラー
             str = VB.Trim(CboTWaterOut.Text)
+            On Error GoTo Err_Renamed
             ' The water outlet has a ceiling: 100 or more in the stored unit is reset to 99.
             If CalcUnitCh_Temp(VB.Trim(CboTWaterOut.Text), CSng(txtTWaterOut.Text)) >= 100 Then
                 If gblnFlgRetrieve = True Then
@@ -723,9 +736,12 @@ Err_Renamed:
                 If gblnFlgRetrieve = True Then
                     MsgBox(modWordReading(gstrSubWordFile, 980), MsgBoxStyle.OkOnly, "RECIPW")
                 End If
-                txtTWaterOut.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), CSng(txtTWaterIn.Text)), "Off", VB.Trim(str)))
+                txtTWaterOut.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), CalcUnitCh_Temp(VB.Trim(cboTWaterIn.Text), CSng(txtTWaterIn.Text))), "Off", VB.Trim(str)))
             End If
-            txtTWaterOut.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), CSng(txtTWaterOut.Text)), "Off", VB.Trim(str)))
+            txtTWaterOut.Text = CStr(gobjRar3.RoundFormat(CSng(txtTWaterOut.Text), "Off", VB.Trim(str)))
+            Exit Sub
+Err_Renamed:
+            txtTWaterOut.Text = CStr(gobjRar3.RoundFormat(IndiUnitCh_Temp(VB.Trim(str), gsngTwOut), "Off", VB.Trim(str)))
         End Sub
 
     End Class
