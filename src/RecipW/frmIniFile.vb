@@ -71,6 +71,7 @@ Partial Friend Class frmIniFile
         Dim NowPageNum As Short
         Dim RecNum As Short
         Dim NewFilePortNum As Short
+        Dim OldTitl As String
 
         If eventSender Is _btnManu_0 Then
             Index = 0
@@ -92,17 +93,27 @@ Partial Friend Class frmIniFile
                 cboTitl.Items.Add(Manual.Titl)
             Case 1 '修正の場合
                 NowPageNum = Val(lblNowRec.Text)
+                If NowPageNum < 2 Then Exit Sub
+                Call frmOpenFile(FilePortNum)
+                FileGet(FilePortNum, Manual, NowPageNum)
+                FileClose(FilePortNum)
+                OldTitl = Trim(Manual.Titl)
                 Call btnManu_Click_sManuPut(FilePortNum, NowPageNum)
-                ' Record N sits at list index N - 2 only when every entry was listed at load, as
-                ' in mode 3. A filtered list in mode 1 breaks this mapping.
-                cboTitl.Items.RemoveAt(NowPageNum - 2)
-                cboTitl.Items.Insert(NowPageNum - 2, Manual.Titl)
+                ' The list entry is found by the record's previous title, since a filtered list in
+                ' mode 1 does not map record N to list index N - 2.
+                For RecNum = 0 To cboTitl.Items.Count - 1
+                    If Trim(CStr(cboTitl.Items(RecNum))) = OldTitl Then
+                        cboTitl.Items.RemoveAt(RecNum)
+                        cboTitl.Items.Insert(RecNum, Manual.Titl)
+                        Exit For
+                    End If
+                Next RecNum
             Case 2 '削除の場合
                 ' Deletion rebuilds the file without record NowPageNum. With mCount = 10 and
                 ' NowPageNum = 4, records 1 to 3 are copied as they are, records 5 to 10 move to 4
                 ' to 9, and mCount becomes 9.
                 NowPageNum = Val(lblNowRec.Text)
-                cboTitl.Items.Clear()
+                If NowPageNum < 2 Then Exit Sub
                 ' The file names are relative, so they resolve against the current directory.
                 ' Rename raises an error if OldData.dat already exists.
                 Rename("RecipW.dat", "OldData.dat")
@@ -110,6 +121,13 @@ Partial Friend Class frmIniFile
                 FileOpen(NewFilePortNum, "OldData.dat", OpenMode.Random, , , 400)
                 FilePortNum = FreeFile()
                 FileOpen(FilePortNum, "RecipW.dat", OpenMode.Random, , , 400)
+                FileGet(NewFilePortNum, Manual, NowPageNum)
+                For RecNum = 0 To cboTitl.Items.Count - 1
+                    If Trim(CStr(cboTitl.Items(RecNum))) = Trim(Manual.Titl) Then
+                        cboTitl.Items.RemoveAt(RecNum)
+                        Exit For
+                    End If
+                Next RecNum
                 For RecNum = 1 To NowPageNum - 1
                     FileGet(NewFilePortNum, Manual, RecNum)
                     cboTitl.Text = Manual.Titl
