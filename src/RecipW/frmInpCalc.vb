@@ -209,6 +209,7 @@ Friend Class frmInpCalc
 
         Select Case RoundType
             Case 0
+                Me.lblIndi.Text = Str(sngNum)
             Case 1
                 Me.lblIndi.Text = Str(gobjRar3.RoundRadixPoint(RoundPoint, sngNum, "Down"))
             Case 2
@@ -293,6 +294,8 @@ Friend Class frmInpCalc
 
         Select Case RoundType
             Case 0
+
+                Me.lblIndi.Text = Str(sngNum)
 
             Case 1
 
