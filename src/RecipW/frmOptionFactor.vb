@@ -81,8 +81,9 @@ ErrHandle:
         End If
         txtEvF.Text = gobjRar3.RoundFormat(gsngEvCoeff * 100, "Off", "%")
         txtBKWF.Text = gobjRar3.RoundFormat(gsngKwCoeff * 100, "Off", "%")
-        ' Resume runs the failing statement again, now with the restored text in both boxes.
-        Resume
+        ' The stored values are shown again and the dialog stays open.
+        Cursor.Current = System.Windows.Forms.Cursors.Default
+        Exit Sub
 
     End Sub
 
@@ -176,14 +177,14 @@ ErrHandle:
     End Sub
 
     Private Sub txtBKWF_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtBKWF.Enter
-        ' InStr of a string in itself is 1, so selection always starts at 0 and the whole text is
-        ' replaced by typing.
-        Me.txtBKWF.SelectionStart = InStr(Me.txtBKWF.Text, Me.txtBKWF.Text) - 1
+        ' Selection always starts at 0, even in an empty box, and the whole text is replaced by
+        ' typing.
+        Me.txtBKWF.SelectionStart = 0
         Me.txtBKWF.SelectionLength = Len(Me.txtBKWF.Text)
     End Sub
 
     Private Sub txtEvF_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEvF.Enter
-        Me.txtEvF.SelectionStart = InStr(Me.txtEvF.Text, Me.txtEvF.Text) - 1
+        Me.txtEvF.SelectionStart = 0
         Me.txtEvF.SelectionLength = Len(Me.txtEvF.Text)
     End Sub
 
