@@ -15,6 +15,7 @@ Partial Friend Class frmReCom
         gintInitFile = 11
         Dim frmTest As New frmIniFile
         frmTest.ShowDialog()
+        frmTest.Dispose()
     End Sub
 
     '''<summary>
@@ -424,8 +425,23 @@ Partial Friend Class frmReCom
             mnuRTh.Checked = True
         End If
 
-        ' Unlike the other output toggles, this does not parse the selected model first.
-        frmResultFileOut()
+        ' Like the other output toggles, this parses the selected model first.
+        If mnuSelectModel.Checked = True Then
+            Dim tmpStr As String
+            tmpStr = cboSelectModel.Text
+            modSelModelString(tmpStr, mstrSeri, mintCyl, msngRpm)
+            If (mstrSeri = "Select" Or mintCyl = 0) Then
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
+
+            frmResultFileOut()
+
+            mstrSeri = "Select"
+            mintCyl = 0
+        Else
+            frmResultFileOut()
+        End If
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
