@@ -114,9 +114,9 @@ Partial Friend Class frmReCom
 			
 			Dim i As Short
 			
-			' Zeroes columns 1 to 48 only. Columns 49 to 51 and msngResultmsg keep whatever row
-			' Count held before.
-			For i = 1 To 48
+			' Zeroes columns 1 to 51 and clears the message for row Count.
+			msngResultmsg(Count, 1) = Nothing
+			For i = 1 To 51
 				'UPGRADE_WARNING: 配列変数 msngResult の下限が -1 から 0 に変わりました。 詳しくは 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="0F1C9BE1-E1F3-471E-953D-FFBFB3486A0F"' をクリックしてください。
 				msngResult(Count, i) = 0
 			Next 
@@ -538,9 +538,9 @@ Partial Friend Class frmReCom
 			If Not mnuProtect.Checked Then
 				mnuRefprop_Click_sR_RefModelChk(intEntry, strEntry, flgErr, strPcUnitTemp, strPeUnitTemp)
 				' A flgErr of 0 means the chosen model was not found for this refrigerant. The
-				' rest of the handler is skipped, including the refresh and the setting of
-				' gintRefpropFlg.
-				If flgErr = 0 Then Exit Sub
+				' checks and recalculation are skipped, but the refresh and the setting of
+				' gintRefpropFlg still run.
+				If flgErr = 0 Then GoTo RefpropFlgSet
 			End If
 			
 			' The Pc/Tc pair and then the Pe/Te pair are passed on with the freshly computed
@@ -553,6 +553,7 @@ Partial Friend Class frmReCom
 			End If
 		End If
 		
+RefpropFlgSet:
 		Call Me.Refresh()
 		
 		'UPGRADE_WARNING: オブジェクト flgRefprop の新しい既定プロパティへの変更がアプリケーションに影響を与えます。 詳しくは、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6BA9B8D2-2A32-4B6E-8D36-44949974A5B4"' をクリックしてください。
@@ -564,8 +565,8 @@ Partial Friend Class frmReCom
 			gintRefpropFlg = 0
 		End If
 		
-		' The wait cursor set at the start is cleared here on the normal path. The early exit
-		' clears it in mnuRefprop_Click_sR_RefModelChk instead.
+		' The wait cursor set at the start is cleared here. A failed model check also clears it
+		' in mnuRefprop_Click_sR_RefModelChk.
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 		
 	End Sub
