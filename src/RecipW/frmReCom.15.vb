@@ -114,9 +114,10 @@ Partial Friend Class frmReCom
             If Not mnuProtect.Checked Then
                 Call mnuRefpropB_Click_sR_RefModelChk(intStatement, strStatement, flgErr, strPcUnit, strPeUnit)
 
-                ' 0 means the refrigerant does not suit the model. Leaving here skips Refresh and
-                ' the gintRefpropFlg update below. The helper has already restored the cursor.
+                ' 0 means the refrigerant does not suit the model. Leaving here skips Refresh, but
+                ' gintRefpropFlg still follows the menu. The helper has already restored the cursor.
                 If flgErr = 0 Then
+                    If mnuRefpropB.Checked = True Then gintRefpropFlg = 3 Else gintRefpropFlg = 2
                     Exit Sub
                 End If
             End If
