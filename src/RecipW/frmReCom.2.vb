@@ -187,9 +187,10 @@ Partial Friend Class frmReCom
         ' Model picks are ignored until at least one calculation has run.
         If mintCalcCount <= 0 Then Exit Sub
 
-        ' This splits the selected entry into series, cylinder count and speed. A placeholder
-        ' entry gives "Select" or 0 cylinders and stops here.
-        Call modSelModelString(cboSelectModel.Text, mstrSeri, mintCyl, msngRpm)
+        ' This splits a copy of the selected entry into series, cylinder count and speed, so the
+        ' entry stays for the output menus. A placeholder entry gives "Select" or 0 cylinders
+        ' and stops here.
+        Call modSelModelString((cboSelectModel.Text), mstrSeri, mintCyl, msngRpm)
 
         If mstrSeri = "Select" Or mintCyl = 0 Then Exit Sub
 
@@ -200,7 +201,7 @@ Partial Friend Class frmReCom
         Call RecomCylCboSetting(cboCyl, mstrSeri, mnuOldSeries.Checked, intCyl)
         ' Str puts a leading space before positive numbers, for example Str(4) gives " 4". Code
         ' that reads this text back trims it.
-        cboCyl.Text = Str(intCyl)
+        cboCyl.Text = Str(mintCyl)
 
         Call RcLoadCboSetting(cboLoad, mstrRef, mstrSeri, mintCyl)
         cboLoad.Text = "100"
