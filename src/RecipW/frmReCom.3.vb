@@ -537,11 +537,17 @@ Partial Friend Class frmReCom
 		
 		_mnuPerformance_0.Checked = False
 		_mnuPerformance_1.Checked = False
+		_mnuPerformance_2.Checked = False
+		_mnuPerformance_3.Checked = False
 		_mnuPerformance_4.Checked = False
 		If gintFlgMnuPerformance = 0 Then
 			_mnuPerformance_0.Checked = True
 		ElseIf gintFlgMnuPerformance = 1 Then 
 			_mnuPerformance_1.Checked = True
+		ElseIf gintFlgMnuPerformance = 2 Then 
+			_mnuPerformance_2.Checked = True
+		ElseIf gintFlgMnuPerformance = 3 Then 
+			_mnuPerformance_3.Checked = True
 		ElseIf gintFlgMnuPerformance = 4 Then 
 			_mnuPerformance_4.Checked = True
 		End If
