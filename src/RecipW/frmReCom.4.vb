@@ -21,7 +21,7 @@ Partial Friend Class frmReCom
     Private Sub ChangeCboRef()
 
         Dim StrTemp As String
-        Dim StrP1, StrP2 As String
+        Dim StrP1, StrP2 As Single
         Dim intCyl, intLoad As Short
         Dim sngRpm As Single
 
