@@ -31,6 +31,7 @@ Partial Friend Class frmReCom
         Dim sngWork2 As Single
         Dim sngWork3 As Single
         Dim strMessage As String
+        Dim strLimitMsg As String
         Dim VArray1() As String
         Dim VArray2() As String
         Dim VArray3() As String
@@ -189,7 +190,9 @@ Partial Friend Class frmReCom
         ' There is one pass per case, from 1 to mintCalcCount. intLimitCont starts each case at
         ' -1, and 0 marks a failed case. In this sub -1 and 0 act as True and False, matching
         ' CShort(True) = -1. intHB below is built the same way: -1 when mnuOutFormProtect is
-        ' checked, 0 when not. The COP range checks run only when mflgNotCalc is -1.
+        ' checked, 0 when not. The COP range checks run only when mflgNotCalc is -1. Each case's
+        ' messages are appended to mstrLimitMsg.
+        mstrLimitMsg = ""
         For i = 1 To mintCalcCount
             'ﾘﾐｯﾄ判定(保存も兼ねる)
             intLimitCont = -1
@@ -199,7 +202,7 @@ Partial Friend Class frmReCom
                 ' with column 8 at 2.5 and column 9 at 5.0, a column 16 value of 2.5 passes, 2.4
                 ' fails the lower check and 5.1 fails the upper one.
                 If msngResult(i, 16) < msngResult(i, 8) Then
-                    mstrLimitMsg = modWordReading(gstrMainWordFile, 251)    '251:理論COP下限値エラー
+                    mstrLimitMsg = mstrLimitMsg & strCrLf & modWordReading(gstrMainWordFile, 251)    '251:理論COP下限値エラー
                     intLimitCont = 0
                 End If
                 ' This check runs independently of the lower one, so both can fire only when
@@ -220,7 +223,8 @@ Partial Friend Class frmReCom
             intHB = CShort(mnuOutFormProtect.Checked)
 
             '限界チェック
-            Call modOutChkRecom(intHB, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1), msngResult(i, 6), msngResult(i, 3), msngResult(i, 8), msngResult(i, 16), msngResult(i, 9), msngResult(i, 14), msngResult(i, 15), msngResult(i, 2), VArray1(i), VArray6(i), VArray11(i), VArray12(i), VArray13(i), VArray18(i), VArray19(i), VArray5(i), intLimitCont, flgPsL, flgTsL, flgOil, mstrLimitMsg, mflgDXOC)
+            Call modOutChkRecom(intHB, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1), msngResult(i, 6), msngResult(i, 3), msngResult(i, 8), msngResult(i, 16), msngResult(i, 9), msngResult(i, 14), msngResult(i, 15), msngResult(i, 2), VArray1(i), VArray6(i), VArray11(i), VArray12(i), VArray13(i), VArray18(i), VArray19(i), VArray5(i), intLimitCont, flgPsL, flgTsL, flgOil, strLimitMsg, mflgDXOC)
+            mstrLimitMsg = mstrLimitMsg & strLimitMsg
 
             '結果無しの場合
             If intLimitCont = 0 Then
