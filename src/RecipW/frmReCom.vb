@@ -94,13 +94,13 @@ Partial Friend Class frmReCom
                     gobjRar4.RecomCylEntry(chkSeri, mstrSeri, 0, strDummy)
                     MaxCyl = Val(strDummy)
                     For i = 1 To MaxCyl
+                        gobjRar4.RecomCylEntry(chkSeri, mstrSeri, i, strDummy) '②Recomcylentry
+                        mintCyl = Val(strDummy)
                         If mnuProtect.Checked = False Then
                             ' ShowModel 0 stops trying more cylinder counts for this series.
                             gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeri, mintCyl, ShowModel)
                             If ShowModel = 0 Then Exit For
                         End If
-                        gobjRar4.RecomCylEntry(chkSeri, mstrSeri, i, strDummy) '②Recomcylentry
-                        mintCyl = Val(strDummy)
 
                         ' The rpm bracket restarts at 1000–1500 for every cylinder count.
                         MinRpm = 1000 : MaxRpm = 1500
@@ -183,7 +183,7 @@ Partial Friend Class frmReCom
 LimitChk_End:
                             End If
 
-                            If cntModel < 100 And ErrFlag = -1 Then
+                            If cntModel <= 30 And ErrFlag = -1 Then
                                 mintCalcCount = mintCalcCount + 1
                                 ' Rpm is shown rounded up to a multiple of 10 unless the fraction
                                 ' is under 0.1 of a step. Example: 1166.67 gives Int(117.567)*10 =
