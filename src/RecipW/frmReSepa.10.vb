@@ -164,7 +164,7 @@ Partial Friend Class frmReSepa
                 ' first check fails and the second passes. Both checks can fail together only when
                 ' 11 is above 12.
                 If msngResult(intCount, 19) < msngResult(intCount, 11) Then '高圧油圧力＜高圧冷媒ガス圧力
-                    mstrLimitMsg = modWordReading(gstrMainWordFile, 251)
+                    mstrLimitMsg += BrCr & modWordReading(gstrMainWordFile, 251)
                     q = 0
                 End If
                 If msngResult(intCount, 19) > msngResult(intCount, 12) Then '高圧油圧力＞高圧吐出圧力
@@ -184,7 +184,6 @@ Partial Friend Class frmReSepa
             ' strOutForm is cleared before the checks so that text left from the previous result
             ' is not taken as a new violation.
             strOutForm = ""
-            mstrLimitMsg = ""
             ' Limit checks run only for results that passed the pressure checks above. A result
             ' that failed those gets no limit text.
             If q <> 0 Then
