@@ -510,7 +510,9 @@ Partial Friend Class frmReSepa
         'LowSide
         gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriL, mintCylL, intflgerr)
         'HighSide
-        gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriH, mintCylH, intflgerr)
+        If intflgerr <> 0 Then
+            gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriH, mintCylH, intflgerr)
+        End If
 
         ' 0 is the failing value. The message is shown only when gblnFlgRetrieve is set, and in
         ' every case the caller returns without calculating.
