@@ -450,7 +450,7 @@ Partial Friend Class frmReSepa
 			End If
 		End If
 		'Pc-pressure
-		modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPs, mstrRef, mstrSeriH, mintCylH, CShort(Mid(gintInitFile, 2, 1)))
+		modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeriH, mintCylH, CShort(Mid(gintInitFile, 2, 1)))
 		'rpm
 		modChkRpm(txtRpmH, mnuProtect, mstrRef, mstrSeriH, mintCylH, msngRpmH, CShort(Mid(gintInitFile, 2, 1)), 0)
 
