@@ -282,9 +282,9 @@ Partial Friend Class frmReSepa
     Public Sub cmdCalc_Click_sS_RefModelChk(ByRef flgLimit As Short, ByRef flgErr As Short, ByRef strMsg As String, ByRef sngTmpValue As Single, ByRef strRtUnit As String, ByRef strKwUnit As String, ByRef strPmUnit As String, ByRef strTmUnit As String, ByRef intflgerr As Short)
 
         ' Both stages are checked with the same refrigerant, each with its own series and cylinder
-        ' count.
+        ' count. The high stage is checked only when the low stage is accepted.
         Call gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriL, mintCylL, intflgerr)
-        Call gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriH, mintCylH, intflgerr)
+        If intflgerr <> 0 Then Call gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriH, mintCylH, intflgerr)
         If intflgerr = 0 Then
             If gblnFlgRetrieve = True Then
                 MsgBox(modWordReading(gstrMainWordFile, 254), , "RECIPW")
