@@ -478,7 +478,7 @@ Partial Friend Class frmReSepa
         End If
 
         '-----(HS)◆«ПЖ°Х
-        modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPs, mstrRef, mstrSeriH, mintCylH, CShort(Mid(CStr(gintInitFile), 2, 1)))
+        modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeriH, mintCylH, CShort(Mid(CStr(gintInitFile), 2, 1)))
         'RPM入力チェック
         modChkRpm(txtRpmH, mnuProtect, mstrRef, mstrSeriH, mintCylH, msngRpmH, CShort(Mid(CStr(gintInitFile), 2, 1)), 0)
         If gflgCalc = True Then cmdCalc_Change()
@@ -553,11 +553,11 @@ Partial Friend Class frmReSepa
 
         For intCnt = 0 To cboLoadH.Items.Count - 1
             If cboLoadH.Items.Item(intCnt).Equals(mintLoadH.ToString()) Then
-                ' This reads the text before SelectedIndex changes, so LoadHCheck gets the value
-                ' shown before the reselection, and that value is what stays in mintLoadH.
+                ' This reads the text before SelectedIndex changes, so the stored load is put
+                ' back into mintLoadH before the handler runs.
                 mintLoadH = CShort(CSng(cboLoadH.Text))
                 cboLoadH.SelectedIndex = intCnt
-                LoadHCheck = mintLoadH
+                mintLoadH = LoadHCheck
                 cboLoadH_SelectedIndexChanged_Event()
                 Exit For
             End If
@@ -587,11 +587,11 @@ Partial Friend Class frmReSepa
 
         For intCnt = 0 To cboSeriL.Items.Count - 1
             If (cboSeriL.Items.Item(intCnt).Equals(CStr(mstrSeriL))) Then
-                ' This is also read before SelectedIndex changes, so mstrSeriL ends up holding the
-                ' series shown before the reselection.
+                ' This is also read before SelectedIndex changes, so the stored series is put
+                ' back into mstrSeriL before the handler runs.
                 mstrSeriL = Trim(cboSeriL.Text)
                 cboSeriL.SelectedIndex = intCnt
-                CmbCylLCheck = mstrSeriL
+                mstrSeriL = CmbCylLCheck
                 cboSeriL_SelectedIndexChanged_Event()
                 Exit For
             End If
