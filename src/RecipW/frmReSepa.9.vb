@@ -169,12 +169,12 @@ Partial Friend Class frmReSepa
 			msngResult(Count, 52) = msngCOPt
 			msngResultmsg(Count, 1) = mflgBooster
 		Else
-			' Only columns 1 to 49 are zeroed here. Columns 50 to 52 and msngResultmsg keep
-			' whatever the row held before.
+			' Columns 1 to 52 and msngResultmsg are zeroed here.
 			Dim intCol As Short
-			For intCol = 1 To 49
+			For intCol = 1 To 52
 				msngResult(Count, intCol) = 0
 			Next intCol
+			msngResultmsg(Count, 1) = 0
 		End If
 	End Sub
 	
