@@ -118,7 +118,7 @@ Partial Friend Class frmReSepa
             ' InStr of the text within itself gives 1 for any non-empty text, so selection starts
             ' at 0 and covers the whole entry. For "30" it selects both characters, and typing
             ' replaces the value.
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -151,7 +151,7 @@ Partial Friend Class frmReSepa
                 Exit Sub
             Else
                 '圧力によって条件を判断。処を呼ぶ。
-                Call modChngPc(Me.txtPc, Me.txtTc, Me.mnuProtect, strPcTemp, Trim(cboTc.Text), msngPc, msngPe, msngTc, msngDrPs, mstrRef, mstrSeriH, mintCylH, CShort(Mid(gintInitFile, 2, 1)))
+                Call modChngPc(Me.txtPc, Me.txtTc, Me.mnuProtect, strPcTemp, Trim(cboTc.Text), msngPc, msngPe, msngTc, msngDrPd, mstrRef, mstrSeriH, mintCylH, CShort(Mid(gintInitFile, 2, 1)))
             End If
 
         End With
@@ -165,7 +165,7 @@ Partial Friend Class frmReSepa
     End Sub
     Private Sub txtPe_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPe.Enter
         With txtPe
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -209,7 +209,7 @@ Partial Friend Class frmReSepa
     End Sub
     Private Sub txtRpmH_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRpmH.Enter
         With txtRpmH
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -262,7 +262,7 @@ L0:
     End Sub
     Private Sub txtRpmL_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRpmL.Enter
         With txtRpmL
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -304,7 +304,7 @@ L0:
     End Sub
     Private Sub txtSc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSc.Enter
         With txtSc
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -344,7 +344,7 @@ L0:
     End Sub
     Private Sub txtScm_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtScm.Enter
         With txtScm
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -383,7 +383,7 @@ L0:
     End Sub
     Private Sub txtSh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSh.Enter
         With txtSh
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -413,7 +413,7 @@ L0:
                 '圧力によって条件を判断。処を呼ぶ。
                 Call modChkSh(Me.txtSh, Me.mnuSh, strShTemp, msngSh, msngShIn)
                 '2000.8
-                Call modChngTe(Me.txtPe, Me.txtTe, Me.mnuProtect, Trim(cboPe.Text), strShTemp, msngPe, msngTc, msngTe, msngDrPs, msngSh, mstrRef, mstrSeriL, mintCylL, CShort(Mid(gintInitFile, 2, 1)))
+                Call modChngTe(Me.txtPe, Me.txtTe, Me.mnuProtect, Trim(cboPe.Text), Trim(cboTe.Text), msngPe, msngTc, msngTe, msngDrPs, msngSh, mstrRef, mstrSeriL, mintCylL, CShort(Mid(gintInitFile, 2, 1)))
 
             End If
 
@@ -427,7 +427,7 @@ L0:
     End Sub
     Private Sub txtShm_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtShm.Enter
         With txtShm
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -466,7 +466,7 @@ L0:
     End Sub
     Private Sub txtTc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTc.Enter
         With txtTc
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
@@ -509,7 +509,7 @@ L0:
     End Sub
     Private Sub txtTe_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTe.Enter
         With txtTe
-            .SelectionStart = InStr(.Text, .Text) - 1
+            .SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
             .SelectionLength = Len(.Text)
         End With
     End Sub
