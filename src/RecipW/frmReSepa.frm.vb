@@ -199,12 +199,18 @@ Partial Friend Class frmReSepa
 
         _mnuPerformance_0.Checked = False
         _mnuPerformance_1.Checked = False
+        _mnuPerformance_2.Checked = False
+        _mnuPerformance_3.Checked = False
         _mnuPerformance_4.Checked = False
-        ' Values 2 and 3 leave no performance item checked.
+        ' Values 0 to 4 check the matching performance item.
         If gintFlgMnuPerformance = 0 Then
             _mnuPerformance_0.Checked = True
         ElseIf gintFlgMnuPerformance = 1 Then
             _mnuPerformance_1.Checked = True
+        ElseIf gintFlgMnuPerformance = 2 Then
+            _mnuPerformance_2.Checked = True
+        ElseIf gintFlgMnuPerformance = 3 Then
+            _mnuPerformance_3.Checked = True
         ElseIf gintFlgMnuPerformance = 4 Then
             _mnuPerformance_4.Checked = True
         End If
@@ -302,6 +308,7 @@ Partial Friend Class frmReSepa
         '機種のチェック
         If mnuProtect.Checked = False Then
             gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriL, mintCylL, rc)
+            If rc = 0 Then Exit Sub
             gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeriH, mintCylH, rc)
             If rc = 0 Then Exit Sub
         End If
@@ -451,8 +458,8 @@ Partial Friend Class frmReSepa
 
     Private Sub ChangeCboRef()
         Dim oldRef As String
-        Dim oldPc As String
-        Dim oldPe As String
+        Dim oldPc As Single
+        Dim oldPe As Single
         Dim oldCylH As Short
         Dim oldCylL As Short
         Dim oldLoadH As Short
@@ -460,8 +467,7 @@ Partial Friend Class frmReSepa
         Dim i As Integer
 
         oldRef = mstrRef
-        ' oldPc and oldPe are Strings, so the saved pressures pass through text and back when
-        ' restored below.
+        ' oldPc and oldPe keep the saved pressures exactly for the restore below.
         oldPc = msngPc
         oldPe = msngPe
         oldCylH = mintCylH
