@@ -408,9 +408,10 @@ Partial Friend Class frmResin
         strItem = modWordReading(gstrMainWordFile, 219)
         strTotal = strTotal & strCRLF & strItem
 
-        ' Only these five names are compared, and they must match gstrRef exactly as written.
-        If gstrRef = "R134a" Or gstrRef = "R404A" Or gstrRef = "R507A" Or gstrRef = "R410A" Or gstrRef = "R23" = True Then
+        ' Only these five names are compared, and they must match mstrRef exactly as written.
+        If mstrRef = "R134a" Or mstrRef = "R404A" Or mstrRef = "R507A" Or mstrRef = "R410A" Or mstrRef = "R23" = True Then
             strItem = modWordReading(gstrMainWordFile, 282)
+            strTotal = strTotal & strCRLF & strItem
         End If
 
     End Sub
