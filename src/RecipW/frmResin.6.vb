@@ -96,6 +96,7 @@ Partial Friend Class frmResin
 	Public Sub mnuGD2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGD2.Click
 		Dim strRetu As String
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor 'CURSOR‚ðARROW‚©‚çHOURGLASS‚ÉƒAƒCƒRƒ“‚Ì•ÏŠ·‚·‚é
+		strRetu = cboSelectModel.Text
 		fraSelectFalse() 'modSelectModel‚Ì‹N“®‚ð‰ðœ‚·‚é
 		'MNuRef, MnuRefprop, mnucustmize, mnuUnit, mnuLimit, MNuVersion, mnuHelpVersionInfoˆÈŠO‚ÌMenu item‚ð‰ðœ‚·‚é
 		frmResultFalse()
@@ -130,7 +131,6 @@ Partial Friend Class frmResin
 		End If
 
 		If mnuSelectModel.Checked Then
-			strRetu = cboSelectModel.Text
 			' The combo text is parsed into series, cylinder count and speed. "Select" or a zero
 			' cylinder count means no model is chosen, so nothing is written.
 			modSelModelString(strRetu, mstrSeri, mintCyl, msngRpm)
@@ -662,6 +662,7 @@ Partial Friend Class frmResin
 		Dim intLevel As Short
 		Dim frmIniFiledlg As New frmIniFile
 		frmIniFiledlg.ShowDialog()
+		frmIniFiledlg.Dispose()
 		Call modInitFileReading(lblEdition, intLevel)
 		' Levels 0 to 4 pick the matching performance menu. Any other value leaves the performance
 		' setting as it was.
@@ -685,6 +686,7 @@ Partial Friend Class frmResin
 		gintInitFile = ManuFile
 		Dim frmIniFiledlg As New frmIniFile
 		frmIniFiledlg.ShowDialog()
+		frmIniFiledlg.Dispose()
 
 	End Sub
 End Class
