@@ -328,13 +328,14 @@ Partial Class frmResin
 		If Not mnuSelectModel.Checked Then
 			If Not mnuProtect.Checked Then
 				' If intS comes back 0, the handler leaves here. The check mark is already
-				' toggled, but gintRefpropFlg below is not updated and the cursor is not reset.
+				' toggled, so gintRefpropFlg follows it first; the cursor is not reset.
 				Call mnuRefpropB_Click_sR_RefModelChk(intS)
 				If intS = 0 Then
+					If mnuRefpropB.Checked = True Then gintRefpropFlg = 3 Else gintRefpropFlg = 2
 					Exit Sub
 				End If
 			End If
-			Call modChkPd(txtPc, txtTc, mnuProtect, strPcUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
+			Call modChkPd(txtPc, txtTc, mnuProtect, strPcUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 			Call modChkPs(txtPe, txtTe, mnuProtect, strPeUnit, Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 			If gflgCalc = -1 Then
 				cmdCalc_Click(cmdCalc, New System.EventArgs())
