@@ -102,7 +102,7 @@ Partial Friend Class frmResin
 	Private Sub txtPc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPc.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		txtPc.SelectionStart = InStr(txtPc.Text, txtPc.Text) - 1
+		txtPc.SelectionStart = Math.Max(0, InStr(txtPc.Text, txtPc.Text) - 1)
 		txtPc.SelectionLength = VB.Len(txtPc.Text)
 		
 	End Sub
@@ -156,7 +156,7 @@ Partial Friend Class frmResin
 	Private Sub txtPe_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPe.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		txtPe.SelectionStart = InStr(txtPe.Text, txtPe.Text) - 1
+		txtPe.SelectionStart = Math.Max(0, InStr(txtPe.Text, txtPe.Text) - 1)
 		txtPe.SelectionLength = VB.Len(txtPe.Text)
 		
 		
@@ -201,7 +201,7 @@ Partial Friend Class frmResin
 	Private Sub txtRequiredRT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRequiredRT.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		 txtRequiredRT.SelectionStart = InStr(txtRequiredRT.Text, txtRequiredRT.Text) - 1
+		 txtRequiredRT.SelectionStart = Math.Max(0, InStr(txtRequiredRT.Text, txtRequiredRT.Text) - 1)
 		 txtRequiredRT.SelectionLength = VB.Len(txtRequiredRT.Text)
 		
 		
@@ -230,7 +230,7 @@ Partial Friend Class frmResin
 	Private Sub txtRpm_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRpm.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		 txtRpm.SelectionStart = InStr(txtRpm.Text, txtRpm.Text) - 1
+		 txtRpm.SelectionStart = Math.Max(0, InStr(txtRpm.Text, txtRpm.Text) - 1)
 		 txtRpm.SelectionLength = VB.Len(txtRpm.Text)
 		
 	End Sub
@@ -283,7 +283,7 @@ labelErr:
 	Private Sub txtSc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSc.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		 txtSc.SelectionStart = InStr(txtSc.Text, txtSc.Text) - 1
+		 txtSc.SelectionStart = Math.Max(0, InStr(txtSc.Text, txtSc.Text) - 1)
 		 txtSc.SelectionLength = VB.Len(txtSc.Text)
 		
 	End Sub
@@ -328,7 +328,7 @@ labelErr:
 	Private Sub txtSh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSh.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		 txtSh.SelectionStart = InStr(txtSh.Text, txtSh.Text) - 1
+		 txtSh.SelectionStart = Math.Max(0, InStr(txtSh.Text, txtSh.Text) - 1)
 		 txtSh.SelectionLength = VB.Len(txtSh.Text)
 		
 	End Sub
@@ -359,7 +359,7 @@ labelErr:
 
 		' Superheat is an argument of modChngTe, so the evaporating pair is run again with the new
 		' value before any recalculation.
-		Call modChngTe(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), strUnit, msngPe, msngTc, msngTe, msngDrPs, msngSh, mstrRef, mstrSeri, mintCyl, CShort(Mid(gintInitFile, 2, 1)))
+		Call modChngTe(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), Trim(cboTe.Text), msngPe, msngTc, msngTe, msngDrPs, msngSh, mstrRef, mstrSeri, mintCyl, CShort(Mid(gintInitFile, 2, 1)))
 
 		'Add new screen operation 20070228
 		If gflgCalc = -1 Then
@@ -373,7 +373,7 @@ labelErr:
 	Private Sub txtTc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTc.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		 txtTc.SelectionStart = InStr(txtTc.Text, txtTc.Text) - 1
+		 txtTc.SelectionStart = Math.Max(0, InStr(txtTc.Text, txtTc.Text) - 1)
 		 txtTc.SelectionLength = VB.Len(txtTc.Text)
 		
 	End Sub
@@ -419,7 +419,7 @@ labelErr:
 	Private Sub txtTe_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTe.Enter
 		
 		'=== Added on Jul.1.2000 for Japanese Verson ===
-		 txtTe.SelectionStart = InStr(txtTe.Text, txtTe.Text) - 1
+		 txtTe.SelectionStart = Math.Max(0, InStr(txtTe.Text, txtTe.Text) - 1)
 		 txtTe.SelectionLength = VB.Len(txtTe.Text)
 		
 	End Sub
