@@ -300,20 +300,24 @@ Friend Class frmRstrq
     Public Sub mnuPrint_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuPrint.Click
 
         '処理結果印刷
+        Dim cblnEditionVisible As Boolean = lblEdition.Visible
         lblEdition.Visible = False
         Me.ResizeRedraw = True
         _fraLine_0.Visible = False '余白にあるボックス群を消去
         Me.BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFFF)
         ' Repaints now so the capture sees the white background instead of the old one.
         Me.Refresh()
-        PrintForm()
-        Call GetAppPath()
-        ' &H8000000F is the OLE code for the system Control color, matching the designer's
-        ' BackColor.
-        Me.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
-        lblEdition.Visible = True
-        Me.ResizeRedraw = False
-        _fraLine_0.Visible = True
+        Try
+            PrintForm()
+            Call GetAppPath()
+        Finally
+            ' &H8000000F is the OLE code for the system Control color, matching the designer's
+            ' BackColor.
+            Me.BackColor = System.Drawing.ColorTranslator.FromOle(&H8000000F)
+            lblEdition.Visible = cblnEditionVisible
+            Me.ResizeRedraw = False
+            _fraLine_0.Visible = True
+        End Try
     End Sub
 
     'プリントボタン
@@ -321,11 +325,14 @@ Friend Class frmRstrq
         ' The PrintPage handler reads memoryImage. It must be assigned before Print and disposed
         ' only after Print returns.
         memoryImage = CaptureControl()
-        Dim cPrintDocument As New System.Drawing.Printing.PrintDocument
-        AddHandler cPrintDocument.PrintPage, AddressOf PrintDocument1_PrintPage
-        cPrintDocument.DocumentName = "RecipW"
-        cPrintDocument.Print()
-        memoryImage.Dispose()
+        Try
+            Dim cPrintDocument As New System.Drawing.Printing.PrintDocument
+            AddHandler cPrintDocument.PrintPage, AddressOf PrintDocument1_PrintPage
+            cPrintDocument.DocumentName = "RecipW"
+            cPrintDocument.Print()
+        Finally
+            memoryImage.Dispose()
+        End Try
 
     End Sub
     Public Function CaptureControl() As System.Drawing.Bitmap
