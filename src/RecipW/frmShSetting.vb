@@ -71,7 +71,7 @@ Friend Class frmShSetting
 		TxtEvaDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(Unit, gsngShIn), "Off", Unit)
 		
 		'過熱度配管内の計算　（'00/03/07）
-		TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text - CSng(TxtEvaDeg.Text)), "Off", gstrShUnit)
+		TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text - CSng(TxtEvaDeg.Text)), "Off", Unit)
 		
 		' gstrShUnit must name the unit of the boxes, because BtnOK_Click converts their text back
 		' using it.
@@ -129,9 +129,13 @@ Friend Class frmShSetting
 		TxtTtlDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(gstrShUnit, gsngSh), "Off", gstrShUnit)
 		TxtEvaDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(gstrShUnit, gsngShIn), "Off", gstrShUnit)
 		
-		' This divides by gsngSh, so the stored total must not be zero. For example, 5 of 15 gives
+		' This divides by gsngSh, so a stored total of zero shows 0 percent. For example, 5 of 15 gives
 		' 33.3 before rounding.
-		TxtEvaPct.Text = gobjRar3.RoundFormat((gsngShIn / gsngSh) * 100, "Off", "%")
+		If gsngSh <> 0 Then
+			TxtEvaPct.Text = gobjRar3.RoundFormat((gsngShIn / gsngSh) * 100, "Off", "%")
+		Else
+			TxtEvaPct.Text = "0"
+		End If
 		TxtPipPct.Text = gobjRar3.RoundFormat(100.0 - CSng(TxtEvaPct.Text), "Off", "%")
 		
 		'過熱度配管内の計算　（'00/03/07）
@@ -258,17 +262,17 @@ Friend Class frmShSetting
 		TxtEvaPct.Text = gobjRar3.RoundFormat(CSng(newScrollValue), "Off", "%")
 		' Degrees follow from the percent of the total. With a total of 15 and the slider at 40,
 		' evaporator is 6.0 and piping is 9.0.
-		TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtEvaPct.Text) / 100.0, "Off", "gstrShUnit")
+		TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtEvaPct.Text) / 100.0, "Off", gstrShUnit)
 		
 		TxtPipPct.Text = gobjRar3.RoundFormat(100.0 - newScrollValue, "Off", "%")
-		TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtPipPct.Text) / 100.0, "Off", "gstrShUnit")
+		TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtPipPct.Text) / 100.0, "Off", gstrShUnit)
 		
 	End Sub
 	
 	Private Sub TxtEvaDeg_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtEvaDeg.Enter
-		' InStr of a text in itself returns 1, so the whole text is selected and typing replaces
+		' Starting at 0, the whole text is selected and typing replaces
 		' it.
-		TxtEvaDeg.SelectionStart = InStr(TxtEvaDeg.Text, TxtEvaDeg.Text) - 1
+		TxtEvaDeg.SelectionStart = 0
 		TxtEvaDeg.SelectionLength = Len(TxtEvaDeg.Text)
 	End Sub
 	
@@ -290,6 +294,8 @@ Friend Class frmShSetting
 			End If
 			
 			TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) - CSng(TxtEvaDeg.Text), "Off", gstrShUnit)
+			' A total of zero has no split, so the percents and the slider stay as they are.
+			If CSng(TxtTtlDeg.Text) = 0 Then GoTo EE
 			' Both percents are recomputed from the degrees so that the boxes and the slider
 			' agree.
 			TxtEvaPct.Text = gobjRar3.RoundFormat(CSng(TxtEvaDeg.Text) / CSng(TxtTtlDeg.Text) * 100, "Off", "%")
@@ -303,6 +309,7 @@ Friend Class frmShSetting
 ER: 
         If gblnFlgRetrieve Then MsgBox(modWordReading(gstrSubWordFile, 252), , "RECIPW")
         TxtEvaDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(gstrShUnit, gsngShIn), "Off", gstrShUnit)
+        If Not IsNumeric(TxtTtlDeg.Text) Then TxtTtlDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(gstrShUnit, gsngSh), "Off", gstrShUnit)
         ' Resume retries the statement that failed, so the restored text must convert or the error
         ' repeats.
         Resume
@@ -314,7 +321,7 @@ EE:
     End Sub
 
     Private Sub TxtEvaPct_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtEvaPct.Enter
-		TxtEvaPct.SelectionStart = InStr(TxtEvaPct.Text, TxtEvaPct.Text) - 1
+		TxtEvaPct.SelectionStart = 0
 		TxtEvaPct.SelectionLength = Len(TxtEvaPct.Text)
 	End Sub
 	
@@ -324,16 +331,16 @@ EE:
 			KeyAscii = 0
 			
 			' An out-of-range percent falls back to 0, which puts all superheat in the piping.
-			If CSng(TxtEvaPct.Text) < 0 Or 100 < CSng(TxtEvaPct.Text) Then
+			If Not IsNumeric(TxtEvaPct.Text) OrElse (CSng(TxtEvaPct.Text) < 0 Or 100 < CSng(TxtEvaPct.Text)) Then
                 If gblnFlgRetrieve Then MsgBox(modWordReading(gstrSubWordFile, 900), , "RECIPW")
 				TxtEvaPct.Text = "0"
 			End If
 			
 			TxtPipPct.Text = gobjRar3.RoundFormat(100.0 - CSng(TxtEvaPct.Text), "Off", "%")
-			TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtEvaPct.Text) / 100.0, "Off", "%")
+			TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtEvaPct.Text) / 100.0, "Off", gstrShUnit)
 			
 			'過熱度配管内の計算　（'00/03/07）
-			TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtPipPct.Text) / 100.0, "Off", "%")
+			TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtPipPct.Text) / 100.0, "Off", gstrShUnit)
 			
 			SclShPct.Value = CSng(TxtEvaPct.Text)
 			SclShPct.Focus()
@@ -347,7 +354,7 @@ EE:
     End Sub
 	
 	Private Sub TxtPipDeg_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtPipDeg.Enter
-		TxtPipDeg.SelectionStart = InStr(TxtPipDeg.Text, TxtPipDeg.Text) - 1
+		TxtPipDeg.SelectionStart = 0
 		TxtPipDeg.SelectionLength = Len(TxtPipDeg.Text)
 	End Sub
 	
@@ -371,6 +378,7 @@ EE:
 			'過熱度配管内の計算　（'00/03/07）
 			
 			TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) - CSng(TxtPipDeg.Text), "Off", gstrShUnit)
+			If CSng(TxtTtlDeg.Text) = 0 Then GoTo EE
 			TxtEvaPct.Text = gobjRar3.RoundFormat(CSng(TxtEvaDeg.Text) / CSng(TxtTtlDeg.Text) * 100, "Off", "%")
 			TxtPipPct.Text = gobjRar3.RoundFormat(CSng(TxtPipDeg.Text) / CSng(TxtTtlDeg.Text) * 100, "Off", "%")
 			SclShPct.Value = CSng(TxtEvaPct.Text)
@@ -381,6 +389,7 @@ EE:
 ER: 
         If gblnFlgRetrieve Then MsgBox(modWordReading(gstrSubWordFile, 252), , "RECIPW")
         TxtPipDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(gstrShUnit, gsngSh - gsngShIn), "Off", gstrShUnit)
+        If Not IsNumeric(TxtTtlDeg.Text) Then TxtTtlDeg.Text = gobjRar3.RoundFormat(IndiUnitCh_dTemp(gstrShUnit, gsngSh), "Off", gstrShUnit)
         Resume
 EE: 
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -390,7 +399,7 @@ EE:
     End Sub
 
     Private Sub TxtPipPct_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtPipPct.Enter
-		TxtPipPct.SelectionStart = InStr(TxtPipPct.Text, TxtPipPct.Text) - 1
+		TxtPipPct.SelectionStart = 0
 		TxtPipPct.SelectionLength = Len(TxtPipPct.Text)
 	End Sub
 	
@@ -399,7 +408,7 @@ EE:
 		If KeyAscii = 13 Then
 			KeyAscii = 0
 			
-			If CSng(TxtPipPct.Text) < 0 Or 100 < CSng(TxtPipPct.Text) Then
+			If Not IsNumeric(TxtPipPct.Text) OrElse (CSng(TxtPipPct.Text) < 0 Or 100 < CSng(TxtPipPct.Text)) Then
                 If gblnFlgRetrieve Then MsgBox(modWordReading(gstrSubWordFile, 900), , "RECIPW")
 				' An out-of-range percent falls back to 100, the same all-piping split as the
 				' evaporator fallback.
@@ -407,10 +416,10 @@ EE:
 			End If
 			
 			TxtEvaPct.Text = gobjRar3.RoundFormat(100.0 - CSng(TxtPipPct.Text), "Off", "%")
-			TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtEvaPct.Text) / 100.0, "Off", "%")
+			TxtEvaDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtEvaPct.Text) / 100.0, "Off", gstrShUnit)
 			
 			'過熱度配管内の計算　（'00/03/07）
-			TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtPipPct.Text) / 100.0, "Off", "%")
+			TxtPipDeg.Text = gobjRar3.RoundFormat(CSng(TxtTtlDeg.Text) * CSng(TxtPipPct.Text) / 100.0, "Off", gstrShUnit)
 			
 			SclShPct.Value = CSng(TxtEvaPct.Text)
 			SclShPct.Focus()
@@ -424,7 +433,7 @@ EE:
     End Sub
 	
 	Private Sub TxtTtlDeg_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtTtlDeg.Enter
-		TxtTtlDeg.SelectionStart = InStr(TxtTtlDeg.Text, TxtTtlDeg.Text) - 1
+		TxtTtlDeg.SelectionStart = 0
 		TxtTtlDeg.SelectionLength = Len(TxtTtlDeg.Text)
 	End Sub
 	
