@@ -448,6 +448,7 @@ ErrorHandle:
                             '//// 2010.1.27 vÎß°À’Ç‰Á
                             Dim frmMHS As New frmMHSini
                             frmMHS.ShowDialog()
+                            frmMHS.Dispose()
                         End If
                         blnTypeD = True '%D91 
                 End Select
@@ -462,6 +463,7 @@ ErrorHandle:
                             '//// 2010.1.27 vÎß°À’Ç‰Á
                             Dim frmMHS As New frmMHSini
                             frmMHS.ShowDialog()
+                            frmMHS.Dispose()
                         End If
                         blnTypeD = True
                     Case Else
@@ -481,6 +483,7 @@ ErrorHandle:
                 '//// 2010.1.27 vÎß°À’Ç‰Á
                 Dim frmMHS As New frmMHSini
                 frmMHS.ShowDialog()
+                frmMHS.Dispose()
             End If
         End If
 
