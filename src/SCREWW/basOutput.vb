@@ -29,7 +29,7 @@ Module basOutput
 
         strNum = ""
         For intI = 1 To gintRepeat
-            strNum = CStr(gvarResNumeric(aintRows, intI))
+            strNum = strNum & vbTab & CStr(gvarResNumeric(aintRows, intI))
         Next
         strNum = CutFormatTab(strNum)
         astrTmp = ResultTabCRLF(astrTmp, strItem, strUnit, strNum)
