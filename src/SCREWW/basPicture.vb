@@ -54,7 +54,7 @@ ExitProc:
         On Error Resume Next
         For Each objControl In aobjForm.Controls
             objControlFont = objControl.Font
-            objControlFont.Font = New System.Drawing.Font(gstrFontDataName, gsngFontDataSize)
+            objControl.Font = New System.Drawing.Font(gstrFontDataName, gsngFontDataSize, CType(objControlFont.Style, FontStyle))
             objControlFont = Nothing
         Next
 
