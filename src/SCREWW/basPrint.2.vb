@@ -201,6 +201,7 @@ Err_PrintArray_Next:
 
 ' Errors here are shown and swallowed, so PrintOut carries on with whatever the arrays hold.
 Err_PrintArray:
+        FileClose(intFileRow)
         Call MsgWarning(71)
         Resume Err_PrintArray_Next
 
@@ -744,7 +745,7 @@ Err_PrintArray:
         intRoopColumn = gobjNumber.RoundRadixPoint(0, intTextRowPage / intTextColumn, "Up")
 
 
-        intRoopRow = gobjNumber.RoundRadixPoint(0, intTextColumnPage / intTextRow, "Up")
+        intRoopRow = gobjNumber.RoundRadixPoint(0, intArrayRow / intTextRow, "Up")
 
 		intPageCount = intRoopRow * intRoopColumn
         '-------------------------------------------------------------------------------------
