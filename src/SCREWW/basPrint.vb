@@ -45,6 +45,7 @@ Module basPrint
 		strWork = CreateHeader(argFlg, argForm)
 		' An empty header or detail stops the run before the macro is invoked.
 		If strWork = "" Then
+			FileClose(intFileNumber)
 			Exit Sub
 		End If
 		PrintLine(intFileNumber, strWork)
@@ -53,6 +54,7 @@ Module basPrint
         strWork = basPrintForm.CreateBaseForm()
 		strWork = CreateDetail(argFlg, argForm)
 		If strWork = "" Then
+			FileClose(intFileNumber)
 			Exit Sub
 		End If
 		PrintLine(intFileNumber, strWork)
