@@ -1180,7 +1180,7 @@ Module basProtecion
                 End If
                 If gstrSeriL = "J" Then
                     If gblnFlgErrSepaJPdPs = False Then
-                        strFlgErr = gobjAppLimit.C_R(gdbldPoil, gdblPs, gdblPm, gstrSeri, gstrDiam)
+                        strFlgErr = gobjAppLimit.C_R(gdbldPoil, gdblPs, gdblPm, gstrSeriL, gstrDiamL)
                         If strFlgErr = "Y" Then
                             If gdbldPoil < 0 Then
                                 ' 警告14 "油分離器入口最小ガス量を下回っています。モデル変更が必要です。"
@@ -1225,7 +1225,7 @@ Module basProtecion
                     End If
                 Else
                     gobjAppLimit.S_S_KK(gblnFlgProtIn, gobjRefrigerant.Akappa(gstrRef, gstrSeri), gstrSeri, _
-                       gstrDiam, gdblPs, gdbldPoil, gstrPort, strFlgErr, gdblPd)
+                       gstrDiam, gdblPm, gdbldPoil, gstrPort, strFlgErr, gdblPd)
                     Select Case strFlgErr
                         Case "Y"
                             ' Warning 15 has no once-per-session flag, so it repeats on every call
@@ -1249,7 +1249,7 @@ Module basProtecion
                 ' This applies the same rule as the high-stage block above, but measures the sum
                 ' against gdblPs and raises error 20.
                 If gstrSeriL = "J" Then
-                    gobjAppLimit.S_S_KK(gblnFlgProtIn, gobjRefrigerant.Akappa(gstrRef, gstrSeri), gstrSeri, gstrDiam, gdblPs, gdbldPoil, gstrPort, strFlgErr, gdblPd)
+                    gobjAppLimit.S_S_KK(gblnFlgProtIn, gobjRefrigerant.Akappa(gstrRef, gstrSeri), gstrSeriL, gstrDiamL, gdblPs, gdbldPoil, gstrPort, strFlgErr, gdblPd)
                     If strFlgErr = "Y" Or strFlgErr = "RCharc" Then
                         If gblnFlgProtIn = True Then
                             If gdblPd + gdbldPoil - gdblPs < 5.1 Then
@@ -1425,7 +1425,7 @@ Module basProtecion
                     End If
                 End If
 
-                If gstrSeri = "SCV" And gstrPort = "L  " Or gstrPort = "LB " Then
+                If gstrSeri = "SCV" And (gstrPort = "L  " Or gstrPort = "LB ") Then
                     ' A gdblTe of exactly 0 also triggers these warnings. They have no
                     ' once-per-session flag and repeat on every call.
                     If gdblTe <= 0 Then     '2013.06.更新
@@ -1925,7 +1925,7 @@ Module basProtecion
                     Case "H", "h"
                         If (gstrSeri <> "SCV") And (gstrSeri <> "UD/G") Then Return strRet
                     Case "L", "l"
-                        If (gstrSeriL <> "SCV") And (gstrSeri <> "UD/G") Then Return strRet
+                        If (gstrSeriL <> "SCV") And (gstrSeriL <> "UD/G") Then Return strRet
                 End Select
             Case 3
                 'UD/G,SCV,J以外のとき何もしない
