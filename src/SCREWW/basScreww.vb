@@ -1050,6 +1050,7 @@ Namespace SCREWW
                     frmComp_1._mnuENA_1.Checked = False
                 Case [cSNG]
                     aobjFrm = frmSing
+                    frmSing_1._mnuENA_1.Checked = False
             End Select
             If aobjFrm Is frmComp Then
                 Select Case Mid(gstrEdition, 11, 4)
