@@ -74,8 +74,8 @@ Module basSpecification
                 astrModel, cmstrLEAF)
             End With
         Loop
-        FileClose(iintFNO)
 Exit_:
+        FileClose(iintFNO)
         Exit Sub
 
 Err_:
@@ -137,6 +137,7 @@ Err_:
         Catch ex As Exception
             Console.WriteLine(ex.Message)
             Console.WriteLine(ex.StackTrace)
+            If iintFNO <> 0 Then FileClose(iintFNO)
         End Try
     End Sub
 
