@@ -150,8 +150,10 @@ EROUT:  '   Jump Code for VBA Error ##
                     GoTo LERROR
                 End If
                 'Jump out from this module
+                System.Windows.Forms.Cursor.Current = curcsr
                 Exit Sub
             Case Else
+                System.Windows.Forms.Cursor.Current = curcsr
                 Exit Sub
         End Select
 
@@ -538,8 +540,8 @@ EROUT:  'Jump Code for VBA Error ##
     '97.6.2 : For Compliation
     Public Sub OpenTextFile(ByVal aintNum As Short)
 
-        ' Shell returns the process ID without waiting for Notepad's window, so the keys sent next
-        ' go to whichever window has focus at that moment.
+        ' Shell returns the process ID without waiting for Notepad's window, so the keys are sent
+        ' only after that process is ready for input and has been brought to the front.
         Dim lngShell As Object
         Dim strFileName, strObj As String
 
@@ -573,7 +575,11 @@ EROUT:  'Jump Code for VBA Error ##
         lngShell = Shell("notepad.exe " + strFileName, AppWinStyle.NormalFocus)
 
         'Shift to notepad
-        SendKeys.SendWait("%EW")
+        If lngShell IsNot Nothing Then
+            System.Diagnostics.Process.GetProcessById(CInt(lngShell)).WaitForInputIdle()
+            AppActivate(CInt(lngShell))
+            SendKeys.SendWait("%EW")
+        End If
         Exit Sub
 
 LERROR:
@@ -581,7 +587,7 @@ LERROR:
         'File Not Exist Warning
         MsgWarning(72)
         ' Resume Next continues after the failing statement, so after warning 72 the remaining
-        ' steps, SendKeys included, still run.
+        ' steps still run; the keys are sent only when notepad was started.
         Resume Next
     End Sub
 
