@@ -21,8 +21,8 @@ Partial Friend Class frmAModels
                 .Row = intRow
                 For intCol = 0 To .Cols - 1
                     .Col = intCol
-                    ' Each cell gets a leading tab, so every line starts with an empty field.
-                    strClip = strClip & vbTab & .text
+                    ' Cells after the first get a leading tab, so fields are tab-separated.
+                    strClip = strClip & If(intCol = 0, "", vbTab) & .text
                 Next
                 strClip = strClip & vbCrLf
             Next
