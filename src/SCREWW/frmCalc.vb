@@ -572,6 +572,8 @@ Friend Class frmCalc
 		txtTcMin.ForeColor = System.Drawing.Color.Black
 		txtTeMax.ForeColor = System.Drawing.Color.Black
 		txtTeMin.ForeColor = System.Drawing.Color.Black
+		txtRpmMax.ForeColor = System.Drawing.Color.Black
+		txtRpmMin.ForeColor = System.Drawing.Color.Black
 		
 		
 		'Calculate Loip when IntLoip equal Zero
@@ -883,7 +885,7 @@ Friend Class frmCalc
 					End Select
 				End If
 				'Display of value of Rpm by error input
-				If strProt <> "N" Then
+				If strProt <> "N" And Strings.Right(strProt, 6) <> "RCharc" Then
 					Select Case shtCount_6
 						Case 1
 							' The guard is on while the OK click runs, so writing this text raises
