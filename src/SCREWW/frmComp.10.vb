@@ -90,6 +90,7 @@ Partial Friend Class frmComp
                 gdblSL = .SL
             End If
         End With
+        dlgSideLoad.Dispose()
         ' The check mark follows gdblSL even when the dialog was cancelled. gdblShm is zeroed only
         ' when the side load turns on from unchecked and gstrFlgLsc is "N"; entering a positive
         ' value again keeps it.
@@ -407,10 +408,10 @@ Partial Friend Class frmComp
     End Sub
 
     ''' <summary>
-    ''' Only _tvwModel_0 is wired here. Nodes in _tvwModel_1 get the closed image on collapse but
-    ''' keep their image on expand.
+    ''' Both trees are wired here. Nodes in either tree get the closed image on collapse and the
+    ''' open image on expand.
     ''' </summary>
-    Private Sub tvwModel_AfterExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles _tvwModel_0.AfterExpand
+    Private Sub tvwModel_AfterExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles _tvwModel_0.AfterExpand, _tvwModel_1.AfterExpand
 
         With e
             .Node.ImageKey = cmstrOPEN
