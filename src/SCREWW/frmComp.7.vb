@@ -98,7 +98,7 @@ Partial Class frmComp
                 ' not applied.
                 If Not mnuVi.Checked Then
                     gdblViNomi = gobjProperty.Vi(gstrPort, gstrSeri)
-                    gdblViNomiL = gobjProperty.Vi(gstrPortL, gstrSeri)
+                    gdblViNomiL = gobjProperty.Vi(gstrPortL, gstrSeriL)
                 End If
                 frmCompRpmCheck(gstrSeri, gstrDiam, gstrLeng, cboRpmH, gdblRpm, gstrSpeedRegH, gdblRpmInputH)
                 frmCompRpmCheck(gstrSeriL, gstrDiamL, gstrLengL, cboRpmL, gdblRpmL, gstrSpeedRegL, gdblRpmInputL)
@@ -280,7 +280,7 @@ C1:
         If gstrDiam = "1290SSC" Or gstrDiam = "1410SSC" Then
         Else
             gobjAppLimit.S_KY_KK(gblnFlgProtIn, gobjRefrigerant.Akappa(gstrRef, gstrSeri), _
-                gstrSeri, gstrDiam, gstrLeng, gstrPort, gdblPd, gdblPs, strHit_Err, gdbldPoil)
+                gstrSeri, gstrDiam, gstrLeng, gstrPort, gdblPd, dblPs, strHit_Err, gdbldPoil)
             Select Case strHit_Err
                 Case "Y"
                     MsgWarning(18)
