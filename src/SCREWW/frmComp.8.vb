@@ -68,6 +68,7 @@ Partial Friend Class frmComp
                                         gblnfrmMHSini = False
                                         Dim objMHSini As New frmMHSini
                                         objMHSini.ShowDialog()
+                                        objMHSini.Dispose()
                                     End If
 
                             End Select
@@ -79,6 +80,7 @@ Partial Friend Class frmComp
                                         gblnfrmMHSini = False
                                         Dim objMHSini As New frmMHSini
                                         objMHSini.ShowDialog()
+                                        objMHSini.Dispose()
                                     End If
                                 Case Else
                             End Select
@@ -93,6 +95,7 @@ Partial Friend Class frmComp
                             gblnfrmMHSini = False
                             Dim objMHSini As New frmMHSini
                             objMHSini.ShowDialog()
+                            objMHSini.Dispose()
                         End If
                     End If
 
@@ -469,6 +472,8 @@ Partial Friend Class frmComp
         Me.mnuDetail.Enabled = True
 
         Me._lblResult_0.Enabled = True
+        ' The second label names a detail window, so it is enabled only while that window is open.
+        Me._lblResult_1.Enabled = My.Application.OpenForms.OfType(Of frmDResult).Any(Function(f) f.Text.EndsWith(Me._lblResult_1.Text))
 
         Me.lblModelIndiH.Enabled = True
         Me.lblModelIndiL.Enabled = True
@@ -635,7 +640,7 @@ Partial Friend Class frmComp
         End With
 
         With Me._cboShortcutRotor_1
-            Me._cboShortcutRotor_0.BackColor = Color.White : gstrFlgCutRatioL = RoundFormat(Me._cboShortcutRotor_1.Text(), "(%)")
+            Me._cboShortcutRotor_1.BackColor = Color.White : gstrFlgCutRatioL = RoundFormat(Me._cboShortcutRotor_1.Text(), "(%)")
         End With
 
 
