@@ -27,6 +27,7 @@ Partial Friend Class frmComp
         mblnFlgCChange = False
         mblnFlgCInputPress = True
         Dim blnNaN_Flag As Boolean = False
+        Dim txtErr As System.Windows.Forms.TextBox = txtPd
 
         ' Any error in a conversion jumps to ErrCheck_Pres, which sets the flag and resumes at the
         ' next statement. The failed global keeps its previous value, the other pressure is still
@@ -37,6 +38,7 @@ Partial Friend Class frmComp
         txtPd.BackColor = Color.White
         gdblPd = CalcUnitCh_Pres(cboPd.Text, txtPd.Text)
         txtPs.BackColor = Color.White
+        txtErr = txtPs
         gdblPs = CalcUnitCh_Pres(cboPs.Text, txtPs.Text)
 
         ' The early exit leaves mblnFlgCChange False and mblnFlgCInputPress True; only the full
@@ -63,7 +65,7 @@ Partial Friend Class frmComp
 ErrCheck_Pres:
         blnNaN_Flag = True
 
-        txtPd.BackColor = Color.Red
+        txtErr.BackColor = Color.Red
 
         Resume Next
 
