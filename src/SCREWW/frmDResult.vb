@@ -145,12 +145,12 @@ frmDResult_Load_Error:
 	''' <summary>
 	''' Returns argStr with a line feed inserted after each carriage return, turning the bare-CR row
 	''' breaks of Clip into CRLF for the clipboard and text file. An empty string comes back empty.
-	''' intLen and i are Short, so argStr must not exceed 32767 characters.
+	''' intLen and i are Integer, so argStr may exceed 32767 characters.
 	''' </summary>
 	Private Function frmDResultAddLF(ByRef argStr As String) As String
 		
-		Dim intLen As Short
-		Dim i As Short
+		Dim intLen As Integer
+		Dim i As Integer
 		Dim strWork As String
 		
 		intLen = Len(argStr)
@@ -291,6 +291,7 @@ frmDResultClipBord_Err:
 		' Get an unused filenumber
 		intFileNumber = FreeFile
 		FileOpen(intFileNumber, argFileName, OpenMode.Output)
+		Try
 		
 		' Write to the file.
 		With grdDResult
@@ -303,7 +304,9 @@ frmDResultClipBord_Err:
 			strData = txtTitle.Text & vbCrLf & "IS" & vbCrLf & strData
 		End With
 		PrintLine(intFileNumber, strData)
-		FileClose(intFileNumber)
+		Finally
+			FileClose(intFileNumber)
+		End Try
 	End Sub
 	
 	''' <summary>
