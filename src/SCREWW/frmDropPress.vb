@@ -119,7 +119,7 @@ Partial Friend Class frmDropPress
 		'//-----------------------------------------------------------------------
 		If Not gstrProjectId Is Nothing And Not "".Equals(gstrProjectId) And gblnfrmDropPress Then
 			txtDrPd.Text = RoundFormat(gdblFlgTxtDrPdTemp, strUnit)
-			txtDrPs.Text = RoundFormat(gdblFlgTxtDrPsTemp, strUnit)
+			txtDrPs.Text = RoundFormat(gdblFlgTxtDrPsTemp, lblDrPsUnit.Text)
 		End If
 		'//-----------------------------------------------------------------------
 		'//   ADD END   2010/10/22
