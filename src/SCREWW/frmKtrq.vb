@@ -260,8 +260,10 @@ Friend Class frmKtrq
         End If
 		
         If (Not Common.basGlobal.gstrProjectId Is Nothing) And (Not "".Equals(Common.basGlobal.gstrProjectId)) And (gblnfrmKtrq = True) Then
-            Me._txtPres_0.Text = RoundFormat(gdblPres0Temp, strPresUnit)
+            Me._txtPres_0.Text = RoundFormat(gdblPres0Temp, Me._lblPresUnit_0.Text)
             Me._txtPres_1.Text = RoundFormat(gdblPres1Temp, strPresUnit)
+            mdblKtrqPs = CalcUnitCh_Pres(Me._lblPresUnit_0.Text, CDbl(Me._txtPres_0.Text))
+            mdblKtrqPd = CalcUnitCh_Pres(Me._lblPresUnit_1.Text, CDbl(Me._txtPres_1.Text))
 
             Me._optPresCondition_0.Checked = False
             Me._optPresCondition_0.Checked = False
@@ -376,6 +378,12 @@ Friend Class frmKtrq
 		' discharge 0.3 the box being edited turns red, even if it is the suction box.
 		If (mdblKtrqPd < mdblKtrqPs) Then
 			Err.Raise(11)
+		ElseIf (Index = 1) And IsNumeric(Me._txtPres_0.Text) And (mdblKtrqPs >= 0#) Then
+			Me._txtPres_0.BackColor = System.Drawing.Color.White
+			Call frmKtrqOKButton()
+		ElseIf (Index = 0) And IsNumeric(Me._txtPres_1.Text) And (mdblKtrqPd >= 0#) Then
+			Me._txtPres_1.BackColor = System.Drawing.Color.White
+			Call frmKtrqOKButton()
 		End If
 		If (dblTemp < 0#) Then
 			Err.Raise(11)
