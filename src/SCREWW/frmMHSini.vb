@@ -217,7 +217,11 @@ Friend Class frmMHSini
                 If gstrRef = "AMMONIA" Then
                     _optKeisiki_0.Checked = True
                     _optKeisiki_1.Enabled = False
+                ElseIf gstrFlgType = "F" Then
+                    _optKeisiki_0.Checked = True
                 Else
+                    ' Other refrigerants default to H: the callers reset the type to "O" before
+                    ' opening this form, so a stored O cannot be told from that reset.
                     _optKeisiki_1.Checked = True
                 End If
                 ' F is restored as O plus a checked box. Checking the box runs
