@@ -337,7 +337,7 @@ Friend Class frmOil
         cboPoil.BackColor = System.Drawing.Color.White
         txtPoil.BackColor = System.Drawing.Color.White
         cbodPoil.Enabled = True
-        cboPoil.BackColor = System.Drawing.Color.White
+        cbodPoil.BackColor = System.Drawing.Color.White
         txtdPoil.BackColor = System.Drawing.Color.White
         _cboProp_0.Enabled = True
         _cboProp_0.BackColor = System.Drawing.Color.White
@@ -577,12 +577,12 @@ Friend Class frmOil
         '**************************　ADD　START　Visual Basic バージョンアップ　****************************
         'プロジェクトがオープンされていて、前回オイルパラメータフォームがアンロードされていた場合
         If Not gstrProjectId Is Nothing And Not "".Equals(gstrProjectId) And gblnfrmOil Then
-            txtToil.Text = RoundFormat(gdblTxtToilTemp, strUCom)  '温度
-            txtPoil.Text = RoundFormat(gdblTxtPoilTemp, strUCom)  '確定圧力 吸込－吐出　圧力の差
-            txtdPoil.Text = RoundFormat(gdblTxtdPoilTemp, strUCom)   '確定差圧　弁の差の値
+            txtToil.Text = RoundFormat(gdblTxtToilTemp, UnitItem_Temp())  '温度
+            txtPoil.Text = RoundFormat(gdblTxtPoilTemp, UnitItem_Pres())  '確定圧力 吸込－吐出　圧力の差
+            txtdPoil.Text = RoundFormat(gdblTxtdPoilTemp, UnitItem_Pres())   '確定差圧　弁の差の値
             _chkOil_0.Checked = gblnChkOil0Temp
             _chkOil_1.Checked = gblnChkOil1Temp
-            _txtProp_0.Text = RoundFormat(gdblTxtProp0Temp, strUCom) 'オイルの比熱
+            _txtProp_0.Text = RoundFormat(gdblTxtProp0Temp, UnitItem_SpecificHeat()) 'オイルの比熱
             _txtProp_1.Text = RoundFormat(gdblTxtProp1Temp, strUCom)  'オイルの密度
         End If
         '**************************　ADD　END　Visual Basic バージョンアップ　******************************
