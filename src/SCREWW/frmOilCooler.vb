@@ -301,7 +301,15 @@ Friend Class frmOilCooler
 
         'ADD START 2013. 4.20         ⇒フォームを閉じずに、パラメータ選択を押すと計算前に入力してた選択値がクリアされるため
         If Not gstrProjectId Is Nothing And Not "".Equals(gstrProjectId) And gblnfrmOilCooler = True Then
-            txtShh.Text = gdblTxtShhTemp
+            ' The stored value is in internal units, so it is formatted for the shown unit
+            ' without being read back through TextChanged.
+            mblnFlgOCChange = False
+            mdblShh = gdblTxtShhTemp
+            If cboShh.SelectedIndex >= 0 Then
+                txtShh.Text = RoundFormat(IndiUnitCh_dTemp(cboShh.Text, mdblShh), cboShh.Text)
+            Else
+                txtShh.Text = gdblTxtShhTemp
+            End If
 
             ' All options are cleared first, so a stored index outside 0 to 3 leaves none checked.
             _optOilCooler_0.Checked = False
