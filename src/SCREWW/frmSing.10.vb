@@ -450,6 +450,7 @@ exit_Renamed:
             gdblTm = frm.Tm
             gdblSL = frm.SL
         End If
+        frm.Dispose()
 
         If gdblSL > 0.0# Then
             ' gdblShm is zeroed only when side load is newly switched on and gstrFlgLsc is "N".
