@@ -575,7 +575,7 @@ Namespace SCREWW
                         Case 1
                             _mnuSpecial_ktrq_Pra_1.Checked = True
                         Case 2
-                            _mnuSpecial_ktrq_Pra_2.Checked = False
+                            _mnuSpecial_ktrq_Pra_2.Checked = True
                         Case Else
                             _mnuSpecial_ktrq_Pra_0.Checked = True
                     End Select
