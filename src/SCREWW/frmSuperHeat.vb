@@ -54,7 +54,11 @@ Friend Class frmSuperHeat
                 End If
                 ' Keeps the entry as typed, in the input unit, so Load can put it back when a
                 ' project is open.
-                gdblTxtShTemp = CDbl(txtSh.Text)
+                If IsNumeric(txtSh.Text) Then
+                    gdblTxtShTemp = CDbl(txtSh.Text)
+                Else
+                    gdblTxtShTemp = IndiUnitCh_dTemp(_lblSh_2.Text, mdblShIn)
+                End If
                 gintFlgOptShTemp = gintFlgOptSh
                 ' Kept with the project like the other dialogs' flags (ControlToProject copies it).
                 gblnfrmSuperHeatTemp = True
