@@ -51,12 +51,13 @@ Public Class frmProjectList
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim arrProject As String() = lvwProject.SelectedItems(0).Tag
         If blnDeleting Then
-            Dim fConfirm As New frmProjectDeleteConfirm
-            fConfirm.strProjectName = arrProject(3)
-            fConfirm.strCompanyName = arrProject(2)
-            fConfirm.strCreateTime = arrProject(5)
-            ' No or closing the confirmation keeps the list open.
-            If fConfirm.ShowDialog() <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            Using fConfirm As New frmProjectDeleteConfirm
+                fConfirm.strProjectName = arrProject(3)
+                fConfirm.strCompanyName = arrProject(2)
+                fConfirm.strCreateTime = arrProject(5)
+                ' No or closing the confirmation keeps the list open.
+                If fConfirm.ShowDialog() <> Windows.Forms.DialogResult.Yes Then Exit Sub
+            End Using
         End If
         strProjectId = arrProject(0)
         strUserName = arrProject(1)
