@@ -375,6 +375,9 @@ Public Class RecipJobsTests
         ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Equal("2500", Trim(f.txtRpm.Text))
         Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 224), Result())
+        f.cboSeri.Text = "M" : f.cboCyl.Text = "4" : Type(f, "txtRpm", "500")   ' M の低速の言葉は印付きの文字でなく数で見る
+        ScrewJobsTests.Press(f, "cmdCalc")
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 277), Result())
         f.Dispose()
     End Sub
 
