@@ -99,6 +99,8 @@ Public Class RecipJobsTests
             Dim f As Form = Open(i)
             G.gflgCalc = -1
             Type(f, "txtTc", "35") : Type(f, "txtTe", If(i = 0, "-10", "-40"))
+            Type(f, "txtTe", "x")                               ' 数でない文字は前の値に戻す (終了しない)
+            Assert.Equal(If(i = 0, -10, -40), Val(Find(f, "txtTe").Text))
             Dim strRT As String = Find(f, "lblRTIndi").Text
             Assert.NotEqual("", strRT)
             Assert.Contains("アンモニア冷媒で計算しています。", String.Join(vbLf, Boxes.Shown))
