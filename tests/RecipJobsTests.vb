@@ -237,6 +237,14 @@ Public Class RecipJobsTests
         f.Dispose()
         f = Open(0)
         Assert.Equal({"30.0", "-15.0"}, {Find(f, "txtTc").Text, Find(f, "txtTe").Text})
+        Boxes.Answer("frmInpCalc", Sub(dlg)
+                                       CType(dlg, R.frmInpCalc).mnuRoundType_Click(CType(dlg, R.frmInpCalc)._mnuRoundType_0, Nothing)   ' 丸めなし
+                                       For Each strKey As String In {"_btnNum_6", "_btnNum_0", "_btnNum_0", "_btnFunc_1", "_btnNum_7", "_btnNum_0", "_btnNum_0", "btnEnter", "btnEnter"}
+                                           ScrewJobsTests.Press(dlg, strKey)
+                                       Next
+                                   End Sub)
+        Raise(Find(f, "lblRpm"), "DoubleClick", EventArgs.Empty)
+        Assert.Equal("1300", Trim(Find(f, "txtRpm").Text))
         f.Dispose()
         For i As Integer = 0 To 1                               ' カスタマイズのファイルを元に戻す
             If strOld(i) Is Nothing Then IO.File.Delete(strFiles(i)) Else IO.File.WriteAllText(strFiles(i), strOld(i))
