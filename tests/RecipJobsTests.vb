@@ -302,6 +302,12 @@ Public Class RecipJobsTests
         Assert.Equal(3.0, G.gsngdTPinch, 3)
         ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "9.0", Row("過熱度"))     ' 既定の 5 K
+        Boxes.Answer("frmGusCooler", Sub(dlg)
+                                         Type(dlg, "txtTpinch", "7.2")                   ' 離れても F の温度差のまま
+                                         ScrewJobsTests.Press(dlg, "_cmdFactor_0")
+                                     End Sub)
+        Menu(f, "mnuGCSet").PerformClick()
+        Assert.Equal(4.0, G.gsngdTPinch, 3)
         Menu(f, "mnuRefprop").PerformClick()
         Menu(f, "_mnuUnit_0").PerformClick()
         f.Dispose()
