@@ -267,7 +267,11 @@ Public Class RecipJobsTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
         Dim f As Form = Open(0)
         Dim strTitle As String = "選定の手順" & Now.Ticks Mod 1000
+        Dim strTotal() As String = {"", ""}
         Boxes.Answer("frmIniFile", Sub(dlg)
+                                       strTotal(0) = Trim(Find(dlg, "lblTotalRec").Text)
+                                       ScrewJobsTests.Press(dlg, "_btnManu_2")          ' 開いた直後の削除は設定の記録 1 を消さない
+                                       strTotal(1) = Trim(Find(dlg, "lblTotalRec").Text)
                                        Find(dlg, "cboTitl").Text = strTitle
                                        Find(dlg, "txtManu").Text = "所要能力から機種を探す。"
                                        ScrewJobsTests.Press(dlg, "_btnManu_0")
@@ -283,6 +287,7 @@ Public Class RecipJobsTests
                                    End Sub)
         Menu(f, "mnuInitFile").PerformClick()
         Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal(strTotal(0), strTotal(1))
         Assert.Equal("所要能力から機種を探す。", Trim(strText))
         f.Dispose()
     End Sub
