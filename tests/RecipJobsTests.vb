@@ -140,6 +140,8 @@ Public Class RecipJobsTests
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
         ScrewJobsTests.Press(f, "cmdCalc")
         ScrewJobsTests.Press(f, "cmdIndi")
+        R.frmDResultInstance(R.MFrmDResultCount - 1).mnuCopyItem_Click(Nothing, Nothing)    ' 開いた直後のコピーは表全体
+        Assert.Contains(vbCrLf & "機種" & vbTab & "2K", Clipboard.GetText())
         With R.frmDResultInstance(R.MFrmDResultCount - 1).grdDResult
             .Row = 3 : .Col = 1 : .RowSel = 3 : .ColSel = 2
         End With
