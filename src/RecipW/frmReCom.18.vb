@@ -145,11 +145,15 @@ Partial Friend Class frmReCom
         End If
 
 
-        ' Only 0, 1 and 4 are stored here. No item maps to 2 or 3.
+        ' The checked item's index, 0 to 4, is stored.
         If _mnuPerformance_0.Checked = True Then
             gintFlgMnuPerformance = 0
         ElseIf _mnuPerformance_1.Checked = True Then
             gintFlgMnuPerformance = 1
+        ElseIf _mnuPerformance_2.Checked = True Then
+            gintFlgMnuPerformance = 2
+        ElseIf _mnuPerformance_3.Checked = True Then
+            gintFlgMnuPerformance = 3
         ElseIf _mnuPerformance_4.Checked = True Then
             gintFlgMnuPerformance = 4
         End If
