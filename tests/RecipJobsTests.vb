@@ -161,6 +161,19 @@ Public Class RecipJobsTests
         cbo.SelectedIndex = 0
         Assert.Equal("2K", Find(f, "lblModelIndi").Text)
         f.Dispose()
+        Dim h As Form = Open(1)                             ' 単機二段: 選んだ機種の気筒数を出し、出力メニューも選んだ機種で書く
+        Type(h, "txtTc", "35") : Type(h, "txtTe", "-40")
+        ScrewJobsTests.Press(h, "cmdCalc")
+        Menu(h, "mnuSelectModel").PerformClick()
+        Find(h, "txtRequiredRT").Text = "60"
+        ScrewJobsTests.Press(h, "_btnSelect_0")
+        cbo = Find(h, "cboSelectModel")
+        cbo.SelectedIndex = cbo.Items.Cast(Of String).ToList().FindIndex(Function(s) s.StartsWith("62 A x"))
+        Assert.Equal("62", Trim(Find(h, "cboCyl").Text))
+        Menu(h, "mnuRTh").PerformClick()
+        Assert.StartsWith("機種" & vbTab & "62A", Row("機種"))
+        Assert.Contains("加熱能力", Result())
+        h.Dispose()
     End Sub
 
     ' 5. 設定ダイアログの値が次の計算結果を変える (L 形 4 気筒、過熱度 5 K)
