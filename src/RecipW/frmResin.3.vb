@@ -121,12 +121,18 @@ Partial Friend Class frmResin
 
         _mnuPerformance_0.Checked = False
         _mnuPerformance_1.Checked = False
+        _mnuPerformance_2.Checked = False
+        _mnuPerformance_3.Checked = False
         _mnuPerformance_4.Checked = False
-        ' Only 0, 1 and 4 are valid here. Any other value leaves no performance item checked.
+        ' Values 0 to 4 check the matching performance item.
         If gintFlgMnuPerformance = 0 Then
             _mnuPerformance_0.Checked = True
         ElseIf gintFlgMnuPerformance = 1 Then
             _mnuPerformance_1.Checked = True
+        ElseIf gintFlgMnuPerformance = 2 Then
+            _mnuPerformance_2.Checked = True
+        ElseIf gintFlgMnuPerformance = 3 Then
+            _mnuPerformance_3.Checked = True
         ElseIf gintFlgMnuPerformance = 4 Then
             _mnuPerformance_4.Checked = True
         End If
@@ -369,7 +375,7 @@ Partial Friend Class frmResin
             ' The last argument is the second decimal digit of gintInitFile, e.g. 132 gives "3"
             ' and so 3. gintInitFile must have at least two digits, or CShort of an empty string
             ' throws.
-            Call modChkPd(txtPc, txtTc, mnuProtect, strPcUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
+            Call modChkPd(txtPc, txtTc, mnuProtect, strPcUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 
             Call modChkPs(txtPe, txtTe, mnuProtect, strPeUnit, Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 
@@ -539,7 +545,7 @@ Partial Friend Class frmResin
                 gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeri, mintCyl, intInitFile)
                 If intInitFile = 0 Then Exit Sub
             End If
-            modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
+            modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
             ' Order: discharge pressure, suction pressure, then rpm, which is checked with the
             ' suction pressure as left by modChkPs.
             modChkPs(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
