@@ -282,7 +282,7 @@ Partial Friend Class frmResin
 			sngBTempUp = msngTc
 			' The last argument is the second decimal digit of gintInitFile, so 12 gives 2. A
 			' one-digit value leaves Mid empty, and CShort then throws.
-			Call modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
+			Call modChkPd(txtPc, txtTc, mnuProtect, Trim(cboPc.Text), Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 			'           Pe(℃)のチェック
 			Call modChkPs(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 			'            Rpm　の入力チェック
@@ -309,9 +309,9 @@ Partial Friend Class frmResin
 	'********************************************************************************
 	Private Sub txtGCOut_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGCOut.Enter
 		With txtGCOut
-			' InStr of a text in itself is 1, and also 1 for empty text, so the selection always
+			' InStr of a text in itself is 1, and 0 for empty text, so the selection always
 			' starts at 0 and covers the whole box.
-			.SelectionStart = InStr(.Text, .Text) - 1
+			.SelectionStart = Math.Max(0, InStr(.Text, .Text) - 1)
 			.SelectionLength = Len(.Text)
 		End With
 	End Sub
