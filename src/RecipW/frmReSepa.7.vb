@@ -97,7 +97,7 @@ Partial Friend Class frmReSepa
 			If cboCylL.Items.Item(intCnt).Equals(mintCylL.ToString) Then
 				mintCylL = CShort(cboCylL.Text)
 				cboCylL.SelectedIndex = intCnt
-				nowCylL = mintCylL
+				mintCylL = nowCylL
 				Call cboCylL_SelectedIndexChanged_Event()
 				Exit For
 			End If
@@ -152,7 +152,7 @@ Partial Friend Class frmReSepa
 			If cboLoadL.Items.Item(intCnt).Equals(mintLoadL.ToString) Then
 				mintLoadL = CShort(Val(cboLoadL.Text))
 				cboLoadL.SelectedIndex = intCnt
-				nowLoadL = mintLoadL
+				mintLoadL = nowLoadL
 				Call cboLoadL_SelectedIndexChanged_Event()
 				Exit For
 			End If
