@@ -97,6 +97,7 @@ Namespace RecipW
             gintInitFile = 32
             With New frmIniFile
                 .ShowDialog()
+                .Dispose()
             End With
             Call modInitFileReading(lblEdition, shtIniFormat)
 
@@ -156,6 +157,7 @@ Namespace RecipW
             gintInitFile = 12
             With New frmIniFile
                 .ShowDialog()
+                .Dispose()
             End With
         End Sub
         Public Sub mnuOilCon_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOilCon.Click
