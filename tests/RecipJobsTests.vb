@@ -130,6 +130,7 @@ Public Class RecipJobsTests
         Assert.Contains("PROPANE", CType(Find(f, "cboRef"), ComboBox).Items.Cast(Of String))
         Menu(f, "mnuRefprop").PerformClick()
         Assert.False(G.gflgRefprop)
+        Find(f, "txtTc").Text = "" : Raise(Find(f, "txtTc"), "Enter", EventArgs.Empty)        ' 空の欄に入っても落ちない
         f.Dispose()
     End Sub
 
@@ -154,6 +155,7 @@ Public Class RecipJobsTests
         Menu(f, "mnuCalc").PerformClick()
         Assert.Equal("回転数" & vbTab & "[min-1]" & vbTab & " 1000" & vbTab & " 1200", Row("回転数"))
         Menu(f, "mnuSelectModel").PerformClick()
+        Find(f, "txtRequiredRT").Text = "" : Raise(Find(f, "txtRequiredRT"), "Enter", EventArgs.Empty)    ' 空の欄に入っても落ちない
         Find(f, "txtRequiredRT").Text = "50"
         ScrewJobsTests.Press(f, "_btnSelect_0")
         Dim cbo As ComboBox = Find(f, "cboSelectModel")
@@ -431,6 +433,11 @@ Public Class RecipJobsTests
         ScrewJobsTests.Press(h, "cmdCalc")
         Assert.False(G.gblnFlgFatalErr)
         Assert.Contains(vbTab & "XXXXX", Result())               ' 計算不能の列の印
+        h.Dispose()
+        h = Open(2)                                              ' 組合せ二段は計算不能の言葉を結果に残す
+        Type(h, "txtTe", "-40") : Type(h, "txtTc", "35") : Type(h, "txtScm", "80")
+        ScrewJobsTests.Press(h, "cmdCalc")
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 257), Result())
         h.Dispose()
     End Sub
 End Class
