@@ -82,5 +82,8 @@ Public Class ControlsTests
         Dim strPages() As String = Pages("SCREWW", Sub() SCREWW.frmSing_1.mnuPrint_Click(Nothing, Nothing))
         Assert.Equal(2, strPages.Length)
         Assert.True(Inked("print_SCREWW_2.png", 0.05, 0.2))
+        ' 63 rows fill exactly one A4 page: no blank second page follows
+        WriteScrewResult(63)
+        Assert.Single(Pages("SCREWW", Sub() SCREWW.frmSing_1.mnuPrint_Click(Nothing, Nothing)))
     End Sub
 End Class
