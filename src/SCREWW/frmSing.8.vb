@@ -272,6 +272,8 @@ Partial Friend Class frmSing
 
         cmdDetail.Enabled = True
         _lblResult_0.Enabled = True
+        ' The second label names a detail window, so it is enabled only while that window is open.
+        _lblResult_1.Enabled = My.Application.OpenForms.OfType(Of frmDResult).Any(Function(f) f.Text.EndsWith(_lblResult_1.Text))
         lblSModel.Enabled = True
         lblRT.Enabled = True
         lblBKW.Enabled = True
@@ -614,6 +616,7 @@ ErrorTrap:
 
         Dim frmMHSiniObj As frmMHSini = New frmMHSini
         frmMHSiniObj.ShowDialog()
+        frmMHSiniObj.Dispose()
 
         ' The form is repainted before the recalculation so the closed dialog does not leave a
         ' blank area while it runs.
