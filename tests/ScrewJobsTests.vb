@@ -251,7 +251,24 @@ Public Class ScrewJobsTests
             IO.File.Delete("print_SCREWW_1.png")
             frm.mnuPrint.PerformClick()
             Assert.True(IO.File.Exists("print_SCREWW_1.png"))
+            ' 参考範囲外の回転数 (1400/1300) でも連続計算する
+            d.Answer("frmCalc", Sub(f)
+                                    Fill("", {"txtRpmMax", "1400", "txtRpmMin", "1300", "txtRpmInt", "100"}, "_cmdCalc_0")(f)
+                                    If f.Visible Then Press(f, "_cmdCalc_1")
+                                End Sub)
+            Threading.Thread.Sleep(100) : Application.DoEvents()    ' 閉じた frmCalc を Dialogs のタイマーが忘れる
+            frm.mnuCalc.PerformClick()
+            Assert.Equal(intCount + 2, S.MFrmDResultCount)
             frm.Close()
+            ' 組合せ２段の 121 点の表 (32767 文字超) も全部コピーできる
+            Dim frmComp As S.frmComp = OpenScreen(2)
+            d.Answer("frmCalc", Fill("", {"txtTcInt", "1", "txtTeMax", "-30", "txtTeMin", "-40", "txtTeInt", "1", "txtRpmInt", "0"}, "_cmdCalc_0"))
+            frmComp.mnuCalc.PerformClick()
+            frmResult = S.frmDResultInstance(S.MFrmDResultCount - 1)
+            frmResult.grdDResult.RowSel = frmResult.grdDResult.Rows - 1 : frmResult.grdDResult.ColSel = frmResult.grdDResult.Cols - 1
+            frmResult.mnuCopyItem.PerformClick()
+            Assert.True(Clipboard.GetText().Length > 32767)
+            frmComp.Close()
         End Using
     End Sub
     ' 全機種: 冷媒・ポートに合う機種を表に並べ (コピーで取り出せる)、選んでいた機種 (J はポート V) に戻る
