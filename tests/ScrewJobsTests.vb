@@ -372,6 +372,15 @@ Public Class ScrewJobsTests
             frm.mnuDropPress.PerformClick()
             Assert.Equal({"0.276", "1.38"}, {frm.txtPs.Text, frm.txtPd.Text})
             Assert.True(CDbl(frm.txtRt.Text) < dblRt)
+            ' 数でない入力のあと「再加熱なし」に戻して OK: 落ちずに閉じる
+            d.Answer("frmSuperHeat", Sub(f)
+                                         CType(f.Controls.Find("_optSh_1", True)(0), RadioButton).Checked = True
+                                         f.Controls.Find("txtSh", True)(0).Text = "x"
+                                         Fill("_optSh_0", {}, "_cmdSh_0")(f)
+                                     End Sub)
+            d.Shown.Clear()
+            frm.mnuSh.PerformClick()
+            Assert.Equal({"frmSuperHeat"}, d.Shown)
             Dim dblKw As Double = CDbl(frm.txtBkw.Text)
             d.Answer("frmSideLoad", Fill("rdoSL", {"txtSL", "50"}, "_cmdSL_0"))
             frm.mnuSL.PerformClick()
