@@ -100,7 +100,7 @@ Partial Friend Class frmReCom
 		
 		' For non-empty text, InStr of the text within itself is 1, so the selection starts at 0
 		' and covers the whole entry.
-		txtPc.SelectionStart = InStr(txtPc.Text, txtPc.Text) - 1
+		txtPc.SelectionStart = Math.Max(0, InStr(txtPc.Text, txtPc.Text) - 1)
 		txtPc.SelectionLength = Len(txtPc.Text)
 		
 	End Sub
@@ -132,7 +132,7 @@ Partial Friend Class frmReCom
 	End Sub
 	Private Sub txtPe_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPe.Enter
 		
-		txtPe.SelectionStart = InStr(txtPe.Text, txtPe.Text) - 1
+		txtPe.SelectionStart = Math.Max(0, InStr(txtPe.Text, txtPe.Text) - 1)
 		txtPe.SelectionLength = Len(txtPe.Text)
 		
 	End Sub
@@ -156,7 +156,7 @@ Partial Friend Class frmReCom
 	End Sub
 	Private Sub txtRequiredRT_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRequiredRT.Enter
 		
-		txtRequiredRT.SelectionStart = InStr(txtRequiredRT.Text, txtRequiredRT.Text) - 1
+		txtRequiredRT.SelectionStart = Math.Max(0, InStr(txtRequiredRT.Text, txtRequiredRT.Text) - 1)
 		txtRequiredRT.SelectionLength = Len(txtRequiredRT.Text)
 		
 	End Sub
@@ -174,7 +174,7 @@ Partial Friend Class frmReCom
 	End Sub
 	Private Sub txtRpm_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtRpm.Enter
 		
-		txtRpm.SelectionStart = InStr(txtRpm.Text, txtRpm.Text) - 1
+		txtRpm.SelectionStart = Math.Max(0, InStr(txtRpm.Text, txtRpm.Text) - 1)
 		txtRpm.SelectionLength = Len(txtRpm.Text)
 		
 	End Sub
@@ -215,7 +215,7 @@ SkipException:
 	End Sub
 	Private Sub txtSc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSc.Enter
 		
-		txtSc.SelectionStart = InStr(txtSc.Text, txtSc.Text) - 1
+		txtSc.SelectionStart = Math.Max(0, InStr(txtSc.Text, txtSc.Text) - 1)
 		txtSc.SelectionLength = Len(txtSc.Text)
 		
 	End Sub
@@ -240,7 +240,7 @@ SkipException:
 	End Sub
 	Private Sub txtScm_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtScm.Enter
 		
-		txtScm.SelectionStart = InStr(txtScm.Text, txtScm.Text) - 1
+		txtScm.SelectionStart = Math.Max(0, InStr(txtScm.Text, txtScm.Text) - 1)
 		txtScm.SelectionLength = Len(txtScm.Text)
 		
 	End Sub
@@ -264,7 +264,7 @@ SkipException:
 	End Sub
 	Private Sub txtSh_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSh.Enter
 		
-		txtSh.SelectionStart = InStr(txtSh.Text, txtSh.Text) - 1
+		txtSh.SelectionStart = Math.Max(0, InStr(txtSh.Text, txtSh.Text) - 1)
 		txtSh.SelectionLength = Len(txtSh.Text)
 		
 	End Sub
@@ -286,12 +286,12 @@ SkipException:
 		' The superheat check runs first, then the evaporating-side update is reapplied with the
 		' same superheat fields and the pressure unit from cboPe. Keep this order.
 		modChkSh(txtSh, mnuSh, tmpStr, msngSh, msngShIn)
-		modChngTe(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), tmpStr, msngPe, msngTc, msngTe, msngDrPs, msngSh, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
+		modChngTe(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), Trim(cboTe.Text), msngPe, msngTc, msngTe, msngDrPs, msngSh, mstrRef, mstrSeri, mintCyl, CShort(Mid(CStr(gintInitFile), 2, 1)))
 		If gflgCalc = -1 Then cmdCalc_Click(cmdCalc, New System.EventArgs())
 	End Sub
 	Private Sub txtShm_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtShm.Enter
 		
-		txtShm.SelectionStart = InStr(txtShm.Text, txtShm.Text) - 1
+		txtShm.SelectionStart = Math.Max(0, InStr(txtShm.Text, txtShm.Text) - 1)
 		txtShm.SelectionLength = Len(txtShm.Text)
 		' For non-empty text this selects the same range as the two lines above.
 		txtShm.SelectAll()
@@ -317,7 +317,7 @@ SkipException:
 	End Sub
 	Private Sub txtTc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTc.Enter
 		
-		txtTc.SelectionStart = InStr(txtTc.Text, txtTc.Text) - 1
+		txtTc.SelectionStart = Math.Max(0, InStr(txtTc.Text, txtTc.Text) - 1)
 		txtTc.SelectionLength = Len(txtTc.Text)
 		
 	End Sub
@@ -341,7 +341,7 @@ SkipException:
 	End Sub
 	Private Sub txtTe_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTe.Enter
 		
-		txtTe.SelectionStart = InStr(txtTe.Text, txtTe.Text) - 1
+		txtTe.SelectionStart = Math.Max(0, InStr(txtTe.Text, txtTe.Text) - 1)
 		txtTe.SelectionLength = Len(txtTe.Text)
 		
 	End Sub
