@@ -46,12 +46,15 @@ Partial Friend Class frmResin
         End If
 
 
-        ' The stored codes are 0, 1 and 4, not 0 to 2, because _mnuPerformance_4 maps to 4. Code
-        ' reading gintFlgMnuPerformance must expect these values.
+        ' The checked item's index, 0 to 4, is stored.
         If _mnuPerformance_0.Checked = True Then
             gintFlgMnuPerformance = 0
         ElseIf _mnuPerformance_1.Checked = True Then
             gintFlgMnuPerformance = 1
+        ElseIf _mnuPerformance_2.Checked = True Then
+            gintFlgMnuPerformance = 2
+        ElseIf _mnuPerformance_3.Checked = True Then
+            gintFlgMnuPerformance = 3
         ElseIf _mnuPerformance_4.Checked = True Then
             gintFlgMnuPerformance = 4
         End If
