@@ -225,12 +225,15 @@ Partial Friend Class frmReSepa
             gintFlgMnuValve = 1
         End If
 
-        ' This form can store only 0, 1 or 4 here. If none of these items is checked, the previous
-        ' value stays.
+        ' The checked item's index, 0 to 4, is stored. If none is checked, the previous value stays.
         If _mnuPerformance_0.Checked = True Then
             gintFlgMnuPerformance = 0
         ElseIf _mnuPerformance_1.Checked = True Then
             gintFlgMnuPerformance = 1
+        ElseIf _mnuPerformance_2.Checked = True Then
+            gintFlgMnuPerformance = 2
+        ElseIf _mnuPerformance_3.Checked = True Then
+            gintFlgMnuPerformance = 3
         ElseIf _mnuPerformance_4.Checked = True Then
             gintFlgMnuPerformance = 4
         End If
