@@ -433,6 +433,7 @@ Public Class RecipJobsTests
         ScrewJobsTests.Press(h, "cmdCalc")
         Assert.False(G.gblnFlgFatalErr)
         Assert.Contains(vbTab & "XXXXX", Result())               ' 計算不能の列の印
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 257), Result())   ' 計算不能の言葉も残る
         h.Dispose()
         h = Open(2)                                              ' 組合せ二段は計算不能の言葉を結果に残す
         Type(h, "txtTe", "-40") : Type(h, "txtTc", "35") : Type(h, "txtScm", "80")
