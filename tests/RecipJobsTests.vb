@@ -99,6 +99,8 @@ Public Class RecipJobsTests
             Dim f As Form = Open(i)
             G.gflgCalc = -1
             Type(f, "txtTc", "35") : Type(f, "txtTe", If(i = 0, "-10", "-40"))
+            Type(f, "txtTe", "x")                               ' 数でない文字は前の値に戻す (終了しない)
+            Assert.Equal(If(i = 0, -10, -40), Val(Find(f, "txtTe").Text))
             Dim strRT As String = Find(f, "lblRTIndi").Text
             Assert.NotEqual("", strRT)
             Assert.Contains("アンモニア冷媒で計算しています。", String.Join(vbLf, Boxes.Shown))
@@ -128,6 +130,7 @@ Public Class RecipJobsTests
         Assert.Contains("PROPANE", CType(Find(f, "cboRef"), ComboBox).Items.Cast(Of String))
         Menu(f, "mnuRefprop").PerformClick()
         Assert.False(G.gflgRefprop)
+        Find(f, "txtTc").Text = "" : Raise(Find(f, "txtTc"), "Enter", EventArgs.Empty)        ' 空の欄に入っても落ちない
         f.Dispose()
     End Sub
 
@@ -138,6 +141,8 @@ Public Class RecipJobsTests
         Type(f, "txtTc", "35") : Type(f, "txtTe", "-10")
         ScrewJobsTests.Press(f, "cmdCalc")
         ScrewJobsTests.Press(f, "cmdIndi")
+        R.frmDResultInstance(R.MFrmDResultCount - 1).mnuCopyItem_Click(Nothing, Nothing)    ' 開いた直後のコピーは表全体
+        Assert.Contains(vbCrLf & "機種" & vbTab & "2K", Clipboard.GetText())
         With R.frmDResultInstance(R.MFrmDResultCount - 1).grdDResult
             .Row = 3 : .Col = 1 : .RowSel = 3 : .ColSel = 2
         End With
@@ -150,6 +155,7 @@ Public Class RecipJobsTests
         Menu(f, "mnuCalc").PerformClick()
         Assert.Equal("回転数" & vbTab & "[min-1]" & vbTab & " 1000" & vbTab & " 1200", Row("回転数"))
         Menu(f, "mnuSelectModel").PerformClick()
+        Find(f, "txtRequiredRT").Text = "" : Raise(Find(f, "txtRequiredRT"), "Enter", EventArgs.Empty)    ' 空の欄に入っても落ちない
         Find(f, "txtRequiredRT").Text = "50"
         ScrewJobsTests.Press(f, "_btnSelect_0")
         Dim cbo As ComboBox = Find(f, "cboSelectModel")
@@ -157,6 +163,19 @@ Public Class RecipJobsTests
         cbo.SelectedIndex = 0
         Assert.Equal("2K", Find(f, "lblModelIndi").Text)
         f.Dispose()
+        Dim h As Form = Open(1)                             ' 単機二段: 選んだ機種の気筒数を出し、出力メニューも選んだ機種で書く
+        Type(h, "txtTc", "35") : Type(h, "txtTe", "-40")
+        ScrewJobsTests.Press(h, "cmdCalc")
+        Menu(h, "mnuSelectModel").PerformClick()
+        Find(h, "txtRequiredRT").Text = "60"
+        ScrewJobsTests.Press(h, "_btnSelect_0")
+        cbo = Find(h, "cboSelectModel")
+        cbo.SelectedIndex = cbo.Items.Cast(Of String).ToList().FindIndex(Function(s) s.StartsWith("62 A x"))
+        Assert.Equal("62", Trim(Find(h, "cboCyl").Text))
+        Menu(h, "mnuRTh").PerformClick()
+        Assert.StartsWith("機種" & vbTab & "62A", Row("機種"))
+        Assert.Contains("加熱能力", Result())
+        h.Dispose()
     End Sub
 
     ' 5. 設定ダイアログの値が次の計算結果を変える (L 形 4 気筒、過熱度 5 K)
@@ -235,6 +254,14 @@ Public Class RecipJobsTests
         f.Dispose()
         f = Open(0)
         Assert.Equal({"30.0", "-15.0"}, {Find(f, "txtTc").Text, Find(f, "txtTe").Text})
+        Boxes.Answer("frmInpCalc", Sub(dlg)
+                                       CType(dlg, R.frmInpCalc).mnuRoundType_Click(CType(dlg, R.frmInpCalc)._mnuRoundType_0, Nothing)   ' 丸めなし
+                                       For Each strKey As String In {"_btnNum_6", "_btnNum_0", "_btnNum_0", "_btnFunc_1", "_btnNum_7", "_btnNum_0", "_btnNum_0", "btnEnter", "btnEnter"}
+                                           ScrewJobsTests.Press(dlg, strKey)
+                                       Next
+                                   End Sub)
+        Raise(Find(f, "lblRpm"), "DoubleClick", EventArgs.Empty)
+        Assert.Equal("1300", Trim(Find(f, "txtRpm").Text))
         f.Dispose()
         For i As Integer = 0 To 1                               ' カスタマイズのファイルを元に戻す
             If strOld(i) Is Nothing Then IO.File.Delete(strFiles(i)) Else IO.File.WriteAllText(strFiles(i), strOld(i))
@@ -257,7 +284,11 @@ Public Class RecipJobsTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ja-JP")
         Dim f As Form = Open(0)
         Dim strTitle As String = "選定の手順" & Now.Ticks Mod 1000
+        Dim strTotal() As String = {"", ""}
         Boxes.Answer("frmIniFile", Sub(dlg)
+                                       strTotal(0) = Trim(Find(dlg, "lblTotalRec").Text)
+                                       ScrewJobsTests.Press(dlg, "_btnManu_2")          ' 開いた直後の削除は設定の記録 1 を消さない
+                                       strTotal(1) = Trim(Find(dlg, "lblTotalRec").Text)
                                        Find(dlg, "cboTitl").Text = strTitle
                                        Find(dlg, "txtManu").Text = "所要能力から機種を探す。"
                                        ScrewJobsTests.Press(dlg, "_btnManu_0")
@@ -273,6 +304,7 @@ Public Class RecipJobsTests
                                    End Sub)
         Menu(f, "mnuInitFile").PerformClick()
         Threading.Thread.CurrentThread.CurrentCulture = culture
+        Assert.Equal(strTotal(0), strTotal(1))
         Assert.Equal("所要能力から機種を探す。", Trim(strText))
         f.Dispose()
     End Sub
@@ -292,6 +324,12 @@ Public Class RecipJobsTests
         Assert.Equal(3.0, G.gsngdTPinch, 3)
         ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "9.0", Row("過熱度"))     ' 既定の 5 K
+        Boxes.Answer("frmGusCooler", Sub(dlg)
+                                         Type(dlg, "txtTpinch", "7.2")                   ' 離れても F の温度差のまま
+                                         ScrewJobsTests.Press(dlg, "_cmdFactor_0")
+                                     End Sub)
+        Menu(f, "mnuGCSet").PerformClick()
+        Assert.Equal(4.0, G.gsngdTPinch, 3)
         Menu(f, "mnuRefprop").PerformClick()
         Menu(f, "_mnuUnit_0").PerformClick()
         f.Dispose()
@@ -375,6 +413,9 @@ Public Class RecipJobsTests
         ScrewJobsTests.Press(f, "cmdCalc")
         Assert.Equal("2500", Trim(f.txtRpm.Text))
         Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 224), Result())
+        f.cboSeri.Text = "M" : f.cboCyl.Text = "4" : Type(f, "txtRpm", "500")   ' M の低速の言葉は印付きの文字でなく数で見る
+        ScrewJobsTests.Press(f, "cmdCalc")
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 277), Result())
         f.Dispose()
     End Sub
 
@@ -392,6 +433,12 @@ Public Class RecipJobsTests
         ScrewJobsTests.Press(h, "cmdCalc")
         Assert.False(G.gblnFlgFatalErr)
         Assert.Contains(vbTab & "XXXXX", Result())               ' 計算不能の列の印
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 257), Result())   ' 計算不能の言葉も残る
+        h.Dispose()
+        h = Open(2)                                              ' 組合せ二段は計算不能の言葉を結果に残す
+        Type(h, "txtTe", "-40") : Type(h, "txtTc", "35") : Type(h, "txtScm", "80")
+        ScrewJobsTests.Press(h, "cmdCalc")
+        Assert.Contains(R.basRECIPW.modWordReading(G.gstrMainWordFile, 257), Result())
         h.Dispose()
     End Sub
 End Class

@@ -251,7 +251,24 @@ Public Class ScrewJobsTests
             IO.File.Delete("print_SCREWW_1.png")
             frm.mnuPrint.PerformClick()
             Assert.True(IO.File.Exists("print_SCREWW_1.png"))
+            ' 参考範囲外の回転数 (1400/1300) でも連続計算する
+            d.Answer("frmCalc", Sub(f)
+                                    Fill("", {"txtRpmMax", "1400", "txtRpmMin", "1300", "txtRpmInt", "100"}, "_cmdCalc_0")(f)
+                                    If f.Visible Then Press(f, "_cmdCalc_1")
+                                End Sub)
+            Threading.Thread.Sleep(100) : Application.DoEvents()    ' 閉じた frmCalc を Dialogs のタイマーが忘れる
+            frm.mnuCalc.PerformClick()
+            Assert.Equal(intCount + 2, S.MFrmDResultCount)
             frm.Close()
+            ' 組合せ２段の 121 点の表 (32767 文字超) も全部コピーできる
+            Dim frmComp As S.frmComp = OpenScreen(2)
+            d.Answer("frmCalc", Fill("", {"txtTcInt", "1", "txtTeMax", "-30", "txtTeMin", "-40", "txtTeInt", "1", "txtRpmInt", "0"}, "_cmdCalc_0"))
+            frmComp.mnuCalc.PerformClick()
+            frmResult = S.frmDResultInstance(S.MFrmDResultCount - 1)
+            frmResult.grdDResult.RowSel = frmResult.grdDResult.Rows - 1 : frmResult.grdDResult.ColSel = frmResult.grdDResult.Cols - 1
+            frmResult.mnuCopyItem.PerformClick()
+            Assert.True(Clipboard.GetText().Length > 32767)
+            frmComp.Close()
         End Using
     End Sub
     ' 全機種: 冷媒・ポートに合う機種を表に並べ (コピーで取り出せる)、選んでいた機種 (J はポート V) に戻る
@@ -266,9 +283,9 @@ Public Class ScrewJobsTests
             Dim frmModels As Form = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Name = "frmAModels")
             Press(frmModels, "cmdCopy")
             Dim strRows() As String = Clipboard.GetText().Split({vbCrLf}, StringSplitOptions.None)
-            Assert.Equal(vbTab & "R22" & vbTab & "Capacity" & vbTab & "Absorbed Power" & vbTab & "Swept Volume", strRows(0))
-            Assert.StartsWith(vbTab & "R125S**-M" & vbTab, strRows(3))
-            Assert.StartsWith(vbTab & "Ri160L-M" & vbTab, strRows(40))
+            Assert.Equal("R22" & vbTab & "Capacity" & vbTab & "Absorbed Power" & vbTab & "Swept Volume", strRows(0))
+            Assert.StartsWith("R125S**-M" & vbTab, strRows(3))
+            Assert.StartsWith("Ri160L-M" & vbTab, strRows(40))
             Assert.Equal(strModel, frm.lblModelIndi.Text)
             frmModels.Close()
             frm.Close()
@@ -355,6 +372,15 @@ Public Class ScrewJobsTests
             frm.mnuDropPress.PerformClick()
             Assert.Equal({"0.276", "1.38"}, {frm.txtPs.Text, frm.txtPd.Text})
             Assert.True(CDbl(frm.txtRt.Text) < dblRt)
+            ' 数でない入力のあと「再加熱なし」に戻して OK: 落ちずに閉じる
+            d.Answer("frmSuperHeat", Sub(f)
+                                         CType(f.Controls.Find("_optSh_1", True)(0), RadioButton).Checked = True
+                                         f.Controls.Find("txtSh", True)(0).Text = "x"
+                                         Fill("_optSh_0", {}, "_cmdSh_0")(f)
+                                     End Sub)
+            d.Shown.Clear()
+            frm.mnuSh.PerformClick()
+            Assert.Equal({"frmSuperHeat"}, d.Shown)
             Dim dblKw As Double = CDbl(frm.txtBkw.Text)
             d.Answer("frmSideLoad", Fill("rdoSL", {"txtSL", "50"}, "_cmdSL_0"))
             frm.mnuSL.PerformClick()
