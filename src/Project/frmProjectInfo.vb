@@ -37,12 +37,12 @@ Public Class frmProjectInfo
         ' Clear this field's red first so the shared check judges only the other fields; emptiness
         ' is then retested.
         txtProjectName.BackColor = Color.White
-        Call frmCustomizeOKButton()
+        Call frmProjectInfoOKButton()
         If txtProjectName.Text = String.Empty Then
             btnOK.Enabled = False : txtProjectName.BackColor = Color.Red
         End If
     End Sub
-    Private Sub frmCustomizeOKButton()
+    Private Sub frmProjectInfoOKButton()
         ' The red back colour is the only record of an empty field, so OK stays off while any of
         ' the three is red.
         If txtProjectName.BackColor = Color.Red Or txtUserCompany.BackColor = Color.Red Or txtUserName.BackColor = Color.Red Then
@@ -53,14 +53,14 @@ Public Class frmProjectInfo
     End Sub
     Private Sub txtUserCompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUserCompany.TextChanged
         txtUserCompany.BackColor = Color.White
-        Call frmCustomizeOKButton()
+        Call frmProjectInfoOKButton()
         If txtUserCompany.Text = String.Empty Then
             btnOK.Enabled = False : txtUserCompany.BackColor = Color.Red
         End If
     End Sub
     Private Sub txtUserName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUserName.TextChanged
         txtUserName.BackColor = Color.White
-        Call frmCustomizeOKButton()
+        Call frmProjectInfoOKButton()
         If txtUserName.Text = String.Empty Then
             btnOK.Enabled = False : txtUserName.BackColor = Color.Red
         End If
