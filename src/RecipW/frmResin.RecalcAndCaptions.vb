@@ -117,7 +117,7 @@ Partial Friend Class frmResin
 
         frmResultFileOut()
 
-        'エラーがない場合
+        'エラーがある場合 (mflgTotalErr = 0)
         If mflgTotalErr = 0 And mnuProtect.Checked = False Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
 
