@@ -186,20 +186,20 @@ Partial Friend Class frmResin
 		Dim intTcNo As Short
 		Dim intTeNo As Short
 		Dim intLoadNo As Short
-		Dim intCase As Short
-		Dim intOC As Short
+		Dim flgUnload As Short
+		Dim intHorL As Short
 		Dim intRefChk As Short
-		Dim intRepeatFactor As Short
-		Dim msngStdOutput As Single
-		Dim msngStdInput As Single
-		Dim intLength As Short
-		Dim msngStdPc As Single
-		Dim msngStdPressRatio As Single
-		Dim intStdPressRatio As Short
-		Dim msngPeDif As Single
-		Dim msngTeStep As Single
-		Dim intTeCount As Short
-		Dim strOBP As String = String.Empty
+		Dim intLoadN As Short
+		Dim sngRpmS As Single
+		Dim sngRpmD As Single
+		Dim intRpmN As Short
+		Dim sngTcS As Single
+		Dim sngTcD As Single
+		Dim intTcN As Short
+		Dim sngTeS As Single
+		Dim sngTeD As Single
+		Dim intTeN As Short
+		Dim strLoadEntry As String = String.Empty
 		Dim intCalcTotal As Short
 		Dim strKwUnit As String
 		Dim strPcUnit As String
@@ -211,8 +211,8 @@ Partial Friend Class frmResin
 
 		frmResultFalse()
 
-		intOC = 0
-		Call modRepeatSetting(cboTc, cboTe, msngTc, msngTe, msngRpm, intOC, intCase, msngStdOutput, msngStdInput, intLength, msngStdPc, msngStdPressRatio, intStdPressRatio, msngPeDif, msngTeStep, intTeCount)
+		intHorL = 0
+		Call modRepeatSetting(cboTc, cboTe, msngTc, msngTe, msngRpm, intHorL, flgUnload, sngRpmS, sngRpmD, intRpmN, sngTcS, sngTcD, intTcN, sngTeS, sngTeD, intTeN)
 		' The batch stops here when modRepeatSetting leaves gflgCancel at 0.
 		If gflgCancel = 0 Then Exit Sub
 
@@ -235,20 +235,20 @@ Partial Friend Class frmResin
 
 		' This sets the evaporating temperature to the last step of the range before the loops
 		' run. For example, start -10, step 5 and 4 steps give -10 + 5 * 3 = 5.
-		msngTe = msngPeDif + msngTeStep * (intTeCount - 1) 'modele “™‚Íjeffit‚µ‚Ä—^‚¦‚é@@Pe=Zpres(ref,Te),Pc=Zsatt(ref,TC)
+		msngTe = sngTeS + sngTeD * (intTeN - 1) 'modele “™‚Íjeffit‚µ‚Ä—^‚¦‚é@@Pe=Zpres(ref,Te),Pc=Zsatt(ref,TC)
 		msngPe = gobjRefrigerant.Zpres(mstrRef, msngTe)
 
-		If intCase = -1 Then
-			gobjRar4.RcLoadEntry(mstrRef, mstrSeri, mintCyl, 0, strOBP)
+		If flgUnload = -1 Then
+			gobjRar4.RcLoadEntry(mstrRef, mstrSeri, mintCyl, 0, strLoadEntry)
 			' Load entry 0 returns the number of load steps for this refrigerant, series and
 			' cylinder count. If Val finds no number it gives 0, so the load loop never runs and
 			' no rows are written.
-			intRepeatFactor = Val(strOBP)
+			intLoadN = Val(strLoadEntry)
 		Else
-			intRepeatFactor = 1 'modResultArraySetting()‚ÌˆÈ‰º‚ÌprogramÌ§´²Ù‚Ì–{”ˆ—‚éB 
+			intLoadN = 1 'modResultArraySetting()‚ÌˆÈ‰º‚ÌprogramÌ§´²Ù‚Ì–{”ˆ—‚éB 
 		End If
 
-		intCalcTotal = (intLength * intStdPressRatio * intTeCount * intRepeatFactor)
+		intCalcTotal = (intRpmN * intTcN * intTeN * intLoadN)
 		' Rows are filled from index 1 up to intCalcTotal, so the bound intCalcTotal is the last
 		' used row and row 0 stays empty. For example, 3 speeds, 4 condensing steps, 5 evaporating
 		' steps and 2 loads give 120 rows, indexed 1 to 120. The product is Short arithmetic and
@@ -259,24 +259,24 @@ Partial Friend Class frmResin
 		'OC‚Ì”»’èŒ‹‰Ê‚ÉŒü‚¯
 		mintCalcCount = 0
 
-		For intRpmNo = 0 To intLength - 1
+		For intRpmNo = 0 To intRpmN - 1
 			' Speed rises linearly: start plus step times the index, so index 0 is the start
 			' value.
-			msngRpm = msngStdOutput + msngStdInput * intRpmNo
+			msngRpm = sngRpmS + sngRpmD * intRpmNo
 			txtRpm.Text = Str(msngRpm) '“ü—Í
 
-			For intTcNo = 0 To intStdPressRatio - 1
-				' Condensing temperature runs from msngStdPc in steps of msngStdPressRatio, and Pc
+			For intTcNo = 0 To intTcN - 1
+				' Condensing temperature runs from sngTcS in steps of sngTcD, and Pc
 				' is then derived from it for the current refrigerant.
-				msngTc = msngStdPc + msngStdPressRatio * intTcNo
+				msngTc = sngTcS + sngTcD * intTcNo
 				msngPc = gobjRefrigerant.Zpres(mstrRef, msngTc)
 
 				txtTc.Text = gobjRar3.RoundFormat(IndiUnitCh_Temp(strTcUnit, msngTc), "Off", strTcUnit)
 				txtPc.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(strPcUnit, msngPc), "Off", strPcUnit)
 
-				For intTeNo = 0 To intTeCount - 1
+				For intTeNo = 0 To intTeN - 1
 
-					msngTe = msngPeDif + msngTeStep * intTeNo
+					msngTe = sngTeS + sngTeD * intTeNo
 					msngPe = gobjRefrigerant.Zpres(mstrRef, msngTe)
 
 					txtTe.Text = gobjRar3.RoundFormat(IndiUnitCh_Temp(strTeUnit, msngTe), "Off", strTeUnit)
@@ -286,12 +286,12 @@ Partial Friend Class frmResin
 					'-------------------------------------
 					' ‰·“x‚É‰ž‚¶‚½pressure ratio‚ð’T‚·
 					'-------------------------------------
-					For intLoadNo = 1 To intRepeatFactor
-						' Loads are fetched by index 1 to intRepeatFactor. cboLoad is set before
+					For intLoadNo = 1 To intLoadN
+						' Loads are fetched by index 1 to intLoadN. cboLoad is set before
 						' the booster and replace steps run for this case.
-						gobjRar4.RcLoadEntry(mstrRef, mstrSeri, mintCyl, intLoadNo, strOBP)
-						mintLoad = Val(strOBP)
-						cboLoad.Text = strOBP
+						gobjRar4.RcLoadEntry(mstrRef, mstrSeri, mintCyl, intLoadNo, strLoadEntry)
+						mintLoad = Val(strLoadEntry)
+						cboLoad.Text = strLoadEntry
 
 						'---------------------------------------------------------------
 						' 2nd=Call Processing “ü—Í’l‚ðŽc‚µ‚Ä‰Â•Ï¬•ª‚É‘ã“ü‚·‚é,
