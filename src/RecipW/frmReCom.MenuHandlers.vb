@@ -13,9 +13,9 @@ Partial Friend Class frmReCom
         ' The protection checks read the second digit of gintInitFile, so this value also decides
         ' what they receive after the manual is opened.
         gintInitFile = 11
-        Dim frmTest As New frmIniFile
-        frmTest.ShowDialog()
-        frmTest.Dispose()
+        Dim frmIniFiledlg As New frmIniFile
+        frmIniFiledlg.ShowDialog()
+        frmIniFiledlg.Dispose()
     End Sub
 
     '''<summary>

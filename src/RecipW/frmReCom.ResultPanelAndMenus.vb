@@ -594,9 +594,9 @@ End Sub
 		gintInitFile = 31
 		
 		'UPGRADE_WARNING: Lfmrecipw.Lfmrecipw の既定インスタンスを作成しないようにする方法については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6BA9B8D2-2A32-4B6E-8D36-44949974A5B4"' をクリックしてください。
-		Dim fRecipw As New frmIniFile
-		fRecipw.ShowDialog()
-		fRecipw.Dispose()
+		Dim frmIniFiledlg As New frmIniFile
+		frmIniFiledlg.ShowDialog()
+		frmIniFiledlg.Dispose()
 		Call modInitFileReading(lblEdition, Dummy)
 		' modInitFileReading returns 0 to 4 to pick a performance menu item. Any other value
 		' leaves the performance choice as it is.
