@@ -584,7 +584,7 @@ End Sub
 	''' </summary>
 	Public Sub mnuInitFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuInitFile.Click
 		
-		Dim Dummy As Short
+		Dim intPerformanceNum As Short
 		
 		Call frmSelectFalse() 'RIM001
 		'UPGRADE_WARNING: フォームの既定インスタンスの破棄とその後再作成をしないようにしてください。 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="7BA9D6F9-35DC-4BF9-AC4C-F50FC6132652"' をクリックしてください。
@@ -597,18 +597,18 @@ End Sub
 		Dim frmIniFiledlg As New frmIniFile
 		frmIniFiledlg.ShowDialog()
 		frmIniFiledlg.Dispose()
-		Call modInitFileReading(lblEdition, Dummy)
+		Call modInitFileReading(lblEdition, intPerformanceNum)
 		' modInitFileReading returns 0 to 4 to pick a performance menu item. Any other value
 		' leaves the performance choice as it is.
-		If Dummy = 0 Then
+		If intPerformanceNum = 0 Then
 			Call mnuPerformance_Click(_mnuPerformance_0, New System.EventArgs())
-		ElseIf Dummy = 1 Then 
+		ElseIf intPerformanceNum = 1 Then 
 			Call mnuPerformance_Click(_mnuPerformance_1, New System.EventArgs())
-		ElseIf Dummy = 2 Then 
+		ElseIf intPerformanceNum = 2 Then 
 			Call mnuPerformance_Click(_mnuPerformance_2, New System.EventArgs())
-		ElseIf Dummy = 3 Then 
+		ElseIf intPerformanceNum = 3 Then 
 			Call mnuPerformance_Click(_mnuPerformance_3, New System.EventArgs())
-		ElseIf Dummy = 4 Then 
+		ElseIf intPerformanceNum = 4 Then 
 			Call mnuPerformance_Click(_mnuPerformance_4, New System.EventArgs())
 		End If
 		

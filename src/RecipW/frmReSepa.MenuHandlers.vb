@@ -90,7 +90,7 @@ Namespace RecipW
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         End Sub
         Public Sub mnuInitFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuInitFile.Click
-            Dim shtIniFormat As Short
+            Dim shtPerformanceNum As Short
             Call frmResultFalse()  'according to setting change, specialist reason coming from calculation execution data delete
             ' frmIniFile runs with gintInitFile = 32. The motor checks later read its second
             ' digit, so this also changes what they receive.
@@ -99,19 +99,19 @@ Namespace RecipW
                 .ShowDialog()
                 .Dispose()
             End With
-            Call modInitFileReading(lblEdition, shtIniFormat)
+            Call modInitFileReading(lblEdition, shtPerformanceNum)
 
             ' Only values 0 to 4 re-select a performance item. Any other value keeps the current
-            ' edition. shtIniFormat starts at 0 if nothing sets it.
-            If shtIniFormat = 0 Then
+            ' edition. shtPerformanceNum starts at 0 if nothing sets it.
+            If shtPerformanceNum = 0 Then
                 Call mnuPerformance_Click(_mnuPerformance_0, New System.EventArgs())
-            ElseIf shtIniFormat = 1 Then
+            ElseIf shtPerformanceNum = 1 Then
                 Call mnuPerformance_Click(_mnuPerformance_1, New System.EventArgs())
-            ElseIf shtIniFormat = 2 Then
+            ElseIf shtPerformanceNum = 2 Then
                 Call mnuPerformance_Click(_mnuPerformance_2, New System.EventArgs())
-            ElseIf shtIniFormat = 3 Then
+            ElseIf shtPerformanceNum = 3 Then
                 Call mnuPerformance_Click(_mnuPerformance_3, New System.EventArgs())
-            ElseIf shtIniFormat = 4 Then
+            ElseIf shtPerformanceNum = 4 Then
                 Call mnuPerformance_Click(_mnuPerformance_4, New System.EventArgs())
             End If
         End Sub
