@@ -1786,25 +1786,25 @@ NotguideErr:
 	Public Sub RcLoadCboSetting(ByRef anyCbo As System.Windows.Forms.ComboBox, ByRef Ref As String, ByRef Seri As String, ByRef Cyl As Short)
 		
 		Dim RcLoadCombo As Short
-		Dim MaxCyli As Short
-		Dim PsStr As String
+		Dim MaxLoad As Short
+		Dim LoadStr As String
 		Dim ChCyl As Short
         Dim i As Short
 		
-		PsStr = ""
+		LoadStr = ""
 		anyCbo.Items.Clear()
 		anyCbo.Text = Str(100)
 		anyCbo.ForeColor = System.Drawing.ColorTranslator.FromOle(&HFF00)
 		
 		' Entry 0 returns the item count as text, and entries 1 to that count are the items. The
 		' text starts as " 100" in green.
-		gobjRar4.RcLoadEntry(Ref, Seri, Cyl, 0, PsStr)
+		gobjRar4.RcLoadEntry(Ref, Seri, Cyl, 0, LoadStr)
 		
-		MaxCyli = CShort(Val(PsStr))
+		MaxLoad = CShort(Val(LoadStr))
 		
-		For i = 1 To MaxCyli
-			gobjRar4.RcLoadEntry(Ref, Seri, Cyl, i, PsStr)
-			anyCbo.Items.Add((PsStr))
+		For i = 1 To MaxLoad
+			gobjRar4.RcLoadEntry(Ref, Seri, Cyl, i, LoadStr)
+			anyCbo.Items.Add((LoadStr))
 		Next 
 		
 	End Sub
