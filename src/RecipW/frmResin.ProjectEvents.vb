@@ -348,8 +348,8 @@ Partial Friend Class frmResin
         End If
     End Sub
     Private Sub frmResinCalc()
-        Dim Rnd_unit As String = String.Empty
-        Dim sngCom As String = String.Empty
+        Dim strRtUnit As String = String.Empty
+        Dim strKwUnit As String = String.Empty
 
 
         If gstrProjectId IsNot Nothing And gstrArea = "レシプロ単段" Then
@@ -361,12 +361,12 @@ Partial Friend Class frmResin
                 ' The DXOC and WOC flags together choose the oil-cooler text.
                 lblOcIndi.Text = modOcTyp(mflgDXOC, mflgWOC)
                 'レシプロ単段データのとき、冷凍能力、軸動力単位変換しない場合
-                Rnd_unit = Trim(cboRT.Text)
-                sngCom = Trim(cboKW.Text)
+                strRtUnit = Trim(cboRT.Text)
+                strKwUnit = Trim(cboKW.Text)
 
 
-                lblRTIndi.Text = gobjRar3.RoundFormat((IndiUnitCh_Heat(Rnd_unit, msngRT)), "Off", Rnd_unit)
-                lblKwIndi.Text = gobjRar3.RoundFormat((UNIT.modUnitChngPower_Indi(sngCom, msngKw)), "Off", sngCom)
+                lblRTIndi.Text = gobjRar3.RoundFormat((IndiUnitCh_Heat(strRtUnit, msngRT)), "Off", strRtUnit)
+                lblKwIndi.Text = gobjRar3.RoundFormat((UNIT.modUnitChngPower_Indi(strKwUnit, msngKw)), "Off", strKwUnit)
             End If
         End If
     End Sub

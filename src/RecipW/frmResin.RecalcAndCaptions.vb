@@ -8,11 +8,11 @@ Partial Friend Class frmResin
     Private Sub cmdCalc_Change()
 
         '受渡変数の定義------------------------------------------------------
-        Dim strKwHp As String = String.Empty '計算機能
+        Dim strKwUnit As String = String.Empty '計算機能
         Dim strModel As String = String.Empty '計算機能
-        Dim strRateCon As String = String.Empty	   '計算機能
+        Dim strRtUnit As String = String.Empty	   '計算機能
 
-        Dim intCallFrm As Short	'計算機能
+        Dim intRefChk As Short	'計算機能
 
         ' Every exit below resets the cursor to Default first; a new exit must do the same.
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -27,10 +27,10 @@ Partial Friend Class frmResin
         'データチェック部-----------------------------------------------------
         If mnuProtect.Checked = False Then
             ' 冷媒のチェック
-            gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeri, mintCyl, intCallFrm)
-            If intCallFrm = 0 Then System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            gobjRar4.RcRefModelChk(gintInitFile, mstrRef, mstrSeri, mintCyl, intRefChk)
+            If intRefChk = 0 Then System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
             ' A zero from the model check ends the calculation.
-            If intCallFrm = 0 Then Exit Sub
+            If intRefChk = 0 Then Exit Sub
         End If
         ' The HT series in supercritical mode needs Refprop; without it the calculation stops with
         ' no message here.
@@ -130,11 +130,11 @@ Partial Friend Class frmResin
 
             ' The trimmed unit text goes to both the conversion and the rounding, so the number
             ' and its format follow the same unit.
-            strRateCon = Trim(cboRT.Text)
-            strKwHp = Trim(cboKW.Text)
+            strRtUnit = Trim(cboRT.Text)
+            strKwUnit = Trim(cboKW.Text)
 
-            lblRTIndi.Text = gobjRar3.RoundFormat(Common.basUnit.IndiUnitCh_Heat(strRateCon, msngRT), "Off", strRateCon)
-            lblKwIndi.Text = gobjRar3.RoundFormat(UNIT.modUnitChngPower_Indi(strKwHp, msngKw), "Off", strKwHp)
+            lblRTIndi.Text = gobjRar3.RoundFormat(Common.basUnit.IndiUnitCh_Heat(strRtUnit, msngRT), "Off", strRtUnit)
+            lblKwIndi.Text = gobjRar3.RoundFormat(UNIT.modUnitChngPower_Indi(strKwUnit, msngKw), "Off", strKwUnit)
 
             frmResultTrue()
 
@@ -235,17 +235,17 @@ Partial Friend Class frmResin
         Dim Shift_Renamed As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000 ' Shift,Ctrl,Altキーのどれが押されたか調べる
         Dim X As Single = eventArgs.X 'マウスポインタの座標を得る
         Dim Y As Single = eventArgs.Y
-        Dim strValue As Short
+        Dim flgPoint As Short
 
         ' Only the right button runs the point checks; all six run in turn and each gets the same
-        ' strValue.
+        ' flgPoint.
         If Button = 2 Then '右ボタン
-            Call frmResin_MouseDown_sPcPointCheck(Button, Shift_Renamed, X, Y, strValue)
-            Call frmResin_MouseDown_sPePointCheck(Button, Shift_Renamed, X, Y, strValue)
-            Call frmResin_MouseDown_sTcPointCheck(Button, Shift_Renamed, X, Y, strValue)
-            Call frmResin_MouseDown_sTePointCheck(Button, Shift_Renamed, X, Y, strValue)
-            Call frmResin_MouseDown_sShPointCheck(Button, Shift_Renamed, X, Y, strValue)
-            Call frmResin_MouseDown_sScPointCheck(Button, Shift_Renamed, X, Y, strValue)
+            Call frmResin_MouseDown_sPcPointCheck(Button, Shift_Renamed, X, Y, flgPoint)
+            Call frmResin_MouseDown_sPePointCheck(Button, Shift_Renamed, X, Y, flgPoint)
+            Call frmResin_MouseDown_sTcPointCheck(Button, Shift_Renamed, X, Y, flgPoint)
+            Call frmResin_MouseDown_sTePointCheck(Button, Shift_Renamed, X, Y, flgPoint)
+            Call frmResin_MouseDown_sShPointCheck(Button, Shift_Renamed, X, Y, flgPoint)
+            Call frmResin_MouseDown_sScPointCheck(Button, Shift_Renamed, X, Y, flgPoint)
         End If
     End Sub
 

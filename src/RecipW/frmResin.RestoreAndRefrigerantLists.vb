@@ -60,7 +60,7 @@ Partial Friend Class frmResin
         ' replay, undoing whatever the replayed clicks and the selection set them to.
         Dim Cyl As Short = mintCyl
         Dim rpm As Single = msngRpm
-        Dim pReso As Short = mintLoad
+        Dim intLoad As Short = mintLoad
         If gblnFlgMnuSelectModel = True Then
             ' Same as for the protect menu: unchecked first so the replayed click starts from a
             ' known state.
@@ -74,7 +74,7 @@ Partial Friend Class frmResin
             mstrSeri = Seri
             mintCyl = Cyl
             msngRpm = rpm
-            mintLoad = pReso
+            mintLoad = intLoad
         End If
         Call frmSinCompFormSetting()
 
@@ -257,7 +257,7 @@ Partial Friend Class frmResin
         Dim Pc As Single = msngPc
         Dim Pe As Single = msngPe
         Dim Cyl As Short = mintCyl
-        Dim PReso As Short = mintLoad
+        Dim intLoad As Short = mintLoad
 
         Dim i As Integer
         For i = 0 To cboRef.Items.Count - 1
@@ -283,7 +283,7 @@ Partial Friend Class frmResin
         msngPc = Pc
         msngPe = Pe
         mintCyl = Cyl
-        mintLoad = PReso
+        mintLoad = intLoad
 
         ' The units come from the pressure combo boxes here, not from gstrPresUnit.
         txtPc.Text = gobjRar3.RoundFormat(CalroLio.Common.basUnit.IndiUnitCh_Pres(Trim(cboPc.Text), msngPc), "Off", Trim(cboPc.Text))
