@@ -21,13 +21,13 @@ Partial Friend Class frmReCom
     Private Sub ChangeCboRef()
 
         Dim StrTemp As String
-        Dim StrP1, StrP2 As Single
+        Dim sngPc, sngPe As Single
         Dim intCyl, intLoad As Short
         Dim sngRpm As Single
 
         StrTemp = mstrRef
-        StrP1 = msngPc
-        StrP2 = msngPe
+        sngPc = msngPc
+        sngPe = msngPe
         intCyl = mintCyl
         intLoad = mintLoad
         sngRpm = msngRpm
@@ -46,8 +46,8 @@ Partial Friend Class frmReCom
         Next
 
         mstrRef = StrTemp
-        msngPc = StrP1
-        msngPe = StrP2
+        msngPc = sngPc
+        msngPe = sngPe
         mintCyl = intCyl
         mintLoad = intLoad
         msngRpm = sngRpm
@@ -102,7 +102,7 @@ Partial Friend Class frmReCom
     Private Sub AddRefpropB()
 
         Dim StrTemp As String
-        Dim StrUnit, StrP1, StrP2 As String
+        Dim strPcUnit, StrP1, strPeUnit As String
         Dim intModuleCheck As Short
         Dim RefpropList() As String
 
@@ -133,23 +133,23 @@ Partial Friend Class frmReCom
         frmTxtInitialize()
 
         mstrRef = Trim(cboRef.Text)
-        StrUnit = Trim(cboPc.Text)
-        StrP2 = Trim(cboPe.Text)
+        strPcUnit = Trim(cboPc.Text)
+        strPeUnit = Trim(cboPe.Text)
 
         'ADD 2008/10/21
         msngPc = gobjRefrigerant.Zpres(mstrRef, msngTc) '→飽和圧力に戻す
         msngPe = gobjRefrigerant.Zpres(mstrRef, msngTe) '→飽和圧力に戻す
 
-        txtPc.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(StrUnit, msngPc), "Off", StrUnit)
-        txtPe.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(StrP2, msngPe), "Off", StrP2)
+        txtPc.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(strPcUnit, msngPc), "Off", strPcUnit)
+        txtPe.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(strPeUnit, msngPe), "Off", strPeUnit)
 
         If mnuSelectModel.Checked = False Then
             If mnuProtect.Checked = False Then
                 gobjRar4.RcRefModelChk(gintInitFile, Trim(cboRef.Text), mstrSeri, mintCyl, intModuleCheck)
                 If intModuleCheck = 0 Then Exit Sub
             End If
-            modChkPd(txtPc, txtTc, mnuProtect, StrUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
-            modChkPs(txtPe, txtTe, mnuProtect, StrP2, Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
+            modChkPd(txtPc, txtTc, mnuProtect, strPcUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
+            modChkPs(txtPe, txtTe, mnuProtect, strPeUnit, Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
 
             If gflgCalc = -1 Then cmdCalc_Change()
         End If
@@ -214,7 +214,7 @@ Partial Friend Class frmReCom
     Private Sub AddRefprop()
 
         Dim RefpropList() As String
-        Dim StrTemp, StrUnit, StrP1, StrP2 As String
+        Dim StrTemp, StrUnit, strPcUnit, strPeUnit As String
         Dim intModuleCheck As Short
         Dim strList As String
 
@@ -296,23 +296,23 @@ Partial Friend Class frmReCom
         frmTxtInitialize()
 
         mstrRef = Trim(cboRef.Text)
-        StrP1 = Trim(cboPc.Text)
-        StrP2 = Trim(cboPe.Text)
+        strPcUnit = Trim(cboPc.Text)
+        strPeUnit = Trim(cboPe.Text)
 
         'ADD 2008/10/21
         msngPc = gobjRefrigerant.Zpres(mstrRef, msngTc) '→飽和圧力に戻す
         msngPe = gobjRefrigerant.Zpres(mstrRef, msngTe) '→飽和圧力に戻す
 
-        txtPc.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(StrP1, msngPc), "Off", StrP1)
-        txtPe.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(StrP2, msngPe), "Off", StrP2)
+        txtPc.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(strPcUnit, msngPc), "Off", strPcUnit)
+        txtPe.Text = gobjRar3.RoundFormat(IndiUnitCh_Pres(strPeUnit, msngPe), "Off", strPeUnit)
 
         If mnuSelectModel.Checked = False Then
             If mnuProtect.Checked = False Then
                 gobjRar4.RcRefModelChk(gintInitFile, Trim(cboRef.Text), mstrSeri, mintCyl, intModuleCheck)
                 If intModuleCheck = 0 Then Exit Sub
             End If
-            modChkPd(txtPc, txtTc, mnuProtect, StrP1, Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
-            modChkPs(txtPe, txtTe, mnuProtect, StrP2, Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
+            modChkPd(txtPc, txtTc, mnuProtect, strPcUnit, Trim(cboTc.Text), msngPc, msngTc, msngDrPd, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
+            modChkPs(txtPe, txtTe, mnuProtect, strPeUnit, Trim(cboTe.Text), msngPe, msngTe, msngDrPs, mstrRef, mstrSeri, mintCyl, Mid(gintInitFile, 2, 1))
 
             If gflgCalc = -1 Then cmdCalc_Change()
         End If
