@@ -23,16 +23,16 @@ Partial Friend Class frmReSepa
         End If
     End Sub
     Private Sub txtTe_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTe.Leave
-        Dim IntcondUnit As String = Trim(cboTe.Text)
+        Dim strTeUnit As String = Trim(cboTe.Text)
         ' If the displayed text still equals the stored temperature formatted in the selected
         ' unit, nothing was edited, so the pressure update and recalculation are skipped.
-        If Trim(gobjRar3.RoundFormat(IndiUnitCh_Temp(IntcondUnit, msngTe), "Off", IntcondUnit)) = Trim(txtTe.Text) Then
+        If Trim(gobjRar3.RoundFormat(IndiUnitCh_Temp(strTeUnit, msngTe), "Off", strTeUnit)) = Trim(txtTe.Text) Then
             Exit Sub
         End If
 
         ' Updates the evaporating pressure and the related values from the new temperature, using
         ' the pressure and temperature units shown in the combos.
-        Call modChngTe(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), IntcondUnit, msngPe, msngTc, msngTe, _
+        Call modChngTe(txtPe, txtTe, mnuProtect, Trim(cboPe.Text), strTeUnit, msngPe, msngTc, msngTe, _
             msngDrPs, msngSh, mstrRef, mstrSeriL, mintCylL, Mid(gintInitFile, 2, 1))
 
         ' A gflgCalc of -1 means results are kept current, so any change triggers a recalculation.
