@@ -245,7 +245,6 @@ Err_Renamed:
 	End Sub
 	Public Sub modChkTsmin(ByRef txtPe As System.Windows.Forms.TextBox, ByRef txtTe As System.Windows.Forms.TextBox, ByRef mnuProtect As System.Windows.Forms.ToolStripMenuItem, ByRef PeUnit As String, ByRef TeUnit As String, ByRef Pe As Single, ByRef Ts As Single, ByRef Sh As Single, ByRef DrPs As Single, ByRef Ref As String, ByRef Seri As String, ByRef Cyl As Short, ByRef Cor2 As Short)
 		Dim flgErr As Short
-		Dim Dummy As Single
 		
 		With gobjRar2
 			.RcCompLimitChk("TsMin", flgErr, Ts, Ref, Seri, Cyl, Cor2, 10000)
@@ -1785,10 +1784,8 @@ NotguideErr:
 	
 	Public Sub RcLoadCboSetting(ByRef anyCbo As System.Windows.Forms.ComboBox, ByRef Ref As String, ByRef Seri As String, ByRef Cyl As Short)
 		
-		Dim RcLoadCombo As Short
 		Dim MaxLoad As Short
 		Dim LoadStr As String
-		Dim ChCyl As Short
         Dim i As Short
 		
 		LoadStr = ""
@@ -1818,10 +1815,8 @@ NotguideErr:
 		'flgOldType=0 NonOldType
 		'flgOldTypw=1 OldType
 		
-		Dim RecomCyl As Short
 		Dim First As String
 		Dim StrImpCyl As String
-		Dim ChCyl As Short
 		Dim MaxCyli As Short
         Dim i As Short
 		
@@ -1853,18 +1848,13 @@ NotguideErr:
 		
 		'NG
 		
-		Dim RecomSeri As Short '
 		Dim First As String '
 		
-		Dim strNOfSeries As String '
-		Dim strSeries As String '
-		Dim Chsrs As Short '
 		
 		Dim ModelNumber As Short
         Dim i As Short
 		
 		First = ""
-		strSeries = ""
 		anyCbo.Items.Clear()
 		
 		'èÍçáï™ÇØ
@@ -1911,10 +1901,7 @@ NotguideErr:
 		
 		'Ver2
 		
-		Dim RecomCyl As Short
-        Dim ComCyl As Short
         Dim StrImpCyl As String
-		Dim ChCyl As Short
         Dim First As String
 		Dim MaxCyli As Short
         Dim i As Short
@@ -1941,14 +1928,10 @@ NotguideErr:
 	Public Sub ResinSeriCboSetting(ByRef anyCbo As System.Windows.Forms.ComboBox, ByRef flgOldSeri As Short, ByRef str1stSeri As String, ByRef strEdition As String)
 
         Dim First As String
-		Dim strNoOfSeries As String
-		Dim strSeries As String
-		Dim Chsrs As Short
 		Dim MaxSrs As Short
 		Dim i As Short
 		
 		First = ""
-		strSeries = ""
 		anyCbo.Items.Clear()
         
         gobjRar4.ResinSeriesEntry(0, CShort(1), First, strEdition)

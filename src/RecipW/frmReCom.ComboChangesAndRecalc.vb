@@ -102,7 +102,7 @@ Partial Friend Class frmReCom
     Private Sub AddRefpropB()
 
         Dim StrTemp As String
-        Dim strPcUnit, StrP1, strPeUnit As String
+        Dim strPcUnit, strPeUnit As String
         Dim intModuleCheck As Short
         Dim RefpropList() As String
 
@@ -173,8 +173,7 @@ Partial Friend Class frmReCom
         'cboRefにListをAdd,ArrangeはTrue
 
         Dim RefList() As String
-        Dim strBuff, StrTemp, StrUnit, StrP1, StrP2 As String
-        Dim intModuleCheck As Short
+        Dim strBuff As String
 
         frmSelectFalse()
         frmResultFalse()
@@ -214,7 +213,7 @@ Partial Friend Class frmReCom
     Private Sub AddRefprop()
 
         Dim RefpropList() As String
-        Dim StrTemp, StrUnit, strPcUnit, strPeUnit As String
+        Dim StrTemp, strPcUnit, strPeUnit As String
         Dim intModuleCheck As Short
         Dim strList As String
 

@@ -206,7 +206,6 @@ Partial Friend Class frmReCom
     End Sub
 
     Private Sub WriteLog(ByVal fileName As String)
-        Dim strAppPath As String
         Dim intFsaveNo As Short
 
         GetAppPath()

@@ -12,7 +12,6 @@ Partial Friend Class frmReSepa
     ''' </summary>
     Private Sub WriteLog(ByVal fileName As String)
 
-        Dim strPath As String
         Dim fn As Short
 
         GetAppPath()
