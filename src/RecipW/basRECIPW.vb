@@ -1910,11 +1910,11 @@ NotguideErr:
 		First = ""
 		anyCbo.Items.Clear()
 		
-        gobjRar4.ResinCylEntry(strSeri, CShort(1), First)
+        gobjRar4.ResinCylEntry(strSeri, 1, First)
 		int1stCyl = Val(First)
 		anyCbo.Text = Str(int1stCyl)
 		
-        gobjRar4.ResinCylEntry(strSeri, CShort(0), StrImpCyl)
+        gobjRar4.ResinCylEntry(strSeri, 0, StrImpCyl)
 
         MaxCyli = Val(StrImpCyl)
 
@@ -1934,13 +1934,13 @@ NotguideErr:
 		First = ""
 		anyCbo.Items.Clear()
         
-        gobjRar4.ResinSeriesEntry(0, CShort(1), First, strEdition)
+        gobjRar4.ResinSeriesEntry(0, 1, First, strEdition)
         ' The default comes from list 0, whatever flgOldSeri selects for the items.
         str1stSeri = First
 
 		anyCbo.Text = str1stSeri
 		
-        gobjRar4.ResinSeriesEntry(flgOldSeri, CShort(0), First, strEdition)
+        gobjRar4.ResinSeriesEntry(flgOldSeri, 0, First, strEdition)
 		MaxSrs = Val(First)
 		For i = 1 To MaxSrs
 			
@@ -1959,13 +1959,13 @@ NotguideErr:
         First = ""
         anyCbo.Items.Clear()
 
-        gobjRar4.ResepaSeriesEntry(0, CShort(1), First)
+        gobjRar4.ResepaSeriesEntry(0, 1, First)
 
         ' The default comes from list 0, whatever flgOldSeri selects for the items.
         str1stSeri = First
         anyCbo.Text = str1stSeri
 
-        gobjRar4.ResepaSeriesEntry(flgOldSeri, CShort(0), First)
+        gobjRar4.ResepaSeriesEntry(flgOldSeri, 0, First)
         MaxSrs = Val(First)
         For i = 1 To MaxSrs
 

@@ -41,11 +41,11 @@ Partial Friend Class frmResin
         mstrJHR = "off"
         ' These are fixed starting values for gas cooler outlet, pinch difference, water in/out
         ' and approach difference.
-        msngGcOut = CType(20, Single)
-        msngdTPinch = CType(3, Single)
-        msngTwIn = CType(15, Single)
-        msngTwOut = CType(90, Single)
-        msngdTapro = CType(5, Single)
+        msngGcOut = 20
+        msngdTPinch = 3
+        msngTwIn = 15
+        msngTwOut = 90
+        msngdTapro = 5
     End Sub
 
     '''''''<summary>
