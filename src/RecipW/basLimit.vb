@@ -27,7 +27,7 @@ Module basLimit
         '                경고 및 기기보호 동작을 발생시킨다.
         '********************************************************************************
 
-        Dim infopQ As Short
+        Dim flgLimit As Short
 
         ' Any runtime error jumps to modOutChkError. The messages collected up to that point are
         ' kept.
@@ -55,10 +55,10 @@ Module basLimit
         ' Series M checks belt power here with its own message 291, so that this warning leads the
         ' list. Other series run the same check further down with message 232.
         If Seri = "M" Then
-            gobjRar2.RcCompLimitChk("KwBelt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            ' For RcCompLimitChk an infopQ of 0 means the value is outside its limit. infopQ is
+            gobjRar2.RcCompLimitChk("KwBelt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            ' For RcCompLimitChk a flgLimit of 0 means the value is outside its limit. flgLimit is
             ' shared by every check, so each test reads it right after its own call.
-            If infopQ = 0 Then
+            If flgLimit = 0 Then
                 Belt = 0
                 If flgProtect = 0 Then Kw = Kw & "+"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 291)
@@ -119,8 +119,8 @@ Module basLimit
 
         KwCheck = RpmV
         ' Rpm is the only limit check in this routine that also receives PsV.
-        gobjRar2.RcCompLimitChk("Rpm", infopQ, KwCheck, Ref, Seri, Cyl, Cor2, PsV)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Rpm", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2, PsV)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Rpm = Rpm & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 224)
@@ -137,16 +137,16 @@ Module basLimit
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Belt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Belt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Belt = 0
             If flgProtect = 0 Then Rpm = Rpm & "+"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 230)
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Pump", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pump", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Pump = 0
             ' Opt holds a single option letter. If BB also fails further down, its "B" replaces
             ' this "o".
@@ -155,32 +155,32 @@ Module basLimit
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("Head", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Head", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 229)
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 223)
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("BB", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("BB", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             bb = 0
             If flgProtect = 0 Then Opt = "B"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 233) ' E10 '수정
         End If
 
         KwCheck = PdV
-        gobjRar2.RcCompLimitChk("Pd", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Pd = Pd & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 222)
@@ -200,16 +200,16 @@ Module basLimit
         ' an error, and the handler is not reached. Example: PdV 1.8 and PsV 0.3 give a ratio of 6
         ' here and a difference of 1.5 below.
         KwCheck = PdV / PsV
-        gobjRar2.RcCompLimitChk("Pd/Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd/Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "/" : Pd = Pd & "/"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 227)
         End If
 
         KwCheck = PdV - PsV
-        gobjRar2.RcCompLimitChk("Pd-Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd-Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "-" : Pd = Pd & "-"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 228)
@@ -218,8 +218,8 @@ Module basLimit
         KwCheck = KwV
         ' This is the same belt power check as at the top, run for every series except M.
         If Seri <> "M" Then
-            gobjRar2.RcCompLimitChk("KwBelt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("KwBelt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Belt = 0
                 If flgProtect = 0 Then Kw = Kw & "+"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 232)
@@ -227,8 +227,8 @@ Module basLimit
         End If
 
         KwCheck = KwV
-        gobjRar2.RcCompLimitChk("Kw", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Kw", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Kw = Kw & "+"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 268)
@@ -240,8 +240,8 @@ Module basLimit
         If Mid(gstrEdition, 16, 4) = "Umyk" Then
             gflgEditionIndi = -1
             KwCheck = TdV
-            gobjRar2.RcCompLimitChk("Td", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("Td", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Spec = 0
                 If flgProtect = 0 Then Td = Td & "*"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 225)
@@ -249,8 +249,8 @@ Module basLimit
         Else
             gflgEditionIndi = 0
             KwCheck = TdV
-            gobjRar2.RcCompLimitChk("Td", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("Td", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Spec = 0
                 If flgProtect = 0 Then Td = Td & "*"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 287)
@@ -261,8 +261,8 @@ Module basLimit
         ' The temperature derived from PdV is passed as the extra argument, so the Tdmin limit
         ' follows the discharge pressure.
         logTemp1 = gobjRefrigerant.Ztemp(Ref, PdV)                   ' Tdmin 구함
-        gobjRar2.RcCompLimitChk("Tdmin", infopQ, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Tdmin", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Td = Td & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 259) ' E4 '수정
@@ -284,28 +284,28 @@ Module basLimit
 
         ' Ref is trimmed for these lookups but compared untrimmed everywhere else. A name with
         ' padding can therefore pass these lookups yet match none of the refrigerant lists above.
-        gobjRar4.RcRefModelChk(gintInitFile, Trim(Ref), Seri, Cyl, infopQ)
-        If infopQ = 0 Then
+        gobjRar4.RcRefModelChk(gintInitFile, Trim(Ref), Seri, Cyl, flgLimit)
+        If flgLimit = 0 Then
             Spec = 0
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 263)
         End If
 
-        gobjRar4.ReferenceRefChk(Trim(Ref), Seri, infopQ)
-        If infopQ = 0 Then
+        gobjRar4.ReferenceRefChk(Trim(Ref), Seri, flgLimit)
+        If flgLimit = 0 Then
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 187) ' C2 '수정
         End If
 
-        ' ReferenceValChk and BooostrValChk signal with infopQ = -1, not 0 as the limit checks
+        ' ReferenceValChk and BooostrValChk signal with flgLimit = -1, not 0 as the limit checks
         ' above do.
-        gobjRar4.ReferenceValChk(Trim(Ref), Seri, PsV, PdV, RpmV, infopQ)
-        If infopQ = -1 Then
+        gobjRar4.ReferenceValChk(Trim(Ref), Seri, PsV, PdV, RpmV, flgLimit)
+        If flgLimit = -1 Then
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 207) ' C22 '수정
         End If
 
         ' The booster warning is 266 for series K, C, L and WBL or for refrigerant R134a, and 264
         ' for all others.
-        gobjRar4.BooostrValChk(Trim(Ref), PsV, PdV, infopQ)
-        If infopQ = -1 Then
+        gobjRar4.BooostrValChk(Trim(Ref), PsV, PdV, flgLimit)
+        If flgLimit = -1 Then
             If Seri = "K" Or Seri = "C" Or Seri = "L" Or Seri = "WBL" Then
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 266)
             ElseIf Ref = "R134a" Then
@@ -374,7 +374,7 @@ modOutChkError:
         '                경고 및 기기보호 동작을 발생시킨다.
         '********************************************************************************
 
-        Dim infopQ As Short
+        Dim flgLimit As Short
 
         On Error GoTo modOutChkError
 
@@ -395,8 +395,8 @@ modOutChkError:
 
         KwCheck = KwV
         If Seri = "M" Then
-            gobjRar2.RcCompLimitChk("KwBelt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("KwBelt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Belt = 0
                 If flgProtect = 0 Then Kw = Kw & "+"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 291)
@@ -458,8 +458,8 @@ modOutChkError:
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Rpm", infopQ, KwCheck, Ref, Seri, Cyl, Cor2, PsV)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Rpm", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2, PsV)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Rpm = Rpm & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 224)
@@ -476,64 +476,64 @@ modOutChkError:
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Belt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Belt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Belt = 0
             If flgProtect = 0 Then Rpm = Rpm & "+"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 230)
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Pump", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pump", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Pump = 0
             If flgProtect = 0 Then Opt = "o"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 231)
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("Head", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Head", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 229)
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 223)
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("BB", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("BB", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             bb = 0
             If flgProtect = 0 Then Opt = "B"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 233) ' E10 '수정
         End If
 
         KwCheck = PdV
-        gobjRar2.RcCompLimitChk("Pd", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Pd = Pd & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 222)
         End If
 
         KwCheck = PdV / PsV
-        gobjRar2.RcCompLimitChk("Pd/Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd/Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "/" : Pd = Pd & "/"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 227)
         End If
 
         KwCheck = PdV - PsV
-        gobjRar2.RcCompLimitChk("Pd-Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd-Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then PS = PS & "-" : Pd = Pd & "-"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 228)
@@ -541,8 +541,8 @@ modOutChkError:
 
         KwCheck = KwV
         If Seri <> "M" Then
-            gobjRar2.RcCompLimitChk("KwBelt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("KwBelt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Belt = 0
                 If flgProtect = 0 Then Kw = Kw & "+"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 232)
@@ -551,8 +551,8 @@ modOutChkError:
             ' This check sits inside the Seri <> "M" block, so series M never gets the Td check
             ' here and gflgEditionIndi is left unchanged.
             KwCheck = TdV
-            gobjRar2.RcCompLimitChk("Td", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("Td", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Spec = 0
                 If flgProtect = 0 Then Td = Td & "*"
                 LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 225)
@@ -562,21 +562,21 @@ modOutChkError:
 
         KwCheck = TdV
         logTemp1 = gobjRefrigerant.Ztemp(Ref, PdV)                   ' Tdmin 구함
-        gobjRar2.RcCompLimitChk("Tdmin", infopQ, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Tdmin", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then Td = Td & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 259) ' E4 '수정
         End If
 
-        gobjRar4.RcRefModelChk(gintInitFile, Trim(Ref), Seri, Cyl, infopQ)
-        If infopQ = 0 Then
+        gobjRar4.RcRefModelChk(gintInitFile, Trim(Ref), Seri, Cyl, flgLimit)
+        If flgLimit = 0 Then
             Spec = 0
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 263)
         End If
 
-        gobjRar4.ReferenceRefChk(Trim(Ref), Seri, infopQ)
-        If infopQ = 0 Then
+        gobjRar4.ReferenceRefChk(Trim(Ref), Seri, flgLimit)
+        If flgLimit = 0 Then
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 187) ' C2 '수정
         End If
 
@@ -631,7 +631,7 @@ modOutChkError:
         '                경고 및 기기보호 동작을 발생시킨다.
         '********************************************************************************
 
-        Dim infopQ As Short
+        Dim flgLimit As Short
 
         On Error GoTo modOutChkError
 
@@ -652,8 +652,8 @@ modOutChkError:
 
         KwCheck = KwV
         If Seri = "M" Then
-            gobjRar2.RcCompLimitChk("KwBelt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("KwBelt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Belt = 0
                 If flgProtect = 0 Then
                     Kw = Kw & "+"
@@ -705,8 +705,8 @@ modOutChkError:
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Rpm", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Rpm", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 Rpm = Rpm & "*"
@@ -715,8 +715,8 @@ modOutChkError:
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Belt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Belt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Belt = 0
             If flgProtect = 0 Then
                 Rpm = Rpm & "+"
@@ -725,8 +725,8 @@ modOutChkError:
         End If
 
         KwCheck = RpmV
-        gobjRar2.RcCompLimitChk("Pump", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pump", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Pump = 0
             If flgProtect = 0 Then
                 Opt = "O"
@@ -735,8 +735,8 @@ modOutChkError:
         End If
 
         KwCheck = PmV
-        gobjRar2.RcCompLimitChk("Head", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Head", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 Pm = Pm & "*"
@@ -745,8 +745,8 @@ modOutChkError:
         End If
 
         KwCheck = PsV
-        gobjRar2.RcCompLimitChk("Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 PS = PS & "*"
@@ -755,8 +755,8 @@ modOutChkError:
         End If
 
         KwCheck = PdV
-        gobjRar2.RcCompLimitChk("Pd", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 Pd = Pd & "*"
@@ -765,8 +765,8 @@ modOutChkError:
         End If
 
         KwCheck = PdV / PmV
-        gobjRar2.RcCompLimitChk("Pd/Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd/Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 Pm = Pm & "/" : Pd = Pd & "/"
@@ -777,8 +777,8 @@ modOutChkError:
         ' The lower ratio reuses the "Pd/Ps" limit and message 227, so when both ratios fail, 227
         ' appears twice.
         KwCheck = PmV / PsV
-        gobjRar2.RcCompLimitChk("Pd/Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd/Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 PS = PS & "/" : Pm = Pm & "/"
@@ -787,8 +787,8 @@ modOutChkError:
         End If
 
         KwCheck = PdV - PsV
-        gobjRar2.RcCompLimitChk("Pd-Ps", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Pd-Ps", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 PS = PS & "-" : Pd = Pd & "-"
@@ -798,8 +798,8 @@ modOutChkError:
 
         KwCheck = KwV
         If Seri <> "M" Then
-            gobjRar2.RcCompLimitChk("KwBelt", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-            If infopQ = 0 Then
+            gobjRar2.RcCompLimitChk("KwBelt", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+            If flgLimit = 0 Then
                 Belt = 0
                 If flgProtect = 0 Then
                     Kw = Kw & "+"
@@ -809,8 +809,8 @@ modOutChkError:
         End If
 
         KwCheck = TdHV
-        gobjRar2.RcCompLimitChk("Td", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Td", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 TdH = TdH & "*"
@@ -819,8 +819,8 @@ modOutChkError:
         End If
 
         KwCheck = TdLV
-        gobjRar2.RcCompLimitChk("Td", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Td", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 TdL = TdL & "*"
@@ -830,8 +830,8 @@ modOutChkError:
 
         KwCheck = TdHV
         logTemp1 = gobjRefrigerant.Ztemp(Ref, PdV)                   ' Tdmin 구함
-        gobjRar2.RcCompLimitChk("Tdmin", infopQ, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Tdmin", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then TdH = TdH & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 259)
@@ -840,8 +840,8 @@ modOutChkError:
         KwCheck = TdLV
         ' The minimum for TdLV follows PmV, not PdV.
         logTemp1 = gobjRefrigerant.Ztemp(Ref, PmV)               ' Tdmin 구함
-        gobjRar2.RcCompLimitChk("Tdmin", infopQ, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Tdmin", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2, logTemp1)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then TdL = TdL & "*"
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 259) ' E4
@@ -861,28 +861,28 @@ modOutChkError:
 
         ' Te is checked for every series, with no series test around the call.
         KwCheck = Te
-        gobjRar2.RcCompLimitChk("TeSFW", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("TeSFW", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 267)
         End If
 
         KwCheck = KwV
-        gobjRar2.RcCompLimitChk("Kw", infopQ, KwCheck, Ref, Seri, Cyl, Cor2)
-        If infopQ = 0 Then
+        gobjRar2.RcCompLimitChk("Kw", flgLimit, KwCheck, Ref, Seri, Cyl, Cor2)
+        If flgLimit = 0 Then
             Spec = 0
             If flgProtect = 0 Then
                 Kw = Kw & "+"
             End If
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 268)
         End If
-        gobjRar4.ReferenceRefChk(Trim(Ref), Seri, infopQ)
-        If infopQ = 0 Then
+        gobjRar4.ReferenceRefChk(Trim(Ref), Seri, flgLimit)
+        If flgLimit = 0 Then
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 187) ' C2
         End If
 
-        gobjRar4.RcRefModelChk(gintInitFile, Trim(Ref), Seri, Cyl, infopQ)
-        If infopQ = 0 Then
+        gobjRar4.RcRefModelChk(gintInitFile, Trim(Ref), Seri, Cyl, flgLimit)
+        If flgLimit = 0 Then
             Spec = 0
             LimiMsg = LimiMsg & s & modWordReading(gstrMainWordFile, 263) ' C7
         End If
