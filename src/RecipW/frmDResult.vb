@@ -29,7 +29,7 @@ Friend Class frmDResult
 		Return strResult
 	End Function
 	
-	Private Function Alphabet(ByRef gintArgNum As Object) As String
+	Private Function Alphabet(ByRef argNum As Object) As String
 		
 		Dim intCnt As Short
 		Dim strResult As String
@@ -43,7 +43,7 @@ Friend Class frmDResult
 		Dim intEnd As Short
 		
 		' The result is read as numbers each followed by "s"; intPartCount is how many there are.
-		strNum = gobjRar3.NumerationSystem(gintArgNum - 1, 26)
+		strNum = gobjRar3.NumerationSystem(argNum - 1, 26)
 		
 		' Starts at -1 so the final failing InStr is not counted as a part.
 		intPartCount = -1
@@ -194,15 +194,15 @@ ErrorHandler:
 	
 	Private Sub frmDisplay()
 		
-		Dim strFmtProcClassifBuffer As String = String.Empty
+		Dim strGridText As String = String.Empty
 		Dim strt_titl As String
 		Dim l As String
 		Dim m As String
 		Dim n As String
-		Dim lng_shtawd_chr As Short
-		Dim Srtr_dl As Short
-		Dim in_str As Short
-		Dim chr_fng As Short
+		Dim intRowCount As Short
+		Dim intIndex As Short
+		Dim intColCount As Short
+		Dim intTabCount As Short
 		Dim chr_tht As String
 		Dim intFreeFile As Short
 		
@@ -210,16 +210,16 @@ ErrorHandler:
 		
 		strt_titl = vbCrLf
 		
-		in_str = (-1)
-		lng_shtawd_chr = 0
+		intColCount = (-1)
+		intRowCount = 0
 		l = ""
 		chr_tht = ""
 		
 		'open 'datarres.tmp' file
 		intFreeFile = FreeFile
 		FileOpen(intFreeFile, "datarres.tmp", OpenMode.Input)
-		in_str = (-1)
-		lng_shtawd_chr = 0
+		intColCount = (-1)
+		intRowCount = 0
 		m = LineInput(intFreeFile)
 		l = LineInput(intFreeFile)
 		m = LineInput(intFreeFile)
@@ -247,35 +247,35 @@ ErrorHandler:
 				m = ""
 			End If
 			
-			Srtr_dl = 0
-			chr_fng = (-1)
+			intIndex = 0
+			intTabCount = (-1)
 			
 			' The count starts at -1 because the last InStr, which returns 0, also adds one; a
 			' line with 2 tabs gives 2, i.e. 3 columns.
 			Do 
-				chr_fng = chr_fng + 1
-				Srtr_dl = InStr(Srtr_dl + 1, m, vbTab, CompareMethod.Binary)
-			Loop While Srtr_dl <> 0
-			' check the tab count: if it is greater than in_str, save it into in_str
-			If chr_fng > in_str Then
-				in_str = chr_fng
+				intTabCount = intTabCount + 1
+				intIndex = InStr(intIndex + 1, m, vbTab, CompareMethod.Binary)
+			Loop While intIndex <> 0
+			' check the tab count: if it is greater than intColCount, save it into intColCount
+			If intTabCount > intColCount Then
+				intColCount = intTabCount
 			End If
-			lng_shtawd_chr = lng_shtawd_chr + 1
+			intRowCount = intRowCount + 1
 			' Rows are joined with vbCr and cells keep their tabs, the layout the grid's Clip
 			' property takes.
-			strFmtProcClassifBuffer = strFmtProcClassifBuffer & m & vbCr
+			strGridText = strGridText & m & vbCr
 		Loop 
 		
 		FileClose(intFreeFile)
 		
 		'assign the number of column
-		in_str = grdDResult.FixedCols + in_str + 1
+		intColCount = grdDResult.FixedCols + intColCount + 1
 		
 		'assign number of rows
-		lng_shtawd_chr = grdDResult.FixedRows + lng_shtawd_chr
+		intRowCount = grdDResult.FixedRows + intRowCount
 		
 		'scrollbar property
-		If in_str <= 4 Then
+		If intColCount <= 4 Then
 			' Four columns or fewer, counting the fixed one, get only a vertical scroll bar.
 			grdDResult.ScrollBars = MSFlexGridLib.ScrollBarsSettings.flexScrollBarVertical
 		Else
@@ -283,46 +283,46 @@ ErrorHandler:
 		End If
 		
 		'Sets the size of the grid table
-		grdDResult.Cols = in_str
+		grdDResult.Cols = intColCount
 		grdDResult.Row = 0
 		
-		For Srtr_dl = 1 To in_str - 1
-			grdDResult.Col = Srtr_dl
-			grdDResult.set_FixedAlignment(Srtr_dl, 2)
+		For intIndex = 1 To intColCount - 1
+			grdDResult.Col = intIndex
+			grdDResult.set_FixedAlignment(intIndex, 2)
 			' Column 1 is headed "A", column 2 "B" and so on.
-			grdDResult.Text = Alphabet(Srtr_dl) '列名をセット
-		Next Srtr_dl
+			grdDResult.Text = Alphabet(intIndex) '列名をセット
+		Next intIndex
 		
 		'row numbers
-		grdDResult.Rows = lng_shtawd_chr
+		grdDResult.Rows = intRowCount
 		
 		grdDResult.Col = 0
 		grdDResult.set_FixedAlignment(0, 2)
-		For Srtr_dl = 1 To lng_shtawd_chr - 1
-			grdDResult.Row = Srtr_dl
+		For intIndex = 1 To intRowCount - 1
+			grdDResult.Row = intIndex
 			' Str gives a leading space, e.g. " 1".
-			grdDResult.Text = Str(Srtr_dl)
-			grdDResult.set_RowHeight(Srtr_dl, 280)
-		Next Srtr_dl
+			grdDResult.Text = Str(intIndex)
+			grdDResult.set_RowHeight(intIndex, 280)
+		Next intIndex
 		
 		
 		'Sets the width of columns, etc.
-		For Srtr_dl = 1 To in_str - 1
-			Select Case Srtr_dl
+		For intIndex = 1 To intColCount - 1
+			Select Case intIndex
 				Case 1
-					grdDResult.set_ColAlignment(Srtr_dl, MSFlexGridLib.AlignmentSettings.flexAlignLeftTop)
+					grdDResult.set_ColAlignment(intIndex, MSFlexGridLib.AlignmentSettings.flexAlignLeftTop)
 				Case 2
-					grdDResult.set_ColAlignment(Srtr_dl, MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom)
+					grdDResult.set_ColAlignment(intIndex, MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom)
 				Case Else
-					grdDResult.set_ColAlignment(Srtr_dl, MSFlexGridLib.AlignmentSettings.flexAlignLeftCenter)
+					grdDResult.set_ColAlignment(intIndex, MSFlexGridLib.AlignmentSettings.flexAlignLeftCenter)
 			End Select
-			If Srtr_dl = 1 Then
-				grdDResult.set_ColWidth(Srtr_dl, 2600)
+			If intIndex = 1 Then
+				grdDResult.set_ColWidth(intIndex, 2600)
 			End If
-			If Srtr_dl >= 2 Then
-				grdDResult.set_ColWidth(Srtr_dl, 1200)
+			If intIndex >= 2 Then
+				grdDResult.set_ColWidth(intIndex, 1200)
 			End If
-		Next Srtr_dl
+		Next intIndex
 		
 		'read from data file
 		With grdDResult
@@ -332,7 +332,7 @@ ErrorHandler:
 			' (1,1).
 			.ColSel = .Cols - 1
 			.RowSel = .Rows - 1
-			.Clip = strFmtProcClassifBuffer
+			.Clip = strGridText
 		End With
 		
 		Me.Text = l
