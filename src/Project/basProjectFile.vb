@@ -101,7 +101,7 @@ errHandl:
             '一覧ソート用配列
             Dim arrList(7) As String
             Dim listProjectList As New List(Of String())
-            Dim strKENSEKI As String
+            Dim strArea As String
 
 
             '例：
@@ -125,7 +125,7 @@ errHandl:
                 ' hold the model items.
                 ReplaceToSpace(arrRecord(4))
 
-                strKENSEKI = arrRecord(4)
+                strArea = arrRecord(4)
 
                 ' Each row has eight slots. Slots 0-5 are the record's header fields, and slots
                 ' 6-7 are the model items chosen by type.
@@ -133,7 +133,7 @@ errHandl:
 
                     If intPos = 6 Or intPos = 7 Then
 
-                        Select Case strKENSEKI
+                        Select Case strArea
 
                             Case "スクリュー単段", "スクリュー単機２段機"
 
