@@ -470,10 +470,10 @@ Partial Friend Class frmReCom
     Private Sub ChangeCboLoad()
 
         Dim sngRpm As Single
-        Dim intLoad As Single
+        Dim sngLoad As Single
 
         sngRpm = msngRpm
-        intLoad = mintLoad
+        sngLoad = mintLoad
 
         Dim i As Integer
 
@@ -483,7 +483,7 @@ Partial Friend Class frmReCom
                 ' rounds to nearest, ties to even, so "12.5" gives 12.
                 mintLoad = CShort(CSng(cboLoad.Text))
                 cboLoad.SelectedIndex = i
-                mintLoad = intLoad
+                mintLoad = sngLoad
                 cboLoad_SelectedIndexChanged_Event()
                 Exit For
             End If
