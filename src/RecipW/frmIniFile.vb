@@ -505,7 +505,7 @@ Load_error:
     End Sub
 
     Public Sub frmIniFile_Load_sFrmVisiSetting(ByRef FilePortNum As Short, ByRef strTitl As String, ByRef intCor2 As Short, ByRef flgOpt As Short, ByRef intCount As Short)
-        Dim intTmp As String
+        Dim strInitMode As String
         ' A second digit of 0 gives the compact settings-only layout, with its captions taken from
         ' the word file. Other values choose the layout from the first digit.
         If Mid(CStr(gintInitFile), 2, 1) = 0 Then
@@ -534,8 +534,8 @@ Load_error:
             MyBase.Width = 265
             MyBase.Height = 183
         Else
-            intTmp = Mid(CStr(gintInitFile), 1, 1)
-            If intTmp = "2" Then
+            strInitMode = Mid(CStr(gintInitFile), 1, 1)
+            If strInitMode = "2" Then
                 '操作設定の時
                 mnuFile.Visible = False
                 Me.Text = "操作設定"
@@ -556,7 +556,7 @@ Load_error:
                 MyBase.Width = 117
                 MyBase.Height = 187
             Else
-                If intTmp = "3" Then
+                If strInitMode = "3" Then
                     '操作、マニュアル設定の時
                     mnuFile.Visible = False
                     Me.Text = "操作、マニュアル設定"
