@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices
 Imports CalroLio.Project
 
 ''' <summary>
-''' Jobs of the launcher, Common and Project (issue 9) run through the program's own handlers: start,
+''' Jobs of the launcher, Common and Project run through the program's own handlers: start,
 ''' launcher buttons, project toolbar, Common dialogs and the progress window. Dialogs are answered
 ''' from a queued call, as a user would; the program's message flag keeps boxes from waiting.
 ''' </summary>
