@@ -3827,9 +3827,7 @@ Module basOutput
         Dim strNum As String
         strNum = ""
         For i = 1 To gintRepeat
-            Dim av As Object
-            av = gvarResNumeric(aintRows, i)
-            strNum = strNum & vbTab & CStr(av)
+            strNum = strNum & vbTab & CStr(gvarResNumeric(aintRows, i))
         Next
 
         strNum = CutFormatTab(strNum)
