@@ -430,7 +430,6 @@ Partial Friend Class frmComp
         End If
         Select Case (e.KeyCode)
             Case System.Windows.Forms.Keys.F1
-                Dim i181 As Short
 
                 ' Help topics: cycle 1 shows 30 when gstrFlgOldUDG is "N", and for "Y" shows 55
                 ' under FI or 33 otherwise. Cycle 2 shows 50. Cycle 3 and any other flag value
@@ -442,25 +441,20 @@ Partial Friend Class frmComp
                             Case "FI"
                                 Select Case (gstrFlgOldUDG)
                                     Case "N"
-                                        i181 = 30
-                                        MsgHelp(i181)
+                                        MsgHelp(30)
                                     Case "Y"
-                                        i181 = 55
-                                        MsgHelp(i181)
+                                        MsgHelp(55)
                                 End Select
                             Case Else
                                 Select Case (gstrFlgOldUDG)
                                     Case "N"
-                                        i181 = 30
-                                        MsgHelp(i181)
+                                        MsgHelp(30)
                                     Case "Y"
-                                        i181 = 33
-                                        MsgHelp(i181)
+                                        MsgHelp(33)
                                 End Select
                         End Select
                     Case 2
-                        i181 = 50
-                        MsgHelp(i181)
+                        MsgHelp(50)
                 End Select
 
             Case System.Windows.Forms.Keys.F5
@@ -489,31 +483,25 @@ Partial Friend Class frmComp
         End If
         ' A right-click shows the same help topics as F1.
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
-            Dim i183 As Short
             Select Case (gintCycle)
                 Case 1
                     If gstrUnitSystem = "FI" Then
                         Select Case (gstrFlgOldUDG)
                             Case "N"
-                                i183 = 30
-                                MsgHelp(i183)
+                                MsgHelp(30)
                             Case "Y"
-                                i183 = 55
-                                MsgHelp(i183)
+                                MsgHelp(55)
                         End Select
                     Else
                         Select Case (gstrFlgOldUDG)
                             Case "N"
-                                i183 = 30
-                                MsgHelp(i183)
+                                MsgHelp(30)
                             Case "Y"
-                                i183 = 33
-                                MsgHelp(i183)
+                                MsgHelp(33)
                         End Select
                     End If
                 Case 2
-                    i183 = 50
-                    MsgHelp(i183)
+                    MsgHelp(50)
             End Select
         End If
     End Sub
