@@ -383,7 +383,6 @@ Namespace SCREWW
         Public Sub CalcTcTe()
             Dim strFlgError As String
             Dim i As Short
-            Dim strFlgOCD As String
             Dim strFlgRangeAddNoPD As String
             Dim strFlgRangeAddNoPS As String
 
@@ -404,12 +403,11 @@ Namespace SCREWW
             strFlgError = "N"
             'Pdから求めるTcの答えが圧力性能範囲を超える場合に警告する
             Call gobjAppLimit.A_T_KK(gblnFlgProtIn, gstrSeri, gstrDiam, gstrRef, gstrLeng, strFlgError, gdblPd)
-            strFlgOCD = strFlgError
-            If strFlgOCD = "Y" Then
+            If strFlgError = "Y" Then
                 '圧力性能範囲を超える時
                 i = 20
                 Call MsgWarning(i)
-            ElseIf strFlgOCD = "RCharc" Then
+            ElseIf strFlgError = "RCharc" Then
                 '参考性能範囲を超える時
                 Select Case gintCycle
                     Case cCND, cCNH
@@ -436,12 +434,11 @@ Namespace SCREWW
             Call gobjAppLimit.A_K_KK(gblnFlgProtIn, gstrSeri, gstrDiam, gstrRef, gstrLeng, strFlgError, gdblPs, gstrFlgCutRatioH)
             ' Unlike the Pd check, the suction check also takes the high stage cut ratio flag. "Y"
             ' shows warning 21, and "RCharc" colours the Ps and Te boxes.
-            strFlgOCD = strFlgError
-            If strFlgOCD = "Y" Then
+            If strFlgError = "Y" Then
                 '圧力性能範囲を超える時
                 i = 21
                 Call MsgWarning(i)
-            ElseIf strFlgOCD = "RCharc" Then
+            ElseIf strFlgError = "RCharc" Then
                 '参考性能範囲を超える時
                 Select Case gintCycle
                     Case cCND, cCNH
