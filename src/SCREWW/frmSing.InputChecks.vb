@@ -40,7 +40,7 @@ Namespace SCREWW
             '------------------------------------------------------------------------------
 
             Dim dblZPres As Double
-            Dim PD As Double
+            Dim dblPe As Double
             Dim BlnFlg As Boolean
             Dim BlnFlg_Sc As Boolean
             Dim dblPs As Double
@@ -452,12 +452,12 @@ Namespace SCREWW
                 End Select
 
                 dblZPres = gobjRefrigerant.Zpres(gstrRef, gdblTc)
-                PD = gobjRefrigerant.Zpres(gstrRef, gdblTe)
+                dblPe = gobjRefrigerant.Zpres(gstrRef, gdblTe)
                 ' Discharge pressure adds the discharge drop to the Zpres value at Tc. Suction
                 ' pressure subtracts the suction drop from the Zpres value at Te. For example,
                 ' 0.30 - 0.02 gives Ps 0.28.
                 gdblPd = dblZPres + gdblDrPd
-                dblPs = PD - gdblDrPs
+                dblPs = dblPe - gdblDrPs
 
             Else
 
