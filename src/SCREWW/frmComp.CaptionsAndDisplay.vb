@@ -180,7 +180,7 @@ Partial Friend Class frmComp
         Dim bln As Boolean
         Dim strSData As String = String.Empty
         Dim intSTemp As Short
-        Dim dblDt As Double, dblEf As Double, dblIs As Double
+        Dim dblDt As Double, dblEf As Double, dblKappa As Double
         Dim pdblLoIpH As Double, pdblLoIp As Double
         ' At full load on both stages one run is enough, and its volumetric efficiencies are also
         ' kept as the full-load references gdblEv100 and gdblEv100L.
@@ -231,12 +231,12 @@ Partial Friend Class frmComp
         End If
 
         If gstrFlgEad = "YY" Then
-            dblIs = gobjRefrigerant.Akappa(gstrRef, gstrSeri)
+            dblKappa = gobjRefrigerant.Akappa(gstrRef, gstrSeri)
             With gobjThermo
-                gdblEadH = .AdiabaticEfficiency(dblIs, gdblPm, gdblPd, gdblVthH * gdblEVPH, gdblKwPH)
-                gdblEadL = .AdiabaticEfficiency(dblIs, gdblPs, gdblPm, gdblVthL * gdblEVPL, gdblKwPL)
-                dblEf = .AdiabaticCompression(dblIs, gdblPs, gdblPd, gdblVthL * gdblEVPL)
-                dblDt = .AdiabaticCompression(dblIs, gdblPm, gdblPd, gdblQvm)
+                gdblEadH = .AdiabaticEfficiency(dblKappa, gdblPm, gdblPd, gdblVthH * gdblEVPH, gdblKwPH)
+                gdblEadL = .AdiabaticEfficiency(dblKappa, gdblPs, gdblPm, gdblVthL * gdblEVPL, gdblKwPL)
+                dblEf = .AdiabaticCompression(dblKappa, gdblPs, gdblPd, gdblVthL * gdblEVPL)
+                dblDt = .AdiabaticCompression(dblKappa, gdblPm, gdblPd, gdblQvm)
                 ' Overall efficiency is the ideal power of the low-stage flow from Ps to Pd plus
                 ' gdblQvm from Pm to Pd, divided by the total shaft power of both stages. A zero
                 ' total gives Infinity or NaN, not an exception.
