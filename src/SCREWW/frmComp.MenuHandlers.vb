@@ -526,9 +526,9 @@ ErrCheck_Temp:
     Public Sub mnuKeisuu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuKeisuu.Click
         Cursor.Current = Cursors.WaitCursor
 
-        Dim Eq As frmOptionFactor = New frmOptionFactor()
+        Dim frm As frmOptionFactor = New frmOptionFactor()
 
-        Eq.ShowDialog()
+        frm.ShowDialog()
 
         lblEditionCaption(lblEdition)
         Refresh()

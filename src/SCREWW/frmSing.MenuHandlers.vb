@@ -187,8 +187,8 @@ Partial Friend Class frmSing
     Public Sub mnuKeisuu_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuKeisuu.Click
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
-		Dim pc As System.Windows.Forms.Form = New frmOptionFactor
-        Call pc.ShowDialog()
+		Dim frm As System.Windows.Forms.Form = New frmOptionFactor
+        Call frm.ShowDialog()
 
         Call lblEditionCaption(lblEdition)
         Call Refresh()
@@ -206,8 +206,8 @@ Partial Friend Class frmSing
 
 	Public Sub mnuOil_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOil.Click
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        Dim pc As System.Windows.Forms.Form = New frmOil
-        Call pc.ShowDialog()
+        Dim frm As System.Windows.Forms.Form = New frmOil
+        Call frm.ShowDialog()
 
         Call Refresh()
 
@@ -239,8 +239,8 @@ Partial Friend Class frmSing
 
 	Public Sub mnuOilCooler_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuOilCooler.Click
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
-        Dim pc As System.Windows.Forms.Form = New frmOilCooler
-        Call pc.ShowDialog()
+        Dim frm As System.Windows.Forms.Form = New frmOilCooler
+        Call frm.ShowDialog()
         Call Refresh()
         Call frmSingMainComputing()
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
