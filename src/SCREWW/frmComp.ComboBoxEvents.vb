@@ -454,13 +454,13 @@ L2:
         End If
     End Sub
     Private Sub cboShortcutRotor_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cboShortcutRotor_1.TextChanged, _cboShortcutRotor_0.TextChanged
-        Dim ea As Short = 0
+        Dim Index As Short = 0
         Dim ua As Short
 
         If eventSender Is _cboShortcutRotor_0 Then
-            ea = 0
+            Index = 0
         ElseIf eventSender Is _cboShortcutRotor_1 Then
-            ea = 1
+            Index = 1
         End If
 
         If mblnFlgCChange = False Then Exit Sub
@@ -479,15 +479,15 @@ L2:
 
     End Sub
     Private Sub cboShortcutRotor_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cboShortcutRotor_1.SelectedIndexChanged, _cboShortcutRotor_0.SelectedIndexChanged
-        Dim ea As Short
+        Dim Index As Short
         Dim ua As Short
         Dim cboTemp As New System.Windows.Forms.ComboBox
-        ea = 0
+        Index = 0
         If eventSender Is _cboShortcutRotor_0 Then
-            ea = 0
+            Index = 0
             cboTemp = _cboShortcutRotor_0
         ElseIf eventSender Is _cboShortcutRotor_1 Then
-            ea = 1
+            Index = 1
             cboTemp = _cboShortcutRotor_1
         End If
 
@@ -513,12 +513,12 @@ L2:
     End Sub
     Private Sub cboShortcutRotor_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles _cboShortcutRotor_1.KeyPress, _cboShortcutRotor_0.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        Dim ea As Short
-        ea = 0
+        Dim Index As Short
+        Index = 0
         If eventSender Is _cboShortcutRotor_0 Then
-            ea = 0
+            Index = 0
         ElseIf eventSender Is _cboShortcutRotor_1 Then
-            ea = 1
+            Index = 1
         End If
         If KeyAscii <> System.Windows.Forms.Keys.Enter Then
         Else
