@@ -228,7 +228,6 @@ L2:
 
     End Sub
     Private Sub cboRpmH_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboRpmH.TextChanged
-        Dim ua As Short
 
         Dim strDiam, strCut As String
 
@@ -266,7 +265,6 @@ L2:
         End Select
     End Sub
     Private Sub cboRpmH_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboRpmH.SelectedIndexChanged
-        Dim ua As Short
 
         If mblnFlgCChange = False Then Exit Sub
 
@@ -293,7 +291,6 @@ L2:
     Private Sub cboRpmH_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles cboRpmH.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
-        Dim ua As Short
         If KeyCode = System.Windows.Forms.Keys.F1 Then
             If gstrUnitSystem = "FI" Then
                 ' The padded value "LL    " must match exactly, including the trailing spaces. The
@@ -455,7 +452,6 @@ L2:
     End Sub
     Private Sub cboShortcutRotor_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cboShortcutRotor_1.TextChanged, _cboShortcutRotor_0.TextChanged
         Dim Index As Short = 0
-        Dim ua As Short
 
         If eventSender Is _cboShortcutRotor_0 Then
             Index = 0
@@ -480,7 +476,6 @@ L2:
     End Sub
     Private Sub cboShortcutRotor_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cboShortcutRotor_1.SelectedIndexChanged, _cboShortcutRotor_0.SelectedIndexChanged
         Dim Index As Short
-        Dim ua As Short
         Dim cboTemp As New System.Windows.Forms.ComboBox
         Index = 0
         If eventSender Is _cboShortcutRotor_0 Then
