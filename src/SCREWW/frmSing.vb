@@ -481,12 +481,12 @@ ErrHandler:
 		mblnFlgSChange = False
 		
 		'過冷却度
-		Dim dblTc As Double
+		Dim dblSc As Double
 		Dim strSc As String
 		strSc = cboSc.Text
-		dblTc = IndiUnitCh_dTemp(strSc, gdblSc)
+		dblSc = IndiUnitCh_dTemp(strSc, gdblSc)
 
-		txtSc.Text = RoundFormat(dblTc, strSc)
+		txtSc.Text = RoundFormat(dblSc, strSc)
 		
 		mblnFlgSChange = True
 		Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -510,12 +510,12 @@ ErrHandler:
 		mblnFlgSChange = False
 		
 		'過冷却度
-		Dim dblTc As Double
+		Dim dblScm As Double
 		Dim strScm As String
 		strScm = cboScm.Text
-		dblTc = IndiUnitCh_dTemp(strScm, gdblScm)
+		dblScm = IndiUnitCh_dTemp(strScm, gdblScm)
 
-		txtScm.Text = RoundFormat(dblTc, strScm)
+		txtScm.Text = RoundFormat(dblScm, strScm)
 		
 		mblnFlgSChange = True
 		Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -539,12 +539,12 @@ ErrHandler:
 		mblnFlgSChange = False
 		
 		'過熱度
-		Dim dblTc As Double
+		Dim dblSh As Double
 		Dim strSh As String
 		strSh = cboSh.Text
-		dblTc = IndiUnitCh_dTemp(strSh, gdblSh)
+		dblSh = IndiUnitCh_dTemp(strSh, gdblSh)
 
-		txtSh.Text = RoundFormat(dblTc, strSh)
+		txtSh.Text = RoundFormat(dblSh, strSh)
 		
 		mblnFlgSChange = True
 		Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -567,12 +567,12 @@ ErrHandler:
 		
 		mblnFlgSChange = False
 		
-		Dim dblTc As Double '過熱度
+		Dim dblShm As Double '過熱度
 		Dim strShm As String
 		strShm = cboShm.Text
-		dblTc = IndiUnitCh_dTemp(strShm, gdblShm)
+		dblShm = IndiUnitCh_dTemp(strShm, gdblShm)
 		
-		txtShm.Text = RoundFormat(dblTc, strShm)
+		txtShm.Text = RoundFormat(dblShm, strShm)
 		
 		mblnFlgSChange = True
 		Cursor.Current = System.Windows.Forms.Cursors.Default
