@@ -151,7 +151,7 @@ Partial Friend Class frmSing
 		' Keeps the refrigerant in use before this change.
 		mstrRefMemo = gstrRef
 		gstrRef = cboRef.Text
-		Dim strX As String
+		Dim strProtect As String
 		Dim objOilCooler As frmOilCooler
 		intIdx = 0
 		
@@ -192,9 +192,9 @@ NoRefProp:
 			cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, 1)
 		End If
 MySkip: 
-		strX = ProtectRefrigerant(gstrRef)
+		strProtect = ProtectRefrigerant(gstrRef)
 		
-		Select Case strX
+		Select Case strProtect
 			Case "Y" 'Not Authorizd
 				Call MsgWarning(23)
 				' Refrigerants the edition does not allow are put back to the initial one, and the
@@ -204,7 +204,7 @@ MySkip:
 				
 				'R125 Add 2017.8.27
 			Case "R", "RI"
-				If strX = "RI" Then
+				If strProtect = "RI" Then
 					Call MsgWarning(36)
 					'SELv-JW油冷却の条件設定画面で「R125仕様検討可能」を表示するため
 					If gstrFlgOCA = "Y" Then
