@@ -403,7 +403,7 @@ ErrorBranch:
         Dim dblEad As Double, dblIsothermal As Double 'Adiabatic Compression
         Dim dblPI As Double
         Dim dblVI As Double
-        Dim ds As Double
+        Dim dblQvI As Double
 
         Dim TempSeri As String, T_model As String
 
@@ -432,8 +432,8 @@ ErrorBranch:
                     ' volume at dblPI and the temperature Ztemp gives for it.
                     dblPI = gdblPs * (1.15 ^ dblKappa)
                     dblVI = gobjRefrigerant.Zsvol(gstrRef, gobjRefrigerant.Ztemp(gstrRef, dblPI), dblPI)
-                    ds = gdblGa * dblVI
-                    dblIsothermal = dblIsothermal + .AdiabaticCompression(dblKappa, dblPI, gdblPd, ds)
+                    dblQvI = gdblGa * dblVI
+                    dblIsothermal = dblIsothermal + .AdiabaticCompression(dblKappa, dblPI, gdblPd, dblQvI)
                 Else
                     dblIsothermal = dblIsothermal + 0
                 End If
@@ -458,8 +458,8 @@ ErrorBranch:
                     dblKappa = gobjRefrigerant.Akappa(gstrRef, gstrSeri)
                     dblPI = gdblPs * (1.15 ^ dblKappa)
                     dblVI = gobjRefrigerant.Zsvol(gstrRef, gobjRefrigerant.Ztemp(gstrRef, dblPI), dblPI)
-                    ds = gdblGa * dblVI
-                    dblIsothermal = dblIsothermal + .IsothermalCompression(dblPI, gdblPd, ds)
+                    dblQvI = gdblGa * dblVI
+                    dblIsothermal = dblIsothermal + .IsothermalCompression(dblPI, gdblPd, dblQvI)
                 Else
                     dblIsothermal = dblIsothermal + 0
                 End If
