@@ -118,13 +118,13 @@ Module basRound
                 End If
 
             Case "kW", "HP", "PS", "kgfm"
-                Dim dbl As Double
-                dbl = Math.Abs(adblNum)
-                If dbl < 100 Then
+                Dim dblPower As Double
+                dblPower = Math.Abs(adblNum)
+                If dblPower < 100 Then
                     intKeta = 3
                     dblDistinct = 1
                     intPoint = 2
-                ElseIf dbl < 1000 Then
+                ElseIf dblPower < 1000 Then
                     intKeta = 4
                     dblDistinct = 10
                     intPoint = 2
