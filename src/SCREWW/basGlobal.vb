@@ -495,7 +495,6 @@ Module basGlobal
         RefpropReady = 30
         DefpropReady = 31
     End Enum
-    Public Const vbKeyTab As Short = 9
     Public gintSMnuUnit As Short
     'Sktnoi0.4
     '作動条件（標準）

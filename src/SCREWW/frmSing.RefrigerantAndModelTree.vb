@@ -170,7 +170,7 @@ ErrorBranch:
         gstrRef = InitializeRef()
         cboRef.Items.Clear()
 
-        Dim strCboTemp() As String = gobjRefrigerant.ZList_Refprop().Split(Chr(vbKeyTab))
+        Dim strCboTemp() As String = gobjRefrigerant.ZList_Refprop().Split(ControlChars.Tab)
         For i As Integer = 0 To strCboTemp.Length - 1
             ' Splitting on tabs can yield empty entries, for example from a trailing tab, and
             ' these are skipped.
@@ -214,7 +214,7 @@ ErrorBranch:
         gstrRef = InitializeRef()
         cboRef.Items.Clear()
         With gobjRefrigerant
-            Dim strCboTemp() As String = gobjRefrigerant.ZList().Split(Chr(vbKeyTab))
+            Dim strCboTemp() As String = gobjRefrigerant.ZList().Split(ControlChars.Tab)
             For i As Integer = 0 To strCboTemp.Length - 1
                 If strCboTemp(i) = String.Empty Then
 
@@ -244,7 +244,7 @@ ErrorBranch:
                 mnuRef.Checked = True
                 cboRef.Items.Clear()
                 With gobjRefrigerant
-                    Dim strCboTemp() As String = gobjRefrigerant.ZList().Split(Chr(vbKeyTab))
+                    Dim strCboTemp() As String = gobjRefrigerant.ZList().Split(ControlChars.Tab)
                     For i As Integer = 0 To strCboTemp.Length - 1
                         If strCboTemp(i) = String.Empty Then
 
