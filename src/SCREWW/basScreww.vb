@@ -1091,7 +1091,7 @@ Namespace SCREWW
             For i = 1 To strListCount
                 Call aobjCbo.Items.Add(EntryRef(i))
             Next
-            aobjCbo.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            aobjCbo.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
 
             'オイル音速　2006/01/18(R)
             gdblSHoil = -1

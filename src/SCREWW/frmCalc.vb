@@ -256,14 +256,14 @@ Friend Class frmCalc
 		' When this changes the selected index, cboTc_SelectedIndexChanged runs and ends by
 		' setting mblnFlgCalChange to True. From here on the guard is already on, so the text
 		' writes below raise the TextChanged handlers.
-		cboTc.SelectedIndex = basDelegation.GetComboBoxListIndex(basUnit.UnitItem_Temp(), 3)
+		cboTc.SelectedIndex = basDelegation.GetComboBoxListIndex(basUnit.UnitItem_Temp(), enmTemp)
 		
 		Call CalroLio.Common.basUnit.UnitEntry_Temp(0, strUnitText)
 		For shtCounter = 1 To strUnitText
 			Call CalroLio.Common.basUnit.UnitEntry_Temp(shtCounter, strUnitText)
 			cboTe.Items.Add((strUnitText))
 		Next shtCounter
-		cboTe.SelectedIndex = basDelegation.GetComboBoxListIndex(basUnit.UnitItem_Temp(), 3)
+		cboTe.SelectedIndex = basDelegation.GetComboBoxListIndex(basUnit.UnitItem_Temp(), enmTemp)
 		
 		'Check of protecting
 		If mblnFlgRedTcMax Then txtTcMax.ForeColor = System.Drawing.Color.Red

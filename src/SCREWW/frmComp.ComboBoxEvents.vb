@@ -136,7 +136,7 @@ L0:
             ' When the index changes, setting SelectedIndex raises this handler again, so the
             ' default refrigerant is fully processed and recomputed in a nested call. This call
             ' then carries on with the gstrRef that nested call set.
-            Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
         End If
 L1:
         strProtect = ProtectRefrigerant(gstrRef)
@@ -146,7 +146,7 @@ L1:
                 ' Same re-entry as above. The nested call applies the default refrigerant's
                 ' protection code and may set gblnFlgRefRef itself before the False below is
                 ' written.
-                Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                 gblnFlgRefRef = False
             Case "R", "RI"
                 If strProtect = "RI" Then MsgWarning(36)

@@ -184,7 +184,7 @@ Partial Friend Class frmComp
 		Next 
 		' On an empty list SelectedIndex accepts only -1, so any other index from
 		' GetComboBoxListIndex throws.
-		cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, 1)
+		cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, enmRef)
 		'Tc
 		intCont = 0
 		' The count comes back through strKey, so this relies on UnitEntry_Temp writing it there;
@@ -197,7 +197,7 @@ Partial Friend Class frmComp
 		Next 
 		' Tc, Te, Sh, Sc, Shm and Scm all use the same temperature unit entries and the same saved
 		' selection.
-		cboTc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, 3)
+		cboTc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 		'Pd
 		intCont = 0
         UnitEntry_Pres(intCont, strKey)
@@ -206,7 +206,7 @@ Partial Friend Class frmComp
             UnitEntry_Pres(intCont, strEntry)
 			cboPd.Items.Add(strEntry)
 		Next 
-		cboPd.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres, 4)
+		cboPd.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres, enmPres)
 		'Te
 		intCont = 0
 		UnitEntry_Temp(intCont, strKey)
@@ -215,7 +215,7 @@ Partial Friend Class frmComp
 			UnitEntry_Temp(intCont, strEntry)
 			cboTe.Items.Add(strEntry)
 		Next 
-		cboTe.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, 3)
+		cboTe.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 		'Ps
 		intCont = 0
 		UnitEntry_Pres(intCont, strKey)
@@ -224,7 +224,7 @@ Partial Friend Class frmComp
 			UnitEntry_Pres(intCont, strEntry)
 			cboPs.Items.Add(strEntry)
 		Next 
-		cboPs.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres, 4)
+		cboPs.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres, enmPres)
 		'Sh
 		intCont = 0
 		UnitEntry_Temp(intCont, strKey)
@@ -233,7 +233,7 @@ Partial Friend Class frmComp
 			UnitEntry_Temp(intCont, strEntry)
 			cboSh.Items.Add(strEntry)
 		Next 
-		cboSh.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, 3)
+		cboSh.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 		'Sc
 		intCont = 0
 		UnitEntry_Temp(intCont, strKey)
@@ -242,7 +242,7 @@ Partial Friend Class frmComp
 			UnitEntry_Temp(intCont, strEntry)
 			cboSc.Items.Add(strEntry)
 		Next 
-		cboSc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, 3)
+		cboSc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 		'Shm
 		intCont = 0
 		UnitEntry_Temp(intCont, strKey)
@@ -251,7 +251,7 @@ Partial Friend Class frmComp
 			UnitEntry_Temp(intCont, strEntry)
 			cboShm.Items.Add(strEntry)
 		Next 
-		cboShm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, 3)
+		cboShm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 		'Scm
 		intCont = 0
 		UnitEntry_Temp(intCont, strKey)
@@ -260,7 +260,7 @@ Partial Friend Class frmComp
 			UnitEntry_Temp(intCont, strEntry)
 			cboScm.Items.Add(strEntry)
 		Next 
-		cboScm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, 3)
+		cboScm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 		'Rating temperature
 		intCont = 0
 		UnitEntry_Heat(intCont, strKey)
@@ -269,7 +269,7 @@ Partial Friend Class frmComp
 			UnitEntry_Heat(intCont, strEntry)
 			cboRT.Items.Add(strEntry)
 		Next 
-		cboRT.SelectedIndex = GetComboBoxListIndex(UnitItem_Heat, 5)
+		cboRT.SelectedIndex = GetComboBoxListIndex(UnitItem_Heat, enmHeat)
 		'Power
 		intCont = 0
 		UnitEntry_Power(intCont, strKey)
@@ -278,7 +278,7 @@ Partial Friend Class frmComp
 			UnitEntry_Power(intCont, strEntry)
 			cboKW.Items.Add(strEntry)
 		Next 
-		cboKW.SelectedIndex = GetComboBoxListIndex(UnitItem_Power, 6)
+		cboKW.SelectedIndex = GetComboBoxListIndex(UnitItem_Power, enmPower)
 		
 		'Shortcut rotor
 		intCont = 0
@@ -287,7 +287,7 @@ Partial Friend Class frmComp
 		For intCont = 1 To iOpt Step 1
 			_cboShortcutRotor_0.Items.Add(EntryShortcut(intCont))
 		Next 
-		_cboShortcutRotor_0.SelectedIndex = GetComboBoxListIndex(InitializeShortcut, 2)
+		_cboShortcutRotor_0.SelectedIndex = GetComboBoxListIndex(InitializeShortcut, enmSh)
 		
 		' The second shortcut list is filled from the same entries and starts with the same
 		' selection as the first.
@@ -297,7 +297,7 @@ Partial Friend Class frmComp
 		For intCont = 1 To iOpt Step 1
 			_cboShortcutRotor_1.Items.Add(EntryShortcut(intCont))
 		Next 
-		_cboShortcutRotor_1.SelectedIndex = GetComboBoxListIndex(InitializeShortcut, 2)
+		_cboShortcutRotor_1.SelectedIndex = GetComboBoxListIndex(InitializeShortcut, enmSh)
 		
 		'LSC menu
 		If gstrFlgLsc = "Y" Then mnuLsc.Checked = True

@@ -41,7 +41,7 @@ Partial Friend Class frmComp
                         Call MsgWarning(76)
                         mstrRefMemo = strRefSave
                         mblnFlgCLoad = True
-                        Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                        Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                         mblnFlgCLoad = False
                         ' After a forced refrigerant reset, strDiam is made equal to the current
                         ' diameter. The diameter reset at 76 then does not fire, and only the
@@ -267,7 +267,7 @@ Partial Friend Class frmComp
                         Me.Refresh()
                         mstrRefMemo = strRefSave
                         mblnFlgCLoad = True
-                        Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                        Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                         mblnFlgCLoad = False
                     End If
                     ' Set10S11SMotor must receive the memos before mstrRefMemo is overwritten with
@@ -294,7 +294,7 @@ Partial Friend Class frmComp
                             Me.Refresh()
                             mstrRefMemo = strRefSave
                             mblnFlgCLoad = True
-                            Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                            Me.cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                             mblnFlgCLoad = False
                         End If
                     End If

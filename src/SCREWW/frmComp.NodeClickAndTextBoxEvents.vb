@@ -647,7 +647,7 @@ EventExitSub:
                     If aryZList(i) = String.Empty Then Continue For
                     cboRef.Items.Add(aryZList(i))
                 Next
-                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, 1)
+                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, enmRef)
             End With
 
             ' Cyan marks library mode. It is set back to White when the library is turned off.

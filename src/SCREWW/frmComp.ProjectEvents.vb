@@ -49,7 +49,7 @@ Partial Friend Class frmComp
 
             ' SelectedIndex is set only when the list is not empty.
             If cboRef.Items.Count > 0 Then
-                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
             End If
             ' gdblSHoil and gdblDoil are reset to -1 before they are passed to InitializePropOil
             ' with the new gstrRef.
@@ -76,7 +76,7 @@ Partial Friend Class frmComp
                 cboRef.Items.Add(strRecord(i))
 
             Next
-            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
             rc = Nothing
             cboRef.BackColor = Color.Cyan
 

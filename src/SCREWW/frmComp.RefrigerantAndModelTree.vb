@@ -295,7 +295,7 @@ Restore_DME:
         ' from InitializeRef.
         If dblTemp <= 0 Then
             Me.Refresh()
-            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
         End If
 
 ChangeRef:
@@ -304,7 +304,7 @@ ChangeRef:
         strTemp = ProtectRefrigerant(gstrRef)
         Select Case strTemp
             Case "Y"
-                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                 gblnFlgRefRef = False
             Case "R", "RI"
                 gblnFlgRefRef = True
@@ -395,7 +395,7 @@ Err_DME:                                                                    'Add
                     cboRef.Items.Add(aryList(i))
                 End If
             Next i
-            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
         End With
         ' A cyan background marks that the REFPROP list is shown.
         cboRef.BackColor = Color.Cyan
@@ -438,7 +438,7 @@ Err_DME:                                                                    'Add
         Next i
         ' The REFPROP list can come back empty, and then no selection is made.
         If 0 < cboRef.Items.Count Then
-            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
         End If
         gdblSHoil = -1                                                      '20001121
         gdblDoil = -1                                                       '20001121

@@ -275,11 +275,11 @@ Friend Class frmOil
                 ' The unit combos are reset to the default units before the snapshot below is
                 ' taken. Each index change rewrites its box from the stored value, so the saved
                 ' numbers are in default units.
-                cboToil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Temp, 3)
-                cboPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, 4)
-                cbodPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, 4)
-                _cboProp_0.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_SpecificHeat, 7)
-                _cboProp_1.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Density, 8)
+                cboToil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Temp, enmTemp)
+                cboPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, enmPres)
+                cbodPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, enmPres)
+                _cboProp_0.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_SpecificHeat, enmSpecificHeat)
+                _cboProp_1.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Density, enmDensity)
 
                 '*************************　ADD　START　Visual Basic バージョンアップ　*************************
                 gdblTxtToilTemp = CDbl(txtToil.Text)  '温度
@@ -445,7 +445,7 @@ Friend Class frmOil
             Call CalroLio.Common.basUnit.UnitEntry_Temp(intCount, strTemp)
             cboToil.Items.Add(strTemp)
         Next
-        cboToil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Temp, 3)
+        cboToil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Temp, enmTemp)
         strUCom = UnitItem_Temp()
         dblToilII = CalroLio.Common.basUnit.IndiUnitCh_Temp(strUCom, gdblToil)
         txtToil.Text = RoundFormat(dblToilII, strUCom)
@@ -459,7 +459,7 @@ Friend Class frmOil
             Call CalroLio.Common.basUnit.UnitEntry_Pres(intCount, strTemp)
             cboPoil.Items.Add(strTemp)
         Next
-        cboPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, 4)
+        cboPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, enmPres)
         strUCom = UnitItem_Pres()
         dblPoilII = CalroLio.Common.basUnit.IndiUnitCh_Pres(strUCom, gdblPoil)
         txtPoil.Text = RoundFormat(dblPoilII, strUCom)
@@ -471,7 +471,7 @@ Friend Class frmOil
             Call CalroLio.Common.basUnit.UnitEntry_Pres(intCount, strTemp)
             cbodPoil.Items.Add(strTemp)
         Next
-        cbodPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, 4)
+        cbodPoil.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Pres, enmPres)
         strUCom = UnitItem_Pres()
         dbldPoilII = CalroLio.Common.basUnit.IndiUnitCh_Pres(strUCom, gdbldPoil)
         txtdPoil.Text = RoundFormat(dbldPoilII, strUCom)
@@ -483,7 +483,7 @@ Friend Class frmOil
             Call CalroLio.Common.basUnit.UnitEntry_SpecificHeat(intCount, strTemp)
             _cboProp_0.Items.Add(strTemp)
         Next
-        _cboProp_0.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_SpecificHeat, 7)
+        _cboProp_0.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_SpecificHeat, enmSpecificHeat)
         strUCom = UnitItem_SpecificHeat()
         dblSHoilII = CalroLio.Common.basUnit.IndiUnitCh_SpecificHeat(strUCom, gdblSHoil)
         _txtProp_0.Text = RoundFormat(dblSHoilII, strUCom)
@@ -495,7 +495,7 @@ Friend Class frmOil
             Call CalroLio.Common.basUnit.UnitEntry_Density(intCount, strTemp)
             _cboProp_1.Items.Add(strTemp)
         Next
-        _cboProp_1.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Density, 8)
+        _cboProp_1.SelectedIndex = basDelegation.GetComboBoxListIndex(UnitItem_Density, enmDensity)
         strUCom = UnitItem_Density()
         dblDoilII = CalroLio.Common.basUnit.IndiUnitCh_Density(strUCom, gdblDoil)
         _txtProp_1.Text = RoundFormat(dblDoilII, strUCom)

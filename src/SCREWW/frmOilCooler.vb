@@ -245,7 +245,7 @@ Friend Class frmOilCooler
                     cboShh.Items.Add(strREF)
                 Next Index
                 ' This assignment raises SelectedIndexChanged.
-                cboShh.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, (3))
+                cboShh.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp, enmTemp)
 
                 'CO2
                 If gstrRef = "CO2" Then

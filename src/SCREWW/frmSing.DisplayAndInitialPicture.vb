@@ -170,7 +170,7 @@ Partial Friend Class frmSing
             For shtI = 1 To CShort(strENTRY)
                 .cboRef.Items.Add(EntryRef(shtI))
             Next
-            .cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            .cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
         End With
 
         '=== Item of rotation speed
@@ -189,14 +189,14 @@ Partial Friend Class frmSing
             UnitEntry_Temp(shtI, strENTRY)
             cboTc.Items.Add(strENTRY)
         Next
-        cboTc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), 3)
+        cboTc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), enmTemp)
         '=== Item of Pd
         UnitEntry_Pres(0, strENTRY)
         For shtI = 1 To CShort(strENTRY)
             UnitEntry_Pres(shtI, strENTRY)
             cboPd.Items.Add(strENTRY)
         Next
-        cboPd.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres(), 4)
+        cboPd.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres(), enmPres)
 
         '=== Item of Te
         UnitEntry_Temp(0, strENTRY)
@@ -204,7 +204,7 @@ Partial Friend Class frmSing
             UnitEntry_Temp(shtI, strENTRY)
             cboTe.Items.Add(strENTRY)
         Next
-        cboTe.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), 3)
+        cboTe.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), enmTemp)
 
         '=== Item of Ps
         UnitEntry_Pres(0, strENTRY)
@@ -212,7 +212,7 @@ Partial Friend Class frmSing
             UnitEntry_Pres(shtI, strENTRY)
             cboPs.Items.Add(strENTRY)
         Next
-        cboPs.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres(), 4)
+        cboPs.SelectedIndex = GetComboBoxListIndex(UnitItem_Pres(), enmPres)
 
         '=== Item of Sh
         UnitEntry_Temp(0, strENTRY)
@@ -220,7 +220,7 @@ Partial Friend Class frmSing
             UnitEntry_Temp(shtI, strENTRY)
             cboSh.Items.Add(strENTRY)
         Next
-        cboSh.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), 3)
+        cboSh.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), enmTemp)
 
         '=== Item of Sc
         UnitEntry_Temp(0, strENTRY)
@@ -228,7 +228,7 @@ Partial Friend Class frmSing
             UnitEntry_Temp(shtI, strENTRY)
             cboSc.Items.Add(strENTRY)
         Next
-        cboSc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), 3)
+        cboSc.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), enmTemp)
 
         '=== Item of Shm
         UnitEntry_Temp(0, strENTRY)
@@ -236,7 +236,7 @@ Partial Friend Class frmSing
             UnitEntry_Temp(shtI, strENTRY)
             cboShm.Items.Add(strENTRY)
         Next
-        cboShm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), 3)
+        cboShm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), enmTemp)
 
         '=== Item of Scm
         UnitEntry_Temp(0, strENTRY)
@@ -244,7 +244,7 @@ Partial Friend Class frmSing
             UnitEntry_Temp(shtI, strENTRY)
             cboScm.Items.Add(strENTRY)
         Next
-        cboScm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), 3)
+        cboScm.SelectedIndex = GetComboBoxListIndex(UnitItem_Temp(), enmTemp)
 
         '=== Item of Rt
         UnitEntry_Heat(0, strENTRY)
@@ -252,7 +252,7 @@ Partial Friend Class frmSing
             UnitEntry_Heat(shtI, strENTRY)
             cboRT.Items.Add(strENTRY)
         Next
-        cboRT.SelectedIndex = GetComboBoxListIndex(UnitItem_Heat(), 5)
+        cboRT.SelectedIndex = GetComboBoxListIndex(UnitItem_Heat(), enmHeat)
 
         '=== Item of Power
         UnitEntry_Power(0, strENTRY)
@@ -260,7 +260,7 @@ Partial Friend Class frmSing
             UnitEntry_Power(shtI, strENTRY)
             cboKW.Items.Add(strENTRY)
         Next
-        cboKW.SelectedIndex = GetComboBoxListIndex(UnitItem_Power(), 6)
+        cboKW.SelectedIndex = GetComboBoxListIndex(UnitItem_Power(), enmPower)
 
         '=== Item of Shortcut Rotor
         cboShortcutRotor.Items.Clear()

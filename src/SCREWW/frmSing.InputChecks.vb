@@ -81,7 +81,7 @@ Namespace SCREWW
                     ' reads the flag during the change therefore sees a load in progress, not user
                     ' input.
                     mblnFlgSLoad = True
-                    cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                    cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                     mblnFlgSLoad = False
                 End If
 
@@ -112,7 +112,7 @@ Namespace SCREWW
                             Call MsgWarning(23)
                             mstrRefMemo = strrefmemo
                             mblnFlgSLoad = True
-                            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                             mblnFlgSLoad = False
                         Else
                             Call MsgWarning(92)
@@ -121,7 +121,7 @@ Namespace SCREWW
                         Call MsgWarning(23)
                         mstrRefMemo = strrefmemo
                         mblnFlgSLoad = True
-                        cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                        cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                         mblnFlgSLoad = False
                     End If
 

@@ -439,7 +439,7 @@ Partial Friend Class frmSing
                 Next
 				' InitializeRef is called a second time here to pick the list entry, separately
 				' from the value stored in gstrRef above.
-				cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+				cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
 			End With
 
 			' Cyan marks the REFPROP list, and white is restored when it is turned off.

@@ -50,13 +50,13 @@ ErrorResume:
             ' moves the selection back to the default refrigerant.
             If dblCheckRefrigerantFiles <= 0 Then
                 Me.Refresh()
-                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
             End If
         End If
         strProtect = ProtectRefrigerant(gstrRef)
         Select Case strProtect
             Case "Y"
-                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                 gblnFlgRefRef = False
             Case "R", "RI"
                 ' For "RI" with gstrFlgOCA "Y", gstrFlgOCW becomes "YR" and the oil cooler dialog
@@ -181,7 +181,7 @@ ErrorBranch:
             End If
         Next
         ' The selection is set only when the list has entries.
-        If cboRef.Items.Count > 0 Then cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+        If cboRef.Items.Count > 0 Then cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
 
         gdblSHoil = -1
         gdblDoil = -1
@@ -222,7 +222,7 @@ ErrorBranch:
                     cboRef.Items.Add(strCboTemp(i))
                 End If
             Next
-            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+            cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
         End With
         cboRef.BackColor = System.Drawing.Color.Cyan
         gdblSHoil = -1

@@ -705,7 +705,7 @@ EventExitSub:
 
 
                 If cboRef.Items.Count > 0 Then
-                    cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                    cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
                 End If
 
                 gdblSHoil = -1
@@ -736,7 +736,7 @@ EventExitSub:
                         cboRef.Items.Add(aryList(i))
                     End If
                 Next
-                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), 1)
+                cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef(), enmRef)
 
 
                 cboRef.BackColor = Color.Cyan

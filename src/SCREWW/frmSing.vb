@@ -189,7 +189,7 @@ NoRefProp:
 			' Setting SelectedIndex to a different item raises this handler again with the initial
 			' refrigerant. It overwrites gstrRef and mstrRefMemo a second time before this call
 			' goes on.
-			cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, 1)
+			cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, enmRef)
 		End If
 MySkip: 
 		strProtect = ProtectRefrigerant(gstrRef)
@@ -199,7 +199,7 @@ MySkip:
 				Call MsgWarning(23)
 				' Refrigerants the edition does not allow are put back to the initial one, and the
 				' restricted flag is cleared.
-				cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, 1)
+				cboRef.SelectedIndex = GetComboBoxListIndex(InitializeRef, enmRef)
 				gblnFlgRefRef = False
 				
 				'R125 Add 2017.8.27
