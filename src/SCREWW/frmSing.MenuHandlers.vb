@@ -451,7 +451,7 @@ Partial Friend Class frmSing
             ' Oil properties are chosen after gstrRef is replaced above, so they follow the new
             ' refrigerant. Both outputs start at -1, as in mnuENA_Click.
             InitializePropOil(gstrRef, gstrFlgOil, gintFlgPN46, gdblSHoil, gdblDoil)
-			Call MsgNote(30)
+			Call MsgNote(MsgStock.RefpropReady)
 
         ElseIf mnuRefprop.Checked = True Then
             With gobjRefrigerant
@@ -470,7 +470,7 @@ Partial Friend Class frmSing
             chkElectromizer.Enabled = True
 
             mnuSL.Enabled = True
-            Call MsgNote(31)
+            Call MsgNote(MsgStock.DefpropReady)
 
             Call NullRefClear(mnuRefprop, cboRef)
             cboRef.BackColor = System.Drawing.Color.White
