@@ -42,7 +42,7 @@ Friend Class frmRefpropVer
 
         Cursor.Current = Cursors.WaitCursor
 
-        Dim va(3) As Boolean
+        Dim blnFlgRefprop(3) As Boolean
 
         FormCenter(Me)
         Me.Text = WordCaption((145))
@@ -57,24 +57,24 @@ Friend Class frmRefpropVer
         Call ControlFontStyle(_optRefVer_2)
         Call ChangeFontStyle(Me)
 
-        Call RefpropInfo(va(0), va(1), va(2), va(3)) ' 2006/12/15
+        Call RefpropInfo(blnFlgRefprop(0), blnFlgRefprop(1), blnFlgRefprop(2), blnFlgRefprop(3)) ' 2006/12/15
 
         ' Versions not installed are hidden so they cannot be chosen.
-        If va(1) = False Then    '601
+        If blnFlgRefprop(1) = False Then    '601
             _optRefVer_0.Visible = False
         End If
-        If va(2) = False Then    '700
+        If blnFlgRefprop(2) = False Then    '700
             _optRefVer_1.Visible = False
         End If
-        If va(3) = False Then    '800
+        If blnFlgRefprop(3) = False Then    '800
             _optRefVer_2.Visible = False
         End If
 
         ' Checking one option unchecks the others, so with this order the highest installed
         ' version ends up selected, and its CheckedChanged sets RefVerNo.
-        If va(1) = True Then _optRefVer_0.Checked = True
-        If va(2) = True Then _optRefVer_1.Checked = True
-        If va(3) = True Then _optRefVer_2.Checked = True
+        If blnFlgRefprop(1) = True Then _optRefVer_0.Checked = True
+        If blnFlgRefprop(2) = True Then _optRefVer_1.Checked = True
+        If blnFlgRefprop(3) = True Then _optRefVer_2.Checked = True
 
         Cursor.Current = Cursors.Default
     End Sub
