@@ -347,7 +347,7 @@ Friend Class frmSuperHeat
         ' overwrite mdblShIn.
         If Not mblnFlgShChange Then Exit Sub
 
-        On Error GoTo Probe
+        On Error GoTo txtSh_Err
 
         txtSh.BackColor = System.Drawing.Color.White
         _cmdSh_0.Enabled = True
@@ -359,11 +359,11 @@ Friend Class frmSuperHeat
         End If
 
         strUnit = _lblSh_2.Text
-        ' A text that CDbl cannot parse jumps to Probe; Resume Next then lands on Exit Sub, so
+        ' A text that CDbl cannot parse jumps to txtSh_Err; Resume Next then lands on Exit Sub, so
         ' mdblShIn keeps the last value that parsed.
         mdblShIn = CalcUnitCh_dTemp(strUnit, CDbl(txtSh.Text))
         Exit Sub
-Probe:
+txtSh_Err:
         txtSh.BackColor = System.Drawing.Color.Red
         _cmdSh_0.Enabled = False
 
