@@ -1105,14 +1105,14 @@ Namespace SCREWW
         ''' gdblSh into gdblShIn, and a negative superheat changes nothing.
         ''' </summary>
         Public Sub NullSh(ByRef aobjMnu As System.Windows.Forms.ToolStripMenuItem)
-            Dim strFlgOCD As String
+            Dim strFlgErr As String
 
             'オプション "吸入過熱度制御" 2011/02/18(リキッドインジェクション=Y)
-            strFlgOCD = ""
+            strFlgErr = ""
             If gstrFlgLgc = "Y" And aobjMnu.Enabled = True Then
                 Select Case gdblSh
                     Case Is > 0
-                        Call ProtectShInlet(gdblSh, strFlgOCD, gdblShIn)
+                        Call ProtectShInlet(gdblSh, strFlgErr, gdblShIn)
                     Case 0
                         gstrFlgLgc = "N"
                         gdblShIn = gdblSh
