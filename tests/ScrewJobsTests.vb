@@ -46,18 +46,16 @@ Public Class ScrewJobsTests
         End Sub
 
         Private Sub tmr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmr.Tick
-            ' 既定インスタンスのダイアログは閉じても捨てられず、次にまた開く
-            done.RemoveWhere(Function(f) Not f.Visible)
             For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If Not frm.Visible OrElse done.Contains(frm) Then Continue For
                 Dim strName As String = If(frm.Name = "", frm.GetType().Name, frm.Name)
                 If strName = "MessageBoxForm" Then
                     ' 最初のボタン (OK / はい) で答える
-                    done.Add(frm)
+                    Mark(frm)
                     Shown.Add(CStr(Field(frm, "msgbox_text")))
                     CType(Field(frm, "buttons"), Button())(0).PerformClick()
                 ElseIf answers.ContainsKey(strName) Then
-                    done.Add(frm)
+                    Mark(frm)
                     Shown.Add(strName)
                     Dim act As Action(Of Form) = answers(strName)
                     ' タイマーの外 (画面のメッセージ) で答える: 答えが開く次のダイアログもタイマーが見る
@@ -71,6 +69,19 @@ Public Class ScrewJobsTests
                                     End Sub)
                 End If
             Next
+        End Sub
+
+        ' 既定インスタンスのダイアログは閉じても捨てられず、次にまた開く: 閉じたときに忘れる (次のタイマーを待たずに)
+        Private Sub Mark(ByVal frm As Form)
+            done.Add(frm)
+            AddHandler frm.VisibleChanged, AddressOf Forget
+        End Sub
+
+        Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+            Dim frm As Form = CType(sender, Form)
+            If frm.Visible Then Return
+            done.Remove(frm)
+            RemoveHandler frm.VisibleChanged, AddressOf Forget
         End Sub
 
         Private Shared Function Field(ByVal frm As Form, ByVal strField As String) As Object
@@ -256,7 +267,6 @@ Public Class ScrewJobsTests
                                     Fill("", {"txtRpmMax", "1400", "txtRpmMin", "1300", "txtRpmInt", "100"}, "_cmdCalc_0")(f)
                                     If f.Visible Then Press(f, "_cmdCalc_1")
                                 End Sub)
-            Threading.Thread.Sleep(100) : Application.DoEvents()    ' 閉じた frmCalc を Dialogs のタイマーが忘れる
             frm.mnuCalc.PerformClick()
             Assert.Equal(intCount + 2, S.MFrmDResultCount)
             frm.Close()
