@@ -87,10 +87,11 @@ Friend Class frmRepeat
                     End If
                     Dim sngTcE As Single = CalcUnitCh_Temp((Me.cboTc.Text), Val(Me.txtTcE.Text))
                     ' Count of points including both ends. The step is negated when start is above
-                    ' end. Example: start 30, end 50, step 5 gives Int(-20 / 5) = -4, so the count
+                    ' end. Example: start 30, end 50, step 5 gives Fix(-20 / 5) = -4, so the count
                     ' is 5 (30, 35, 40, 45, 50). Start 50, end 30 gives step -5, the same quotient
-                    ' -4 and the same count.
-                    gintTcN = System.Math.Abs(Int((gsngTcS - sngTcE) / gsngTcD)) + 1
+                    ' -4 and the same count. Fix cuts toward zero, so end 48 gives Fix(-3.6) = -3
+                    ' and 4 points (30 to 45), none past the end.
+                    gintTcN = System.Math.Abs(Fix((gsngTcS - sngTcE) / gsngTcD)) + 1
                 End If
                 ' Equal start and end make a single point. Both pass through the same conversion,
                 ' so the stored step is 0.
@@ -143,7 +144,7 @@ Friend Class frmRepeat
                         gsngTeD = CalcUnitCh_dTemp((Me.cboTe.Text), Val(Me.txtTeD.Text))
                     End If
                     Dim sngTeE As Single = CalcUnitCh_Temp((Me.cboTe.Text), Val(Me.txtTeE.Text))
-                    gintTeN = System.Math.Abs(Int((gsngTeS - sngTeE) / gsngTeD)) + 1
+                    gintTeN = System.Math.Abs(Fix((gsngTeS - sngTeE) / gsngTeD)) + 1
                 End If
                 If Val(Me.txtTeE.Text) = Val(Me.txtTeS.Text) Then
                     Dim sngTeE As Single
@@ -193,7 +194,7 @@ Friend Class frmRepeat
                         gsngRpmD = Val(Me.txtRpmD.Text)
                     End If
                     Dim sngRpmE As Single = Val(Me.txtRpmE.Text)
-                    gintRpmN = System.Math.Abs(Int((gsngRpmS - sngRpmE) / gsngRpmD)) + 1
+                    gintRpmN = System.Math.Abs(Fix((gsngRpmS - sngRpmE) / gsngRpmD)) + 1
                 End If
                 If Val(Me.txtRpmE.Text) = Val(Me.txtRpmS.Text) Then
                     Dim sngRpmE As Single
