@@ -154,6 +154,7 @@ Public Class RecipJobsTests
         Reply("frmRepeat", "_btnAct_0", "txtTcE", "48", "txtTcD", "5")
         Menu(f, "mnuCalc").PerformClick()                                   ' 割り切れない幅は終了値を越えない
         Assert.Equal("凝縮温度" & vbTab & "[degC]" & vbTab & "35.0" & vbTab & "40.0" & vbTab & "45.0", Row("凝縮温度"))
+        Assert.Equal(0S, G.gintHorL)                                        ' 単段は段の選択を持たない
         Reply("frmRepeat", "_btnAct_0", "txtRpmS", "1000", "txtRpmE", "1200", "txtRpmD", "200")
         Menu(f, "mnuCalc").PerformClick()
         Assert.Equal("回転数" & vbTab & "[min-1]" & vbTab & " 1000" & vbTab & " 1200", Row("回転数"))

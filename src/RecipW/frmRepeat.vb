@@ -218,11 +218,11 @@ Friend Class frmRepeat
                 End Select
 
                 ' Both options sit in fraUnload, so at most one is checked. _optHorL_0 gives 1 and
-                ' _optHorL_1 gives -1.
-                If Me._optHorL_0.Checked = True Then
+                ' _optHorL_1 gives -1. With gintHorL 0 the frame is hidden and gintHorL stays 0.
+                If Me._optHorL_0.Checked = True And gintHorL <> 0 Then
                     gintHorL = 1
                 End If
-                If Me._optHorL_1.Checked = True Then
+                If Me._optHorL_1.Checked = True And gintHorL <> 0 Then
                     gintHorL = -1
                 End If
 
