@@ -326,10 +326,14 @@ Public Class RecipJobsTests
         Assert.Equal("過熱度" & vbTab & "[F]" & vbTab & "9.0", Row("過熱度"))     ' 既定の 5 K
         Boxes.Answer("frmGusCooler", Sub(dlg)
                                          Type(dlg, "txtTpinch", "7.2")                   ' 離れても F の温度差のまま
+                                         CType(Find(dlg, "_OptiPd_1"), RadioButton).Checked = True   ' ピンチ温度を設定
                                          ScrewJobsTests.Press(dlg, "_cmdFactor_0")
                                      End Sub)
         Menu(f, "mnuGCSet").PerformClick()
         Assert.Equal(4.0, G.gsngdTPinch, 3)
+        ScrewJobsTests.Press(f, "cmdCalc")                      ' 結果の温度差も F の温度差 (既定の接近 5 K)
+        Assert.Equal("加熱器ピンチ温度差" & vbTab & "[F]" & vbTab & "7.2", Row("加熱器ピンチ温度差"))
+        Assert.Equal("加熱器アプローチ温度差" & vbTab & "[F]" & vbTab & "9.0", Row("加熱器アプローチ温度差"))
         Menu(f, "mnuRefprop").PerformClick()
         Menu(f, "_mnuUnit_0").PerformClick()
         f.Dispose()

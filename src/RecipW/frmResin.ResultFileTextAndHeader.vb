@@ -83,8 +83,8 @@ Partial Friend Class frmResin
 
             ' The pinch, approach and water temperatures come from shared values, not from
             ' msngResult. Every row therefore shows the same four values.
-            strTpinch(Count) = gobjRar3.RoundFormat(BasUnit.IndiUnitCh_Temp(gstrTempUnit, gsngdTPinch), "Off", gstrTempUnit)
-            strTapro(Count) = gobjRar3.RoundFormat(BasUnit.IndiUnitCh_Temp(gstrTempUnit, gsngdTapro), "Off", gstrTempUnit)
+            strTpinch(Count) = gobjRar3.RoundFormat(BasUnit.IndiUnitCh_dTemp(gstrTempUnit, gsngdTPinch), "Off", gstrTempUnit)
+            strTapro(Count) = gobjRar3.RoundFormat(BasUnit.IndiUnitCh_dTemp(gstrTempUnit, gsngdTapro), "Off", gstrTempUnit)
 
             strTwIn(Count) = gobjRar3.RoundFormat(BasUnit.IndiUnitCh_Temp(gstrTempUnit, gsngTwIn), "Off", gstrTempUnit)
             strTwOut(Count) = gobjRar3.RoundFormat(BasUnit.IndiUnitCh_Temp(gstrTempUnit, gsngTwOut), "Off", gstrTempUnit)
