@@ -341,6 +341,12 @@ Public Class RecipJobsTests
         For i As Integer = 2 To 1 Step -1                     ' 計算できなかった (Tc = Te) 直後の切替
             Dim h As Form = Open(i)
             ScrewJobsTests.Press(h, "cmdCalc")
+            If i = 1 Then                                       ' 機種検索の必要冷凍能力は単位を換えても利用者の値のまま
+                Menu(h, "mnuSelectModel").PerformClick()
+                Find(h, "txtRequiredRT").Text = "100"
+                Menu(h, "_mnuUnit_1").PerformClick()
+                Assert.InRange(Val(Find(h, "txtRequiredRT").Text), 85.9, 86.1)    ' 100 kW = 86.0 Mcal/h
+            End If
             Menu(h, "_mnuUnit_2").PerformClick()
             Menu(h, "_mnuUnit_0").PerformClick()
             h.Dispose()

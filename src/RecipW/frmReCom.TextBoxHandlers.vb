@@ -33,9 +33,8 @@ Partial Friend Class frmReCom
 		lblRTIndi.Text = gobjRar3.RoundFormat(basUnit.IndiUnitCh_Heat(gstrCapaUnit, msngRT), "Off", gstrCapaUnit)
 		lblKwIndi.Text = gobjRar3.RoundFormat(modUnitChngPower_Indi(gstrPowerUnit, msngKw), "Off", gstrPowerUnit)
 		
-		' The required-capacity box is given the same value as the capacity label above.
-		txtRequiredRT.Text = gobjRar3.RoundFormat(basUnit.IndiUnitCh_Heat(gstrCapaUnit, msngRT), "Off", gstrCapaUnit)
-		
+		' The required-capacity box holds the user's entry. The cboRT change that sets its unit has
+		' already converted it, so it is not taken from msngRT here.
 	End Sub
 	Public Sub mnuUSindi_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuUSIndi.Click
 		Dim strTempModel As String
