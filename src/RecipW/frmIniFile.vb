@@ -398,8 +398,6 @@ Load_error:
     End Sub
 
     Private Sub frmManuInit()
-        Call frmManuInit()
-
         txtManu.Text = ""
         chkResin.CheckState = System.Windows.Forms.CheckState.Unchecked
         chkRecom.CheckState = System.Windows.Forms.CheckState.Unchecked
