@@ -229,6 +229,9 @@ Public Class ScrewJobsTests
             frmResult.mnuNewSave.PerformClick()
             Dim strSaved() As String = IO.File.ReadAllLines(strFile)
             Assert.Equal({"案件A", "IS", strRows(0)}, strSaved.Take(3))
+            strFile = "/proc/screw-result.txt"       ' 書けない場所: 黙って終わらず、保存できなかったと出る
+            frmResult.mnuNewSave.PerformClick()
+            Assert.Contains(d.Shown, Function(x) x.Contains("保存できませんでした"))
             With frmResult.grdDResult
                 .Row = 6 : .Col = 1 : .RowSel = 7 : .ColSel = 3
             End With

@@ -526,7 +526,7 @@ frmDResultGridDisplay_Err:
 	
 	''' <summary>
 	''' Cancel throws so that control reaches the handler, which restores the cursor and returns
-	''' without saving; any error during the save takes the same exit without a message.
+	''' without saving; any other error during the save takes the same exit after a message.
 	''' </summary>
 	Public Sub mnuNewSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuNewSave.Click
 		
@@ -569,6 +569,7 @@ mnuSave_Click_Exit:
 		Exit Sub
 		
 mnuSave_Click_Error: 
+		If dlgResult <> System.Windows.Forms.DialogResult.Cancel Then Call MsgDRAVIDOR(CShort(13))
 		Resume mnuSave_Click_Exit
 	End Sub
 	
