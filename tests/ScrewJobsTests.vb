@@ -509,7 +509,7 @@ Public Class ScrewJobsTests
             S.frmSing_1.Close()
         End Using
     End Sub
-    ' 吸込過熱度と圧力損失の設定は、プロジェクトの保存で失われず、開き直したプロジェクトにも戻る
+    ' 吸込過熱度と圧力損失の設定 (単段) と性能 EA のチェック (単機２段) は、プロジェクトの保存で失われず、開き直したプロジェクトにも戻る
     <Fact>
     Public Sub SuperHeatAndDropPressSettingsAreKeptWithTheProject()
         Common.basCommon.GetAppPath()
@@ -532,6 +532,14 @@ Public Class ScrewJobsTests
             frm.ctlProject1.tsbRetrieve.PerformClick()
             Assert.True(G.gintFlgOptSh = 1 And G.gblnfrmSuperHeat And G.gblnfrmDropPress)
             S.frmSing_1.Close()
+            ' 単機２段: 性能 EA のチェックも保存したプロジェクトから戻る
+            IO.File.Delete(Project.basProjectFile.mcstrFileName)
+            Dim frmComp As S.frmComp = OpenScreen(1)
+            Assert.True(frmComp._mnuENA_1.Checked)
+            frmComp.ctlProject1.tsbNewProject.PerformClick()
+            frmComp.ctlProject1.tsbRetrieve.PerformClick()
+            Assert.True(S.frmComp_1._mnuENA_1.Checked And S.frmComp_1 IsNot frmComp)
+            S.frmComp_1.Close()
         End Using
         Common.gstrProjectId = Nothing
     End Sub

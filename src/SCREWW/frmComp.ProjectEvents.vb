@@ -396,8 +396,7 @@ Partial Friend Class frmComp
         gblnFlgOilsup0 = _mnuSpecialB_Oilsup_0.Checked
         gblnFlgOilsup1 = _mnuSpecialB_Oilsup_1.Checked
         gintFlgMnuENA = 0
-        gintFlgMnuENA = 1
-        gintFlgMnuENA = 2
+        If _mnuENA_1.Checked = True Then gintFlgMnuENA = 1
         gblnFlgMnuEv = mnuEv.Checked
         gblnFlgMnuSEad = mnuSEad.Checked
         gblnFlgMnuSEis = mnuSEis.Checked
