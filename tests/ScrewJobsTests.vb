@@ -403,6 +403,18 @@ Public Class ScrewJobsTests
             frm._mnuSpecial_ktrq_Pra_3.PerformClick()
             Assert.True(Result("トルク計算：標準ロータ"))
             Assert.True(Result("吸込圧力", "[MPaA]", "0.300") And Result("吐出圧力", "[MPaA]", "1.60"))
+            ' 指定の圧力を赤くしてから計算条件の圧力に戻すと OK が押せて、計算条件の圧力になる
+            d.Answer("frmKtrq", Sub(f)
+                                     CType(f.Controls.Find("_optPresCondition_1", True)(0), RadioButton).Checked = True
+                                     f.Controls.Find("_txtPres_0", True)(0).Text = "x"
+                                     CType(f.Controls.Find("_optPresCondition_0", True)(0), RadioButton).Checked = True
+                                     Assert.True(CType(f.Controls.Find("_cmdAction_0", True)(0), Button).Enabled)
+                                     Press(f, "_cmdAction_0")
+                                 End Sub)
+            d.Shown.Clear()
+            frm._mnuSpecial_ktrq_Pra_3.PerformClick()
+            Assert.Equal({"frmKtrq"}, d.Shown)
+            Assert.True(G.gblnFlgKtrqPres And Result("吸込圧力", "[MPaA]", frm.txtPs.Text))
             frm.Close()
         End Using
     End Sub

@@ -19,10 +19,10 @@ Friend Class frmKtrq
 	'*********************************************************************
 	Private Sub frmKtrqOKButton()
 		
-		' OK stays disabled while either pressure box is red. The colour is the only error state
-		' this form keeps.
-		If _
-			(System.Drawing.ColorTranslator.ToOle(_txtPres_1.BackColor) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Red)) Or (System.Drawing.ColorTranslator.ToOle(_txtPres_0.BackColor) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Red)) Then
+		' OK stays disabled while the typed pressures are chosen and either pressure box is red. The
+		' colour is the only error state this form keeps.
+		If (Me._optPresCondition_1.Checked = True) And _
+			((System.Drawing.ColorTranslator.ToOle(_txtPres_1.BackColor) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Red)) Or (System.Drawing.ColorTranslator.ToOle(_txtPres_0.BackColor) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Red))) Then
             _cmdAction_0.Enabled = False
 		Else
             _cmdAction_0.Enabled = True
@@ -136,8 +136,8 @@ Friend Class frmKtrq
 
                 ' The raw text in the display unit is kept, not the converted value, so Load can
                 ' put it back as it was.
-                gdblPres0Temp = CDbl(Me._txtPres_0.Text)
-                gdblPres1Temp = CDbl(Me._txtPres_1.Text)
+                If IsNumeric(Me._txtPres_0.Text) Then gdblPres0Temp = CDbl(Me._txtPres_0.Text)
+                If IsNumeric(Me._txtPres_1.Text) Then gdblPres1Temp = CDbl(Me._txtPres_1.Text)
                 If (Me._optPresCondition_0.Checked = True) Then
                     gintFlgOptPresTemp = 0
                 Else
@@ -316,6 +316,7 @@ Friend Class frmKtrq
                 Me._lblPresUnit_2.Enabled = True
                 Me._lblPresUnit_3.Enabled = True
 		End Select
+		Call frmKtrqOKButton()
 		
 	End Sub
 	
