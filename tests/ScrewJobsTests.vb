@@ -229,6 +229,9 @@ Public Class ScrewJobsTests
             frmResult.mnuNewSave.PerformClick()
             Dim strSaved() As String = IO.File.ReadAllLines(strFile)
             Assert.Equal({"案件A", "IS", strRows(0)}, strSaved.Take(3))
+            strFile = "/proc/screw-result.txt"       ' 書けない場所: 黙って終わらず、保存できなかったと出る
+            frmResult.mnuNewSave.PerformClick()
+            Assert.Contains(d.Shown, Function(x) x.Contains("保存できませんでした"))
             With frmResult.grdDResult
                 .Row = 6 : .Col = 1 : .RowSel = 7 : .ColSel = 3
             End With
@@ -400,6 +403,18 @@ Public Class ScrewJobsTests
             frm._mnuSpecial_ktrq_Pra_3.PerformClick()
             Assert.True(Result("トルク計算：標準ロータ"))
             Assert.True(Result("吸込圧力", "[MPaA]", "0.300") And Result("吐出圧力", "[MPaA]", "1.60"))
+            ' 指定の圧力を赤くしてから計算条件の圧力に戻すと OK が押せて、計算条件の圧力になる
+            d.Answer("frmKtrq", Sub(f)
+                                     CType(f.Controls.Find("_optPresCondition_1", True)(0), RadioButton).Checked = True
+                                     f.Controls.Find("_txtPres_0", True)(0).Text = "x"
+                                     CType(f.Controls.Find("_optPresCondition_0", True)(0), RadioButton).Checked = True
+                                     Assert.True(CType(f.Controls.Find("_cmdAction_0", True)(0), Button).Enabled)
+                                     Press(f, "_cmdAction_0")
+                                 End Sub)
+            d.Shown.Clear()
+            frm._mnuSpecial_ktrq_Pra_3.PerformClick()
+            Assert.Equal({"frmKtrq"}, d.Shown)
+            Assert.True(G.gblnFlgKtrqPres And Result("吸込圧力", "[MPaA]", frm.txtPs.Text))
             frm.Close()
         End Using
     End Sub
@@ -506,7 +521,7 @@ Public Class ScrewJobsTests
             S.frmSing_1.Close()
         End Using
     End Sub
-    ' 吸込過熱度と圧力損失の設定は、プロジェクトの保存で失われず、開き直したプロジェクトにも戻る
+    ' 吸込過熱度と圧力損失の設定 (単段) と性能 EA のチェック (単機２段) は、プロジェクトの保存で失われず、開き直したプロジェクトにも戻る
     <Fact>
     Public Sub SuperHeatAndDropPressSettingsAreKeptWithTheProject()
         Common.basCommon.GetAppPath()
@@ -529,6 +544,14 @@ Public Class ScrewJobsTests
             frm.ctlProject1.tsbRetrieve.PerformClick()
             Assert.True(G.gintFlgOptSh = 1 And G.gblnfrmSuperHeat And G.gblnfrmDropPress)
             S.frmSing_1.Close()
+            ' 単機２段: 性能 EA のチェックも保存したプロジェクトから戻る
+            IO.File.Delete(Project.basProjectFile.mcstrFileName)
+            Dim frmComp As S.frmComp = OpenScreen(1)
+            Assert.True(frmComp._mnuENA_1.Checked)
+            frmComp.ctlProject1.tsbNewProject.PerformClick()
+            frmComp.ctlProject1.tsbRetrieve.PerformClick()
+            Assert.True(S.frmComp_1._mnuENA_1.Checked And S.frmComp_1 IsNot frmComp)
+            S.frmComp_1.Close()
         End Using
         Common.gstrProjectId = Nothing
     End Sub
