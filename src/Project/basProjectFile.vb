@@ -402,7 +402,7 @@ errHandl:
             srReader.Close()
             srReader = Nothing
 
-            swWriter = New IO.StreamWriter(mcstrTmpFileName, True, System.Text.Encoding.UTF8)
+            swWriter = New IO.StreamWriter(mcstrTmpFileName, False, System.Text.Encoding.UTF8)
 
             For intCnt = 0 To listFileData.Count - 1
 
