@@ -126,6 +126,7 @@ errHandl:
                 ReplaceToSpace(arrRecord(4))
 
                 strArea = arrRecord(4)
+                Array.Clear(arrList, 0, arrList.Length)
 
                 ' Each row has eight slots. Slots 0-5 are the record's header fields, and slots
                 ' 6-7 are the model items chosen by type.
