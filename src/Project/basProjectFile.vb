@@ -233,11 +233,11 @@ errHandl:
                 ' Only field 0 is unescaped before the id comparison. The other fields are
                 ' unescaped only for the matching line.
                 strRecord = sr.ReadLine.Split(" "c)
-                ReDim Records(strRecord.Length - 6)
 
                 ReplaceToSpace(strRecord(0))
 
                 If strRecord(0) = strProjectId Then
+                    ReDim Records(strRecord.Length - 6)
 
                     ' Values start at field 6, so value k is stored at record index k + 6.
                     For index As Integer = 6 To strRecord.Length - 1
