@@ -237,7 +237,7 @@ errHandl:
                 ReplaceToSpace(strRecord(0))
 
                 If strRecord(0) = strProjectId Then
-                    ReDim Records(strRecord.Length - 6)
+                    ReDim Records(strRecord.Length - 7)
 
                     ' Values start at field 6, so value k is stored at record index k + 6.
                     For index As Integer = 6 To strRecord.Length - 1
