@@ -215,12 +215,17 @@ Public Class LauncherJobsTests
         SCREWW.gdblTc = 38
         Answer(Sub(d) CType(d, frmProjectInfo).btnOK.PerformClick(), AddressOf bar.tsbUpdate.PerformClick)
         Assert.Equal({strId, "38"}, Projects().Select(Function(r) {r(0), r(6)}).Single())
+        ' Get returns the stored values only, and Nothing for an id not in the file
+        Assert.Equal(Projects().Single().Length - 6, basProjectFile.GetProject(strId).Length)
+        Assert.Null(basProjectFile.GetProject("NO-SUCH-ID"))
         ' Retrieve reopens the screen with the chosen project's values
         SCREWW.gdblTc = 20
         Answer(AddressOf ChooseFirst, AddressOf bar.tsbRetrieve.PerformClick)
         Assert.Equal(38.0, SCREWW.gdblTc)
         Assert.EndsWith("Project:Plant A", SCREWW.frmSing_1.Text)
         ' Delete asks first: after No the list stays open and the project is kept; Yes removes it
+        ' (a temporary file left over from an earlier failed run is not taken into the data file)
+        IO.File.WriteAllText(basProjectFile.mcstrTmpFileName, "STALE" & vbCrLf)
         bar = SCREWW.frmSing_1.ctlProject1
         Dim blnKept As Boolean
         Answer(Sub(d)
@@ -232,6 +237,10 @@ Public Class LauncherJobsTests
         Assert.Empty(Projects())
         Assert.Null(Common.gstrProjectId)
         SCREWW.frmSing_1.Close()
+        ' The list shows no model item of an earlier combined-stage line for a single-stage line
+        basProjectFile.CreateProject("C", "u", "c", "p", "スクリュー組合せ２段機", Enumerable.Repeat("M", 317).ToArray())
+        basProjectFile.CreateProject("S", "u", "c", "p", "スクリュー単段", Enumerable.Repeat("M", 317).ToArray())
+        Assert.Null(basProjectFile.GetProjectList()(1)(7))
         Common.gblnFlgRetrieve = True
     End Sub
 
