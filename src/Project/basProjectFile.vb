@@ -126,6 +126,7 @@ errHandl:
                 ReplaceToSpace(arrRecord(4))
 
                 strArea = arrRecord(4)
+                Array.Clear(arrList, 0, arrList.Length)
 
                 ' Each row has eight slots. Slots 0-5 are the record's header fields, and slots
                 ' 6-7 are the model items chosen by type.
@@ -232,11 +233,11 @@ errHandl:
                 ' Only field 0 is unescaped before the id comparison. The other fields are
                 ' unescaped only for the matching line.
                 strRecord = sr.ReadLine.Split(" "c)
-                ReDim Records(strRecord.Length - 6)
 
                 ReplaceToSpace(strRecord(0))
 
                 If strRecord(0) = strProjectId Then
+                    ReDim Records(strRecord.Length - 7)
 
                     ' Values start at field 6, so value k is stored at record index k + 6.
                     For index As Integer = 6 To strRecord.Length - 1
@@ -402,7 +403,7 @@ errHandl:
             srReader.Close()
             srReader = Nothing
 
-            swWriter = New IO.StreamWriter(mcstrTmpFileName, True, System.Text.Encoding.UTF8)
+            swWriter = New IO.StreamWriter(mcstrTmpFileName, False, System.Text.Encoding.UTF8)
 
             For intCnt = 0 To listFileData.Count - 1
 
