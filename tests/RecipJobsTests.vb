@@ -346,10 +346,10 @@ Public Class RecipJobsTests
     ' 6. 単位系 SI/GI/FI の切替と、画面どうし・スクリューへの切替
     <Fact>
     Public Sub UnitSystemsAndScreenSwitching()
-        For i As Integer = 2 To 1 Step -1                     ' 計算できなかった (Tc = Te) 直後の切替
+        For i As Integer = 2 To 0 Step -1                     ' 計算できなかった (Tc = Te) 直後の切替
             Dim h As Form = Open(i)
             ScrewJobsTests.Press(h, "cmdCalc")
-            If i = 1 Then                                       ' 機種検索の必要冷凍能力は単位を換えても利用者の値のまま
+            If i < 2 Then                                       ' 機種検索の必要冷凍能力は単位を換えても利用者の値のまま
                 Menu(h, "mnuSelectModel").PerformClick()
                 Find(h, "txtRequiredRT").Text = "100"
                 Menu(h, "_mnuUnit_1").PerformClick()

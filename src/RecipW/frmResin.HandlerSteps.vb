@@ -159,15 +159,14 @@ Partial Friend Class frmResin
         txtSh.Text = gobjRar3.RoundFormat((IndiUnitCh_dTemp(gstrTempUnit, (CSng(msngSh)))), "Off", gstrTempUnit)
         txtSc.Text = gobjRar3.RoundFormat((IndiUnitCh_dTemp(gstrTempUnit, (CSng(msngSc)))), "Off", gstrTempUnit)
 
-        ' The indicator label and the required-capacity box both come from msngRT, so after a unit
-        ' change they always show the same number.
         lblRTIndi.Text = gobjRar3.RoundFormat((IndiUnitCh_Heat(gstrCapaUnit, (CSng(msngRT)))), "Off", gstrCapaUnit)
 
         ' Power has its own conversion routine and takes msngKw as it is, without the CSng
         ' wrapping used for the other values.
         lblKwIndi.Text = gobjRar3.RoundFormat((modUnitChngPower_Indi(gstrPowerUnit, msngKw)), "Off", gstrPowerUnit)
 
-        txtRequiredRT.Text = gobjRar3.RoundFormat((IndiUnitCh_Heat(gstrCapaUnit, (CSng(msngRT)))), "Off", gstrCapaUnit)
+        ' The required-capacity box holds the user's entry. The cboRT change that sets its unit has
+        ' already converted it, so it is not taken from msngRT here.
 
         ' The gas cooler outlet is an absolute temperature and shares gstrTempUnit with Tc and Te.
         txtGCOut.Text = gobjRar3.RoundFormat((IndiUnitCh_Temp(gstrTempUnit, (CSng(msngGcOut)))), "Off", gstrTempUnit)
